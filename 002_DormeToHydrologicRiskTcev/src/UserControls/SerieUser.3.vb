@@ -1,0 +1,337 @@
+#Region "Imports"
+
+Imports System.Globalization
+Imports DormeTo.HydrologicRisk.Tcev.Enums
+Imports DormeTo.HydrologicRisk.Tcev.Dialogs
+
+#End Region
+
+Namespace UserControls
+Partial Public Class SerieUser
+    Inherits System.Windows.Forms.UserControl
+
+#Region "Variables"
+
+#End Region
+
+#Region "Methods"
+
+#Region "Private"
+
+    Private Sub UnbindSeries(ByVal e As System.Object, ByVal g As System.EventArgs) Handles SerieData.SerieAzzerata
+
+        DataSource.DataSource = Nothing
+        DataNavigator.BindingSource = Nothing
+        SeriesListBox.DataSource = Nothing
+        SetButtonsEnabled(False)
+
+        UpdateStatusLabel()
+
+        ' With no series bound there is no value to commit or abandon.
+        CancelButton.Enabled = False
+        HelpButton.Enabled = False
+
+        ShowStatistics()
+
+    End Sub
+
+    Private Sub BindSeries(ByVal e As System.Object, ByVal g As System.EventArgs) Handles SerieData.SerieCaricata
+
+        ' The old bindings are detached first, so rebinding always starts from the same state as a
+        ' reset.
+        UnbindSeries(Me, EventArgs.Empty)
+
+        DataSource.DataSource = SerieData.Dati
+
+        DataNavigator.BindingSource = Me.DataSource
+
+        SeriesListBox.DataSource = Me.DataSource
+
+        SetButtonsEnabled(True)
+
+        UpdateStatusLabel()
+
+        ShowStatistics()
+
+    End Sub
+
+    Private Sub ShowInfoMessage(ByVal e As System.Object, ByVal g As System.EventArgs) Handles SerieData.SerieSalvata
+
+        MessageBox.Show(Constants.MsgSerieSalvata, Constants.MsgInfo, MessageBoxButtons.OK, MessageBoxIcon.Information)
+
+    End Sub
+
+    Private Sub ShowStatistics()
+
+        NameTextBox.Text = SerieData.NumeroDati.ToString()
+
+        ' Each statistic uses its own decimal setting and _numberFormat. EditDecimals parses these
+        ' texts back with the same format.
+        ValueTextBox.Text = SerieData.Min.ToString(Tcev.FormatZeroPadding(AppSettingsAccess.AppSettings.nbDecMin), _numberFormat)
+        StepTextBox.Text = SerieData.Max.ToString(Tcev.FormatZeroPadding(AppSettingsAccess.AppSettings.nbDecMax), _numberFormat)
+        EndTextBox.Text = SerieData.Media.ToString(Tcev.FormatZeroPadding(AppSettingsAccess.AppSettings.nbDecMedia), _numberFormat)
+        CountTextBox.Text = SerieData.Sqm.ToString(Tcev.FormatZeroPadding(AppSettingsAccess.AppSettings.nbDecDevStd), _numberFormat)
+        MinTextBox.Text = SerieData.CoeffVariazione.ToString(Tcev.FormatZeroPadding(AppSettingsAccess.AppSettings.nbDecCoeffVariazione), _numberFormat)
+        MaxTextBox.Text = SerieData.CoeffAsimmetria.ToString(Tcev.FormatZeroPadding(AppSettingsAccess.AppSettings.nbDecAsimmetria), _numberFormat)
+
+        SeriesListBox.FormatString = Tcev.FormatZeroPadding(AppSettingsAccess.AppSettings.nbDecDato)
+
+        ShowCurrentValue(Me, EventArgs.Empty)
+
+    End Sub
+
+#Region "Events Handlers"
+
+    Private Sub ShowCurrentValue(ByVal e As System.Object, ByVal g As System.EventArgs) Handles DataSource.CurrentChanged
+
+        Dim valore As Double
+
+        ' Current is Nothing when the list is empty or unbound. The text box then keeps its
+        ' previous text.
+        If Not DataSource Is Nothing AndAlso Not DataSource.Current Is Nothing Then
+
+            valore = Double.Parse(DataSource.Current.ToString)
+
+            DecimalsTextBox.Text = valore.ToString(Tcev.FormatZeroPadding(AppSettingsAccess.AppSettings.nbDecDato), _numberFormat)
+
+        End If
+
+    End Sub
+
+    ''' <summary>
+    ''' Evento al cambiamento del Campione
+    ''' </summary>
+    Private Sub OnSeriesListChanged(ByVal e As Object, ByVal g As System.ComponentModel.ListChangedEventArgs) Handles DataSource.ListChanged
+
+        ' This fires on add, remove, edit and reset, so the statistics are recomputed before they
+        ' are redisplayed.
+        SerieData.StatisticheCampione()
+
+        ShowStatistics()
+
+    End Sub
+
+    ''' <summary>
+    ''' The three buttons share one handler. OkButton starts editing the current value, CancelButton
+    ''' commits the typed value, and HelpButton abandons the edit.
+    ''' </summary>
+    Private Sub OnSaveClick(ByVal e As System.Object, ByVal g As System.EventArgs) Handles OkButton.Click, CancelButton.Click, HelpButton.Click
+
+        If e Is Me.OkButton Then
+
+            SetEditMode(True)
+
+            DecimalsTextBox.Focus()
+
+        ElseIf e Is Me.CancelButton Then
+
+            Try
+
+                Dim valore As Double = Double.Parse(DecimalsTextBox.Text, _numberFormat)
+
+                Dim posizione As Integer
+
+                If _isAdding Then
+
+                    ' Add returns the index of the new item. Moving Position there makes the list
+                    ' and text box show the value just added.
+                    posizione = DataSource.Add(valore)
+
+                    _isAdding = False
+
+                    DataSource.Position = posizione
+
+                    UpdateStatusLabel()
+
+                Else
+
+                    DataSource(DataSource.IndexOf(DataSource.Current)) = valore
+
+                End If
+
+                ' This is reached only when parsing succeeds. On a FormatException the panel stays
+                ' in edit mode so the value can be corrected.
+                SetEditMode(False)
+
+            Catch ex As FormatException
+
+                MessageBox.Show(Constants.MsgDatoErratoInserito, Constants.MsgErrore, MessageBoxButtons.OK, MessageBoxIcon.Error)
+
+            End Try
+
+        ElseIf e Is Me.HelpButton Then
+
+            SetEditMode(False)
+
+            ' An abandoned add leaves no meaningful current item, so the selection returns to the
+            ' first value.
+            If _isAdding Then DataSource.Position = 0
+
+            ShowCurrentValue(Me, EventArgs.Empty)
+
+            SeriesListBox.Focus()
+
+            _isAdding = False
+
+        End If
+
+    End Sub
+
+    Private Sub StartNewEntry(ByVal e As System.Object, ByVal g As System.EventArgs) Handles AddButton.Click
+
+        _isAdding = True
+
+        SeriesListBox.SelectedItem = Nothing
+
+        DecimalsTextBox.Text = ""
+
+        DecimalsTextBox.Focus()
+
+        SetEditMode(True)
+
+    End Sub
+
+    Private Sub OnDataToolbarClick(ByVal e As System.Object, ByVal g As System.EventArgs) Handles ImportButton.Click, ExportButton.Click, CloseButton.Click
+
+        If Not SerieData Is Nothing Then
+
+            If e Is ImportButton Then
+
+                SerieData.LeggiTxt()
+
+            ElseIf e Is CloseButton Then
+
+                Dim ris As DialogResult = MessageBox.Show(Constants.MsgVuoiAzzerareSerie, Constants.MsgInfo, MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button1)
+
+                If ris = Windows.Forms.DialogResult.Yes Then
+
+                    Call SerieData.ResetDati()
+
+                    DecimalsTextBox.Text = ""
+
+                Else
+
+                    ' Declining the reset leaves the series and the text box untouched.
+                    Return
+
+                End If
+
+            ElseIf e Is ExportButton Then
+
+                SerieData.SalvaTxt()
+
+            End If
+
+        End If
+
+    End Sub
+
+    Private Sub ConfirmRemoveCurrent(ByVal e As System.Object, ByVal g As System.EventArgs) Handles RemoveButton.Click
+
+        ' Button2 makes No the default, so pressing Enter does not delete.
+        Dim ris As DialogResult = MessageBox.Show(Constants.MsgVuoiEliminareDato1 & DataSource.Current.ToString & Constants.MsgVuoiEliminareDato2, _
+                                                  Constants.MsgInfo, MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2)
+
+        Select Case ris
+
+            Case Windows.Forms.DialogResult.Yes
+
+                ' Removal raises ListChanged, which refreshes the statistics.
+                DataSource.RemoveCurrent()
+
+                UpdateStatusLabel()
+
+            Case Windows.Forms.DialogResult.No
+
+                Return
+
+        End Select
+
+    End Sub
+
+    Private Sub OnDecimalKeyPress(ByVal e As System.Object, ByVal g As System.Windows.Forms.KeyPressEventArgs) Handles DecimalsTextBox.KeyPress
+
+        Dim caratteri As String = StringTable.rb(3362)
+
+        ' A key equal to this table string is turned into a period, so that one decimal separator
+        ' is typed whatever key produced it.
+        If CStr(g.KeyChar) = StringTable.rb(3376) Then g.KeyChar = ChrW(46)
+
+        ' Setting KeyChar to ChrW(0) swallows the key. This rejects any character outside the
+        ' allowed set and any second period.
+        If caratteri.IndexOf(g.KeyChar) = -1 OrElse (g.KeyChar = "."c AndAlso CType(e, TextBox).Text.IndexOf(g.KeyChar) <> -1) Then
+
+            g.KeyChar = ChrW(0)
+
+        End If
+
+    End Sub
+
+    Private Sub EditDecimals(ByVal e As System.Object, ByVal g As System.EventArgs) Handles ApplyButton.Click, DecMaxButton.Click, DecMediaButton.Click, _
+          DecDevStdButton.Click, DecCoeffVarButton.Click, DecAsimmetriaButton.Click, DecDatoButton.Click
+
+        Dim dialogo As Decimali = Nothing
+
+        If e Is ApplyButton Then
+
+            dialogo = New Decimali(TipoCifreDecimali.Minimo, Double.Parse(ValueTextBox.Text, _numberFormat), _numberFormat)
+
+        ElseIf e Is DecMaxButton Then
+
+            dialogo = New Decimali(TipoCifreDecimali.Massimo, Double.Parse(StepTextBox.Text, _numberFormat), _numberFormat)
+
+        ElseIf e Is DecMediaButton Then
+
+            dialogo = New Decimali(TipoCifreDecimali.Media, Double.Parse(EndTextBox.Text, _numberFormat), _numberFormat)
+
+        ElseIf e Is DecDevStdButton Then
+
+            dialogo = New Decimali(TipoCifreDecimali.DevStd, Double.Parse(CountTextBox.Text, _numberFormat), _numberFormat)
+
+        ElseIf e Is DecCoeffVarButton Then
+
+            dialogo = New Decimali(TipoCifreDecimali.CoeffVariazione, Double.Parse(MinTextBox.Text, _numberFormat), _numberFormat)
+
+        ElseIf e Is DecAsimmetriaButton Then
+
+            dialogo = New Decimali(TipoCifreDecimali.Asimmetria, Double.Parse(MaxTextBox.Text, _numberFormat), _numberFormat)
+
+        ElseIf e Is DecDatoButton Then
+
+            dialogo = New Decimali(TipoCifreDecimali.DatoSerie, Double.Parse(DecimalsTextBox.Text, _numberFormat), _numberFormat)
+
+        End If
+
+        If Not dialogo Is Nothing Then
+
+            dialogo.ShowDialog(Me)
+
+            ' The display is reformatted only when the dialog returns OK.
+            If dialogo.DialogResult = Windows.Forms.DialogResult.OK Then
+
+                ShowStatistics()
+
+            End If
+
+        End If
+
+    End Sub
+
+    Private Sub SortSeries(ByVal e As System.Object, ByVal g As System.EventArgs) Handles SortAscButton.Click, SortDescButton.Click
+
+        ' The list is sorted in place. ResetBindings(False) tells the bound list and navigator
+        ' that the items changed but their structure did not, so they redraw in the new order.
+        SerieData.Dati.Sort(New DoubleComparer(e Is SortAscButton))
+
+        DataSource.ResetBindings(False)
+
+    End Sub
+
+#End Region
+
+#End Region
+
+#End Region
+
+End Class
+End Namespace
