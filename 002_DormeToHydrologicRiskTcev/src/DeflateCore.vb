@@ -285,7 +285,7 @@ Partial Friend NotInheritable Class DeflateCore
                 storedBits += writer.AlignmentBits - 3
             End If
             Dim dynamicBits As Integer = Huffman.CountEncodedBits(literalLengths, literalCounts) + Huffman.CountEncodedBits(distanceLengths, distanceCounts) + extraBitCount
-            Dim fixedBits As Integer = Huffman.CountFixedBits(literalLengths, distanceLengths) + extraBitCount
+            Dim fixedBits As Integer = Huffman.CountFixedBits(literalCounts, distanceCounts) + extraBitCount
             ' useFixed means "not dynamic". Dynamic is chosen only when its cost, including the
             ' tree header, is strictly below both fixed and stored. The tree header is costed only
             ' when the payload alone already beats both.

@@ -13,7 +13,7 @@ Partial Public Class SerieUser
         Me.CancelButton.Enabled = False
         Me.HelpButton.Enabled = False
     End Sub
-    Private Sub HandleSplitResize(sender As Object, e As EventArgs)
+    Private Sub HandleSplitResize(sender As Object, e As EventArgs) Handles SplitContainer1.Resize
         Main.SetHelpNamespace(HelpProvider1)
         Dim d As Drawing.Size = SplitContainer1.Size
         ' Panel2 must keep at least half the container width. CInt rounds halves to even, so a

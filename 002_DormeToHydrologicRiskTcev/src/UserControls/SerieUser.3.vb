@@ -226,7 +226,7 @@ Partial Public Class SerieUser
 
     End Sub
 
-    Private Sub ConfirmRemoveCurrent(ByVal e As System.Object, ByVal g As System.EventArgs) Handles RemoveButton.Click
+    Private Sub ConfirmRemoveCurrent(ByVal e As System.Object, ByVal g As System.EventArgs) Handles DeleteButton.Click
 
         ' Button2 makes No the default, so pressing Enter does not delete.
         Dim ris As DialogResult = MessageBox.Show(Constants.MsgVuoiEliminareDato1 & DataSource.Current.ToString & Constants.MsgVuoiEliminareDato2, _

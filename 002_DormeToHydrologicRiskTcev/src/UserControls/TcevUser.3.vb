@@ -27,7 +27,7 @@ Partial Public Class TcevUser
 
     End Sub
 
-    Private Sub OnGumbelRadioChecked(sender As Object, e As EventArgs) Handles GumbelOptionRadio.CheckedChanged
+    Private Sub OnGumbelRadioChecked(sender As Object, e As EventArgs) Handles SecondOptionRadio.CheckedChanged
 
         Dim check = DirectCast(sender, RadioButton).Checked
 
@@ -50,7 +50,7 @@ Partial Public Class TcevUser
     ''' <summary>
     ''' Shared by two radios; sender tells them apart below.
     ''' </summary>
-    Private Sub OnTcevRadioChecked(sender As Object, e As EventArgs) Handles FirstOptionRadio.CheckedChanged, TcevOptionRadio.CheckedChanged
+    Private Sub OnTcevRadioChecked(sender As Object, e As EventArgs) Handles FirstOptionRadio.CheckedChanged, FifthOptionRadio.CheckedChanged
 
         Dim check = DirectCast(sender, RadioButton).Checked
 
@@ -65,7 +65,7 @@ Partial Public Class TcevUser
             ValueTextBox.ReadOnly = True
             MinimumTextBox.ReadOnly = True
             MaximumTextBox.ReadOnly = True
-            ' Only FirstOptionRadio uses the fourth input and its hint; TcevOptionRadio hides
+            ' Only FirstOptionRadio uses the fourth input and its hint; FifthOptionRadio hides
             ' both.
             FourthInputTextBox.Visible = sender Is FirstOptionRadio
             HintLabel.Visible = sender Is FirstOptionRadio
@@ -76,7 +76,7 @@ Partial Public Class TcevUser
 
     End Sub
 
-    Private Sub OnTcevAltRadioChecked(sender As Object, e As EventArgs) Handles TcevAltOptionRadio.CheckedChanged
+    Private Sub OnTcevAltRadioChecked(sender As Object, e As EventArgs) Handles FourthOptionRadio.CheckedChanged
 
         Dim check = DirectCast(sender, RadioButton).Checked
 

@@ -42,7 +42,7 @@ Namespace UserControls
         ''' being set; the fields are cleared each time and the final state follows whichever radio
         ''' is checked.
         ''' </summary>
-        Private Sub RefreshInputStates(e As Object, g As EventArgs) Handles ScenarioRadio.CheckedChanged, ReturnPeriodRadio.CheckedChanged, ThirdModeRadio.CheckedChanged
+        Private Sub RefreshInputStates(e As Object, g As EventArgs) Handles ScenarioRadio.CheckedChanged, ReturnPeriodRadio.CheckedChanged, DurationRadio.CheckedChanged
             Me.ClearParameterFields()
             If ReturnPeriodRadio.Checked Then
                 WidthTextBox.ReadOnly = False
@@ -123,7 +123,7 @@ Namespace UserControls
             StatusTimeLabel.Text = g.DescrizioneMotivo
             If g.Motivo <> StatoSoluzione.Nessuno Then
                 StatusTimeLabel.Image = My.Resources.Bitmap21
-            ElseIf g.Motivo = StatoSoluzione.IterazioniEsaurite Then
+            ElseIf g.Motivo = StatoSoluzione.MaxIterReached Then
                 StatusTimeLabel.Image = My.Resources.Bitmap22
             Else
                 StatusTimeLabel.Image = My.Resources.Bitmap20

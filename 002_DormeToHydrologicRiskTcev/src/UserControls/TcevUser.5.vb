@@ -173,7 +173,7 @@ Partial Public Class TcevUser
 
     End Sub
 
-    Private Sub ResetForm(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ResetToolButton.Click
+    Private Sub ResetForm(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExportToolButton.Click
         TcevStatistics.Reset()
         ClearResultFields()
         ClearParameterFields()
@@ -193,7 +193,7 @@ Partial Public Class TcevUser
         SeriesControl.Enabled = MainTabControl.SelectedTab Is InputTabPage
     End Sub
 
-    Private Sub ShowHelpTopic(ByVal sender As Object, ByVal e As System.EventArgs) Handles HelpToolButton.Click
+    Private Sub ShowHelpTopic(ByVal sender As Object, ByVal e As System.EventArgs) Handles HelpButton.Click
         Help.ShowHelp(Me, Me.HelpProvider.HelpNamespace)
     End Sub
 
