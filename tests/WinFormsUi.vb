@@ -82,6 +82,18 @@ Friend Module WinFormsUi
         Return timer
     End Function
 
+    ''' <summary>
+    ''' Answers the next open or save dialog on this thread with fileName.
+    ''' </summary>
+    Friend Function AnswerFileDialog(ByVal fileName As String) As Windows.Forms.Timer
+        Return WhenReady(Function() Application.OpenForms.Cast(Of Form)().Any(Function(f) f.GetType().Name = "DialogForm" AndAlso f.Visible),
+                         Sub()
+                             Dim dialog As Form = Application.OpenForms.Cast(Of Form)().First(Function(f) f.GetType().Name = "DialogForm")
+                             dialog.Controls.OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = fileName
+                             dialog.Controls.OfType(Of Button)().First(Function(b) b.Text = "Open" OrElse b.Text = "Save").PerformClick()
+                         End Sub)
+    End Function
+
     Friend Sub PumpUntil(ByVal done As Func(Of Boolean), Optional ByVal seconds As Integer = 60)
         Dim limit As Date = Date.Now.AddSeconds(seconds)
         While Not done()

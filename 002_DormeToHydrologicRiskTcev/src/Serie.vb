@@ -167,7 +167,7 @@ Public Class Serie
                 Somma += Math.Pow((valore - eMedia) / eSqm, 3)
             Next
             ' Adjusted sample skewness, n/((n-1)(n-2)) times the sum of cubed standardized
-            ' deviations. For 1, 2, 6: mean 3, Sqm about 2.65, sum about 1.21, result about 1.82.
+            ' deviations. For 1, 2, 6: mean 3, Sqm about 2.65, sum about 0.97, result about 1.46.
             eCoeffAsimmetria = (n / ((n - 1) * (n - 2))) * Somma
         End If
 

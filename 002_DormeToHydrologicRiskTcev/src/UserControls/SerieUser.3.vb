@@ -105,6 +105,7 @@ Partial Public Class SerieUser
 
         ' This fires on add, remove, edit and reset, so the statistics are recomputed before they
         ' are redisplayed.
+        If SerieData Is Nothing Then Return ' Mono's BindingSource.EndInit raises ListChanged inside InitializeComponent
         SerieData.StatisticheCampione()
 
         ShowStatistics()
