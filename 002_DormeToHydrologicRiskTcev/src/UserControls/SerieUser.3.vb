@@ -88,7 +88,8 @@ Partial Public Class SerieUser
 
         ' Current is Nothing when the list is empty or unbound. The text box then keeps its
         ' previous text.
-        If Not DataSource Is Nothing AndAlso Not DataSource.Current Is Nothing Then
+        ' Mono's BindingSource.Current throws outside the list where .NET returns Nothing.
+        If Not DataSource Is Nothing AndAlso DataSource.Position >= 0 AndAlso DataSource.Position < DataSource.Count AndAlso Not DataSource.Current Is Nothing Then
 
             valore = Double.Parse(DataSource.Current.ToString)
 
@@ -147,6 +148,7 @@ Partial Public Class SerieUser
                 Else
 
                     DataSource(DataSource.IndexOf(DataSource.Current)) = valore
+                    DataSource.ResetItem(DataSource.Position) ' Mono's BindingSource raises no ListChanged when an item is set
 
                 End If
 
