@@ -108,4 +108,279 @@ Public Class ScreenTests
         Assert.Equal({"30", "20", "10.5"}, IO.File.ReadAllLines(exported))
     End Sub
 
+    Private Shared Sub Run(ByVal screen As TcevUser)
+        screen.RunToolButton.PerformClick()
+        WinFormsUi.PumpUntil(Function() screen.RunToolButton.Enabled)
+    End Sub
+
+    Private Shared Function Shown(ByVal value As Double, ByVal decimals As Integer) As String
+        Return value.ToString(Tcev.FormatZeroPadding(decimals), Globalization.CultureInfo.InvariantCulture)
+    End Function
+
+    <Fact>
+    Public Sub EstimationTabRunsEachModelReportsFailuresAndStops()
+        OnScreen(Sub(screen)
+                     Dim t As Tcev = screen.StatTcev
+                     Dim progress As Avanzamento = screen.ProgressControl
+                     screen.ThirdOptionRadio.Checked = True
+                     Run(screen)
+                     Assert.Equal(Tcev.StatusDescription(StatoSoluzione.MissingDataSeries), screen.StatusTimeLabel.Text)
+                     Load(screen, TcevTests.TcevSample())
+
+                     screen.SecondOptionRadio.Checked = True
+                     screen.ModeRadioTwo.Checked = True
+                     Run(screen)
+                     Assert.Equal(TipoModello.Gumbel_momenti, t.TipoStimaEseguita)
+                     Assert.Same(screen.SecondTab, screen.MainTabs.SelectedTab)
+                     screen.ModeRadioOne.Checked = True
+                     Run(screen)
+                     Assert.Equal(TipoModello.Gumbel_MV, t.TipoStimaEseguita)
+                     Assert.Equal(Shown(t.Alfa, AppSettingsAccess.AppSettings.nbDecParGumbel), screen.ExtraTextBox.Text)
+                     Assert.Equal(Shown(t.Epsilon, AppSettingsAccess.AppSettings.nbDecParGumbel), screen.NoteTextBox.Text)
+                     Assert.Equal("StimaGumbel", progress.FunctionTypeLabel.Text)
+                     Assert.Equal("Vero", progress.SolutionReachedLabel.Text)
+                     Assert.Equal(100, progress.ProgressIndicator.Value)
+                     ' The decimals of the results.
+                     Using WhenOpen(Of Decimali)(Sub(d)
+                                                     d.DecimalsUpDown.Value = 6
+                                                     d.OkButton.PerformClick()
+                                                 End Sub)
+                         screen.ConfirmButton.PerformClick()
+                     End Using
+                     Assert.Equal(Shown(t.Alfa, 6), screen.ExtraTextBox.Text)
+
+                     Dim levels As New Dictionary(Of RadioButton, TipoModello) From {
+                         {screen.FifthOptionRadio, TipoModello.TCEV_livello_2},
+                         {screen.FourthOptionRadio, TipoModello.TCEV_livello_1},
+                         {screen.ThirdOptionRadio, TipoModello.TCEV_livello_0},
+                         {screen.FirstOptionRadio, TipoModello.TCEV_livello_3}}
+                     For Each level In levels
+                         level.Key.Checked = True
+                         screen.FirstInputTextBox.Text = "0.1842"
+                         screen.SecondInputTextBox.Text = "3"
+                         screen.ThirdInputTextBox.Text = "20"
+                         screen.FourthInputTextBox.Text = "10"
+                         Run(screen)
+                         Assert.Equal(level.Value, t.TipoStimaEseguita)
+                         Assert.Equal(Shown(t.T1, AppSettingsAccess.AppSettings.nbDecParTcev), screen.ValueTextBox.Text)
+                         Assert.Equal(Shown(t.T2, AppSettingsAccess.AppSettings.nbDecParTcev), screen.MaximumTextBox.Text)
+                     Next
+
+                     screen.FifthOptionRadio.Checked = True
+                     screen.SecondInputTextBox.Text = "3"
+                     screen.ThirdInputTextBox.Text = "20"
+                     Run(screen)
+                     Assert.Equal(Tcev.StatusDescription(StatoSoluzione.UndefinedParameters), screen.StatusTimeLabel.Text)
+
+                     t.SetApprossimazione(0.0000000001)
+                     t.SetMaxIterazioni(100000)
+                     screen.ThirdOptionRadio.Checked = True
+                     screen.RunToolButton.PerformClick()
+                     Assert.True(t.CalcoloInCorso)
+                     screen.ToolStripActionButton.PerformClick()
+                     WinFormsUi.PumpUntil(Function() screen.RunToolButton.Enabled)
+                     Assert.Equal(Tcev.StatusDescription(StatoSoluzione.Cancelled), screen.StatusTimeLabel.Text)
+                     Assert.Equal(TipoModello.Nessuna, t.TipoStimaEseguita)
+                     Assert.Equal(0, progress.ProgressIndicator.Value)
+                 End Sub)
+    End Sub
+
+    Private Shared Sub ShowDirectTab(ByVal screen As TcevUser, ByVal tcev As Boolean, ByVal form As RadioButton)
+        screen.MainTabControl.SelectedTab = screen.OutputTabPage
+        screen.MethodOneRadio.Checked = tcev
+        screen.MethodTwoRadio.Checked = Not tcev
+        If form IsNot Nothing Then form.Checked = True
+        Application.DoEvents()
+    End Sub
+
+    <Fact>
+    Public Sub DirectParametersSetGumbelTcevAndTheGrowthCurve()
+        OnScreen(Sub(screen)
+                     Dim t As Tcev = screen.StatTcev
+                     Dim decimals As Integer = AppSettingsAccess.AppSettings.nbDecParTcev
+                     ShowDirectTab(screen, False, Nothing)
+                     screen.AlfaDirettaTextBox.Text = "0.1"
+                     screen.EpsilonDirettaTextBox.Text = "50"
+                     Run(screen)
+                     Assert.Equal(TipoModello.Gumbel_diretta, t.TipoStimaEseguita)
+                     Assert.Equal(0.1, t.Alfa)
+                     Assert.Equal(50.0, t.Epsilon)
+
+                     ShowDirectTab(screen, True, screen.ReturnPeriodRadio)
+                     screen.WidthTextBox.Text = "0.5"
+                     screen.TsDirettaTextBox.Text = "3"
+                     screen.HeightTextBox.Text = "8"
+                     screen.ThresholdTextBox.Text = "10"
+                     Run(screen)
+                     Assert.Equal(TipoModello.TCEV_diretta, t.TipoStimaEseguita)
+                     Assert.Equal(Shown(1, decimals), screen.DepthTextBox.Text)
+                     Assert.Equal(Shown(30, decimals), screen.T2DirettaTextBox.Text)
+
+                     ShowDirectTab(screen, True, screen.ScenarioRadio)
+                     screen.HeightTextBox.Text = "8"
+                     screen.ThresholdTextBox.Text = "10"
+                     screen.DepthTextBox.Text = "1"
+                     screen.T2DirettaTextBox.Text = "30"
+                     Run(screen)
+                     Assert.Equal(TipoModello.TCEV_diretta, t.TipoStimaEseguita)
+                     Assert.Equal(Shown(0.5, decimals), screen.WidthTextBox.Text)
+                     Assert.Equal(Shown(3, decimals), screen.TsDirettaTextBox.Text)
+
+                     ShowDirectTab(screen, True, screen.DurationRadio)
+                     screen.WidthTextBox.Text = "0.5"
+                     screen.TsDirettaTextBox.Text = "1"
+                     screen.HeightTextBox.Text = "10"
+                     Run(screen)
+                     Assert.Equal(TipoModello.TCEV_diretta_CurvaCrescita, t.TipoStimaEseguita)
+                     Assert.Equal(Math.Log(10) + 0.5772156649 + Math.Log(1.5), t.Eta, 6)
+                 End Sub)
+    End Sub
+
+    Private Shared Function Painted(ByVal panel As Panel) As Boolean
+        Using picture As New Drawing.Bitmap(panel.Width, panel.Height)
+            panel.DrawToBitmap(picture, New Drawing.Rectangle(0, 0, panel.Width, panel.Height))
+            For x As Integer = 0 To picture.Width - 1
+                For y As Integer = 0 To picture.Height - 1
+                    If picture.GetPixel(x, y).GetBrightness() < 0.2 Then Return True
+                Next
+            Next
+        End Using
+        Return False
+    End Function
+
+    <Fact>
+    Public Sub CalculationsConvertValuesAndReturnPeriodsDrawTheFormulasAndListTheTable()
+        OnScreen(Sub(screen)
+                     Dim t As Tcev = screen.StatTcev
+                     Dim c As Calcoli = screen.Calculations
+                     t.SetApprossimazione(0.00000001)
+                     ShowDirectTab(screen, False, Nothing)
+                     screen.AlfaDirettaTextBox.Text = "0.1"
+                     screen.EpsilonDirettaTextBox.Text = "50"
+                     Run(screen)
+                     c.ReturnPeriodBox.Text = "100"
+                     c.ComputeXButton.PerformClick()
+                     Assert.Equal(Shown(t.FrattileGumbel(100), AppSettingsAccess.AppSettings.nbDecX), c.ValueBox.Text)
+                     Assert.True(Painted(c.CdfPanel))
+
+                     ShowDirectTab(screen, True, screen.ScenarioRadio)
+                     screen.HeightTextBox.Text = "8"
+                     screen.ThresholdTextBox.Text = "10"
+                     screen.DepthTextBox.Text = "1"
+                     screen.T2DirettaTextBox.Text = "30"
+                     Run(screen)
+                     c.ValueBox.Text = "50"
+                     c.ComputeTButton.PerformClick()
+                     Assert.Equal(Shown(t.TempoDiRitorno(50), AppSettingsAccess.AppSettings.nbDecT), c.ReturnPeriodBox.Text)
+                     c.ReturnPeriodBox.Text = "100"
+                     c.ComputeXButton.PerformClick()
+                     Assert.Equal(Shown(t.Frattile(100), AppSettingsAccess.AppSettings.nbDecX), c.ValueBox.Text)
+                     Assert.True(Painted(c.CdfPanel))
+                     Assert.True(Painted(c.GrowthCurvePanel))
+                     c.GrowthTBox.Text = "100"
+                     c.GrowthKTButton.PerformClick()
+                     Dim k As Double = t.FattoreCrescita(100)
+                     Assert.Equal(Shown(k, AppSettingsAccess.AppSettings.nbDecKT), c.GrowthKTBox.Text)
+                     c.GrowthKTBox.Text = "2"
+                     c.GrowthTButton.PerformClick()
+                     Assert.Equal(Shown(t.TempoDiRitornoKT(2), AppSettingsAccess.AppSettings.nbDecT), c.GrowthTBox.Text)
+                     ' The decimals of the value, then the results table.
+                     Using WhenOpen(Of Decimali)(Sub(d)
+                                                     d.DecimalsUpDown.Value = 4
+                                                     d.OkButton.PerformClick()
+                                                 End Sub)
+                         c.DecimalsXButton.PerformClick()
+                     End Using
+                     Assert.Equal(Shown(t.Frattile(100), 4), c.ValueBox.Text)
+                     Dim rows As New List(Of String())
+                     Using WhenOpen(Of TabellaRisultati)(Sub(d)
+                                                             For Each item As ListViewItem In d.ResultsListView.Items
+                                                                 rows.Add(item.SubItems.Cast(Of ListViewItem.ListViewSubItem)().Select(Function(cell) cell.Text).ToArray())
+                                                             Next
+                                                             d.OkButton.PerformClick()
+                                                         End Sub)
+                         c.TableButton.PerformClick()
+                     End Using
+                     Assert.Equal(9, rows.Count)
+                     Assert.Equal({"6", "100", Shown(t.Frattile(100), 4), Shown(k, AppSettingsAccess.AppSettings.nbDecKT)}, rows(5))
+                 End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub SettingsAreSavedUsedAndRestored()
+        Dim reached As Double = Double.NaN
+        OnScreen(Sub(screen)
+                     screen.MainTabs.SelectedTab = screen.SecondTab
+                     Using WhenOpen(Of Settings)(Sub(d)
+                                                     d.ApproximationTrackBar.Value = 7
+                                                     d.IterationsUpDown.Value = 20000
+                                                     d.OkButton.PerformClick()
+                                                 End Sub)
+                         screen.ProgressControl.SettingsButtonControl.PerformClick()
+                     End Using
+                     Assert.Equal(0.0000001, AppSettingsAccess.AppSettings.approx, 15)
+                     Assert.Equal(20000, AppSettingsAccess.AppSettings.nbMaxIter)
+                     AddHandler screen.StatTcev.SoluzioneNumerica, Sub(s, e) reached = e.Approssimazione
+                     Load(screen, TcevTests.TcevSample())
+                     screen.SecondOptionRadio.Checked = True
+                     screen.ModeRadioOne.Checked = True
+                     Run(screen)
+                     screen.MainTabs.SelectedTab = screen.SecondTab
+                     Using WhenOpen(Of Settings)(Sub(d)
+                                                     d.DefaultButton.PerformClick()
+                                                     Assert.Equal(4, d.ApproximationTrackBar.Value)
+                                                     d.CancelButton.PerformClick()
+                                                 End Sub)
+                         screen.ProgressControl.SettingsButtonControl.PerformClick()
+                     End Using
+                     Assert.Equal(0.0001, AppSettingsAccess.AppSettings.approx, 15)
+                     Assert.Equal(10000, AppSettingsAccess.AppSettings.nbMaxIter)
+
+                     Using window As New Form()
+                         Dim options As New optSettings()
+                         window.Controls.Add(options)
+                         window.Show()
+                         Application.DoEvents()
+                         Dim scroll As Reflection.MethodInfo = GetType(TrackBar).GetMethod("OnScroll", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+                         options.ApproximationTrackBar.Value = 3
+                         scroll.Invoke(options.ApproximationTrackBar, {EventArgs.Empty})
+                         options.IterationsTrackBar.Value = 50000
+                         scroll.Invoke(options.IterationsTrackBar, {EventArgs.Empty})
+                         Assert.Equal(0.001, AppSettingsAccess.AppSettings.approx, 15)
+                         Assert.Equal(50000, AppSettingsAccess.AppSettings.nbMaxIter)
+                         Assert.Equal(50000D, options.IterationsUpDown.Value)
+                         options.ResetButton.PerformClick()
+                         Assert.Equal(0.0001, AppSettingsAccess.AppSettings.approx, 15)
+                     End Using
+                 End Sub)
+        Assert.True(reached < 0.0000001)
+    End Sub
+
+    <Fact>
+    Public Sub ResetClearsTheScreenAndHelpOpensTheShippedPage()
+        Dim opened As String = Path.Combine(folder, "opened")
+        Dim viewer As String = Path.Combine(folder, "viewer.sh")
+        IO.File.WriteAllText(viewer, "#!/bin/sh" & vbLf & "echo ""$@"" > " & opened & vbLf)
+        Process.Start("chmod", "+x " & viewer).WaitForExit()
+        Environment.SetEnvironmentVariable("MONO_HELP_VIEWER", viewer)
+        OnScreen(Sub(screen)
+                     Dim t As Tcev = screen.StatTcev
+                     Load(screen, TcevTests.TcevSample())
+                     screen.SecondOptionRadio.Checked = True
+                     screen.ModeRadioTwo.Checked = True
+                     Run(screen)
+                     Assert.True(t.ParametriStimatiGumbel)
+                     screen.ExportToolButton.PerformClick()
+                     Assert.False(t.ParametriStimatiGumbel)
+                     Assert.Equal("", screen.ExtraTextBox.Text)
+                     Assert.Equal("", screen.ProgressControl.FunctionTypeLabel.Text)
+                     Assert.Equal(0, screen.ProgressControl.ProgressIndicator.Value)
+                     screen.HelpButton.PerformClick()
+                     WinFormsUi.PumpUntil(Function() IO.File.Exists(opened) AndAlso IO.File.ReadAllText(opened) <> "")
+                 End Sub)
+        Dim page As String = IO.File.ReadAllText(opened).Trim()
+        Assert.EndsWith("DormeToHydrologicRiskTcev.htm", page)
+        Assert.True(IO.File.Exists(page))
+    End Sub
+
 End Class

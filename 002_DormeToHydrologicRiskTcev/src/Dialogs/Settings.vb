@@ -64,6 +64,7 @@ Partial Public Class Settings
         Me.Close()
     End Sub
     Private Sub IterazioniNumericUpDown_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles IterationsUpDown.ValueChanged
+        If IterationsUpDown.Value > IterationsTrackBar.Maximum Then Return ' Mono's TrackBar ignores BeginInit: in InitializeComponent its range is not set yet
         IterationsTrackBar.Value = Convert.ToInt32(IterationsUpDown.Value)
     End Sub
 

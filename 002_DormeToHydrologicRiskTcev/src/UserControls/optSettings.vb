@@ -37,6 +37,7 @@ Public Class optSettings
         AppSettingsAccess.AppSettings.Save()
     End Sub
     Private Sub AggiornaTrackBar(ByVal sender As Object, ByVal e As System.EventArgs) Handles IterationsUpDown.ValueChanged
+        If IterationsUpDown.Value > IterationsTrackBar.Maximum Then Return ' Mono's TrackBar ignores BeginInit: in InitializeComponent its range is not set yet
         IterationsTrackBar.Value = Convert.ToInt32(IterationsUpDown.Value)
     End Sub
     Private Sub RicostruisciSettings(ByVal sender As Object, ByVal e As System.EventArgs) Handles ResetButton.Click
