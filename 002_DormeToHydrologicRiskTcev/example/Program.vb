@@ -6,7 +6,7 @@ Imports DormeTo.HydrologicRisk.Tcev.UserControls
 Module Program
 
     Sub Main()
-        Dim window As New Form With {.Text = "TCEV", .ClientSize = New Drawing.Size(750, 470)}
+        Dim window As New Form With {.Text = "TCEV", .ClientSize = New Drawing.Size(1000, 600)}
         window.Controls.Add(New TcevUser With {.Dock = DockStyle.Fill})
         Application.Run(window)
     End Sub

@@ -177,7 +177,7 @@ Partial Class Avanzamento
         Me.ValueCaptionLabel.Name = "Label6"
         Me.ValueCaptionLabel.Size = New System.Drawing.Size(80, 13)
         Me.ValueCaptionLabel.TabIndex = 6
-        Me.ValueCaptionLabel.Text = "Precisione"
+        Me.ValueCaptionLabel.Text = "Val. Fun."
         '
         'StatusCaptionLabel
         '
@@ -207,7 +207,7 @@ Partial Class Avanzamento
         Me.ReasonCaptionLabel.Name = "Label3"
         Me.ReasonCaptionLabel.Size = New System.Drawing.Size(49, 13)
         Me.ReasonCaptionLabel.TabIndex = 9
-        Me.ReasonCaptionLabel.Text = "Val. Fun."
+        Me.ReasonCaptionLabel.Text = "Iterazioni"
         '
         'ApproximationCaptionLabel
         '
@@ -217,7 +217,7 @@ Partial Class Avanzamento
         Me.ApproximationCaptionLabel.Name = "Label2"
         Me.ApproximationCaptionLabel.Size = New System.Drawing.Size(86, 13)
         Me.ApproximationCaptionLabel.TabIndex = 8
-        Me.ApproximationCaptionLabel.Text = "Iterazioni"
+        Me.ApproximationCaptionLabel.Text = "Precisione"
         '
         'ProgressIndicator
         '

@@ -224,6 +224,7 @@ Partial Class Calcoli
         Me.EstimateTypeLabel.AutoSize = True
         Me.EstimateTypeLabel.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.EstimateTypeLabel.ForeColor = System.Drawing.Color.MediumBlue
+        Me.MainLayout.SetColumnSpan(Me.EstimateTypeLabel, 5)
         Me.EstimateTypeLabel.Location = New System.Drawing.Point(3, 69)
         Me.EstimateTypeLabel.Name = "EstimateTypeLabel"
         Me.EstimateTypeLabel.Size = New System.Drawing.Size(94, 13)
