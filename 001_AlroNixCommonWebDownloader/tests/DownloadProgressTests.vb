@@ -32,6 +32,15 @@ Public Class DownloadProgressTests
         Return ended
     End Function
 
+    Private Shared Sub UseFtp(ByVal d As DownloadProgress, ByVal server As FtpServer)
+        d.Protocol = DownloadProgress.ProtocolType.ftp
+        d.Host = "127.0.0.1"
+        d.Port = server.Port
+        d.UserName = FtpServer.User
+        d.Password = FtpServer.Secret
+        d.ShowMessage = False
+    End Sub
+
     <Fact>
     Public Sub HttpDownloadWritesTheFileShowsSizesAndCallsTheEndAction()
         Dim data As Byte() = RandomBytes(300000)
@@ -60,14 +69,7 @@ Public Class DownloadProgressTests
         Dim dest As String = Path.Combine(folder, "ftp.bin")
         Using server As New FtpServer()
             File.WriteAllBytes(Path.Combine(server.Root, "remote.bin"), data)
-            Dim ended As String = Transfer(Sub(d)
-                                               d.Protocol = DownloadProgress.ProtocolType.ftp
-                                               d.Host = "127.0.0.1"
-                                               d.Port = server.Port
-                                               d.UserName = FtpServer.User
-                                               d.Password = FtpServer.Secret
-                                               d.ShowMessage = False
-                                           End Sub,
+            Dim ended As String = Transfer(Sub(d) UseFtp(d, server),
                                            Sub(d) d.Download("/remote.bin", dest))
             Assert.Equal(dest, ended)
         End Using
@@ -93,14 +95,7 @@ Public Class DownloadProgressTests
         Dim source As String = Path.Combine(folder, "ftpup.bin")
         File.WriteAllBytes(source, data)
         Using server As New FtpServer()
-            Dim ended As String = Transfer(Sub(d)
-                                               d.Protocol = DownloadProgress.ProtocolType.ftp
-                                               d.Host = "127.0.0.1"
-                                               d.Port = server.Port
-                                               d.UserName = FtpServer.User
-                                               d.Password = FtpServer.Secret
-                                               d.ShowMessage = False
-                                           End Sub,
+            Dim ended As String = Transfer(Sub(d) UseFtp(d, server),
                                            Sub(d) d.Upload(source, "/stored.bin"))
             Assert.Equal(source, ended)
             Assert.Equal(data, File.ReadAllBytes(Path.Combine(server.Root, "stored.bin")))

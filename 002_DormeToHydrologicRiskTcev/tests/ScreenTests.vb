@@ -193,15 +193,31 @@ Public Class ScreenTests
         Application.DoEvents()
     End Sub
 
+    Private Shared Sub SetGumbel(ByVal screen As TcevUser)
+        ShowDirectTab(screen, False, Nothing)
+        screen.AlfaDirettaTextBox.Text = "0.1"
+        screen.EpsilonDirettaTextBox.Text = "50"
+        Run(screen)
+    End Sub
+
+    ''' <summary>
+    ''' L1 8, T1 10, L2 1, T2 30 on the direct tab.
+    ''' </summary>
+    Private Shared Sub SetTcev(ByVal screen As TcevUser)
+        ShowDirectTab(screen, True, screen.ScenarioRadio)
+        screen.HeightTextBox.Text = "8"
+        screen.ThresholdTextBox.Text = "10"
+        screen.DepthTextBox.Text = "1"
+        screen.T2DirettaTextBox.Text = "30"
+        Run(screen)
+    End Sub
+
     <Fact>
     Public Sub DirectParametersSetGumbelTcevAndTheGrowthCurve()
         OnScreen(Sub(screen)
                      Dim t As Tcev = screen.StatTcev
                      Dim decimals As Integer = AppSettingsAccess.AppSettings.nbDecParTcev
-                     ShowDirectTab(screen, False, Nothing)
-                     screen.AlfaDirettaTextBox.Text = "0.1"
-                     screen.EpsilonDirettaTextBox.Text = "50"
-                     Run(screen)
+                     SetGumbel(screen)
                      Assert.Equal(TipoModello.Gumbel_diretta, t.TipoStimaEseguita)
                      Assert.Equal(0.1, t.Alfa)
                      Assert.Equal(50.0, t.Epsilon)
@@ -216,12 +232,7 @@ Public Class ScreenTests
                      Assert.Equal(Shown(1, decimals), screen.DepthTextBox.Text)
                      Assert.Equal(Shown(30, decimals), screen.T2DirettaTextBox.Text)
 
-                     ShowDirectTab(screen, True, screen.ScenarioRadio)
-                     screen.HeightTextBox.Text = "8"
-                     screen.ThresholdTextBox.Text = "10"
-                     screen.DepthTextBox.Text = "1"
-                     screen.T2DirettaTextBox.Text = "30"
-                     Run(screen)
+                     SetTcev(screen)
                      Assert.Equal(TipoModello.TCEV_diretta, t.TipoStimaEseguita)
                      Assert.Equal(Shown(0.5, decimals), screen.WidthTextBox.Text)
                      Assert.Equal(Shown(3, decimals), screen.TsDirettaTextBox.Text)
@@ -254,21 +265,24 @@ Public Class ScreenTests
                      Dim t As Tcev = screen.StatTcev
                      Dim c As Calcoli = screen.Calculations
                      t.SetApprossimazione(0.00000001)
-                     ShowDirectTab(screen, False, Nothing)
-                     screen.AlfaDirettaTextBox.Text = "0.1"
-                     screen.EpsilonDirettaTextBox.Text = "50"
-                     Run(screen)
+                     SetGumbel(screen)
                      c.ReturnPeriodBox.Text = "100"
                      c.ComputeXButton.PerformClick()
                      Assert.Equal(Shown(t.FrattileGumbel(100), AppSettingsAccess.AppSettings.nbDecX), c.ValueBox.Text)
+                     ' Typed keys: a comma becomes the decimal point, which is refused a second time, and letters are refused.
+                     Dim keyPress As Reflection.MethodInfo = GetType(Control).GetMethod("OnKeyPress", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+                     For Each typed In {New KeyValuePair(Of Char, Char)(","c, "."c), New KeyValuePair(Of Char, Char)("a"c, ChrW(0)), New KeyValuePair(Of Char, Char)("7"c, "7"c)}
+                         Dim key As New KeyPressEventArgs(typed.Key)
+                         keyPress.Invoke(c.ReturnPeriodBox, {key})
+                         Assert.Equal(typed.Value, key.KeyChar)
+                     Next
+                     c.ReturnPeriodBox.Text = "2.5"
+                     Dim second As New KeyPressEventArgs("."c)
+                     keyPress.Invoke(c.ReturnPeriodBox, {second})
+                     Assert.Equal(ChrW(0), second.KeyChar)
                      Assert.True(Painted(c.CdfPanel))
 
-                     ShowDirectTab(screen, True, screen.ScenarioRadio)
-                     screen.HeightTextBox.Text = "8"
-                     screen.ThresholdTextBox.Text = "10"
-                     screen.DepthTextBox.Text = "1"
-                     screen.T2DirettaTextBox.Text = "30"
-                     Run(screen)
+                     SetTcev(screen)
                      c.ValueBox.Text = "50"
                      c.ComputeTButton.PerformClick()
                      Assert.Equal(Shown(t.TempoDiRitorno(50), AppSettingsAccess.AppSettings.nbDecT), c.ReturnPeriodBox.Text)

@@ -183,7 +183,7 @@ Public Class Calcoli
     Private Sub TextBox_KeyPress(ByVal sender As Object, _
                         ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles ReturnPeriodBox.KeyPress, ValueBox.KeyPress, GrowthTBox.KeyPress, GrowthKTBox.KeyPress
 
-        Dim nfi As String = "0123456789-"
+        Dim nfi As String = "0123456789-."
 
         ' A typed comma is rewritten as the "." character before the allowed-character check
         ' below.
