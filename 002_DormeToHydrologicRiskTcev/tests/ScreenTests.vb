@@ -35,6 +35,18 @@ Public Class ScreenTests
                                     Sub() answer(Application.OpenForms.OfType(Of T)().First()))
     End Function
 
+    ''' <summary>
+    ''' Clicks the button that opens Decimali and confirms the given number of decimals there.
+    ''' </summary>
+    Private Shared Sub ChooseDecimals(ByVal decimals As Integer, ByVal opener As Button)
+        Using WhenOpen(Of Decimali)(Sub(d)
+                                        d.DecimalsUpDown.Value = decimals
+                                        d.OkButton.PerformClick()
+                                    End Sub)
+            opener.PerformClick()
+        End Using
+    End Sub
+
     Private Shared Sub Load(ByVal screen As TcevUser, ByVal data As Double())
         screen.StatTcev.Campione.LeggiArray(data)
         Application.DoEvents()
@@ -56,7 +68,7 @@ Public Class ScreenTests
                      Assert.Equal("3", s.ToolStripStatusLabel1.Text)
                      Assert.Equal(2, screen.FirstTab.ImageIndex)
                      s.MoveNextButton.PerformClick()
-                     Assert.Equal(10.5.ToString(Tcev.FormatZeroPadding(AppSettingsAccess.AppSettings.nbDecDato), Globalization.CultureInfo.InvariantCulture), s.DecimalsTextBox.Text)
+                     Assert.Equal(Shown(10.5, AppSettingsAccess.AppSettings.nbDecDato), s.DecimalsTextBox.Text)
                      ' Add a value.
                      s.AddButton.PerformClick()
                      s.DecimalsTextBox.Text = "40"
@@ -83,14 +95,9 @@ Public Class ScreenTests
                      s.SortDescButton.PerformClick()
                      Assert.Equal({30, 20, 10.5}, serie.ArrayDati)
                      ' The decimals of the minimum.
-                     Using WhenOpen(Of Decimali)(Sub(d)
-                                                     d.DecimalsUpDown.Value = 5
-                                                     d.OkButton.PerformClick()
-                                                 End Sub)
-                         s.ApplyButton.PerformClick()
-                     End Using
+                     ChooseDecimals(5, s.ApplyButton)
                      Assert.Equal(5, AppSettingsAccess.AppSettings.nbDecMin)
-                     Assert.Equal(10.5.ToString(Tcev.FormatZeroPadding(5), Globalization.CultureInfo.InvariantCulture), s.ValueTextBox.Text)
+                     Assert.Equal(Shown(10.5, 5), s.ValueTextBox.Text)
                      WinFormsUi.Answered.Clear()
                      Using saving As Windows.Forms.Timer = WinFormsUi.AnswerFileDialog(exported)
                          Using WinFormsUi.AnswerMessageBoxes(Function(text) DialogResult.OK)
@@ -141,12 +148,7 @@ Public Class ScreenTests
                      Assert.Equal("Vero", progress.SolutionReachedLabel.Text)
                      Assert.Equal(100, progress.ProgressIndicator.Value)
                      ' The decimals of the results.
-                     Using WhenOpen(Of Decimali)(Sub(d)
-                                                     d.DecimalsUpDown.Value = 6
-                                                     d.OkButton.PerformClick()
-                                                 End Sub)
-                         screen.ConfirmButton.PerformClick()
-                     End Using
+                     ChooseDecimals(6, screen.ConfirmButton)
                      Assert.Equal(Shown(t.Alfa, 6), screen.ExtraTextBox.Text)
 
                      Dim levels As New Dictionary(Of RadioButton, TipoModello) From {
@@ -299,12 +301,7 @@ Public Class ScreenTests
                      c.GrowthTButton.PerformClick()
                      Assert.Equal(Shown(t.TempoDiRitornoKT(2), AppSettingsAccess.AppSettings.nbDecT), c.GrowthTBox.Text)
                      ' The decimals of the value, then the results table.
-                     Using WhenOpen(Of Decimali)(Sub(d)
-                                                     d.DecimalsUpDown.Value = 4
-                                                     d.OkButton.PerformClick()
-                                                 End Sub)
-                         c.DecimalsXButton.PerformClick()
-                     End Using
+                     ChooseDecimals(4, c.DecimalsXButton)
                      Assert.Equal(Shown(t.Frattile(100), 4), c.ValueBox.Text)
                      Dim rows As New List(Of String())
                      Using WhenOpen(Of TabellaRisultati)(Sub(d)
