@@ -81,6 +81,9 @@ Public Class ScreenTests
                      s.CancelButton.PerformClick()
                      Assert.Equal({30, 10.5, 20, 50}, serie.ArrayDati)
                      Assert.Equal(27.625, serie.Media, 10)
+                     Assert.Equal(3, s.DataSource.Position)
+                     Assert.Equal(3, s.SeriesListBox.SelectedIndex)
+                     Assert.Equal(Shown(50, AppSettingsAccess.AppSettings.nbDecDato), s.SeriesListBox.GetItemText(s.SeriesListBox.Items(3)))
                      s.OkButton.PerformClick()
                      s.DecimalsTextBox.Text = "60"
                      s.HelpButton.PerformClick()
@@ -339,12 +342,12 @@ Public Class ScreenTests
                      screen.MainTabs.SelectedTab = screen.SecondTab
                      Using WhenOpen(Of Settings)(Sub(d)
                                                      d.DefaultButton.PerformClick()
-                                                     Assert.Equal(4, d.ApproximationTrackBar.Value)
+                                                     Assert.Equal(6, d.ApproximationTrackBar.Value)
                                                      d.CancelButton.PerformClick()
                                                  End Sub)
                          screen.ProgressControl.SettingsButtonControl.PerformClick()
                      End Using
-                     Assert.Equal(0.0001, AppSettingsAccess.AppSettings.approx, 15)
+                     Assert.Equal(0.000001, AppSettingsAccess.AppSettings.approx, 15)
                      Assert.Equal(10000, AppSettingsAccess.AppSettings.nbMaxIter)
 
                      Using window As New Form()
@@ -361,7 +364,7 @@ Public Class ScreenTests
                          Assert.Equal(50000, AppSettingsAccess.AppSettings.nbMaxIter)
                          Assert.Equal(50000D, options.IterationsUpDown.Value)
                          options.ResetButton.PerformClick()
-                         Assert.Equal(0.0001, AppSettingsAccess.AppSettings.approx, 15)
+                         Assert.Equal(0.000001, AppSettingsAccess.AppSettings.approx, 15)
                      End Using
                  End Sub)
         Assert.True(reached < 0.0000001)

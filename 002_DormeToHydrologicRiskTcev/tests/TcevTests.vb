@@ -168,6 +168,9 @@ Public Class TcevTests
     <Fact>
     Public Sub DistributionReturnPeriodAndQuantile()
         Dim t As New Tcev()
+        ' Under the default tolerance, T = 10000 (1 - K = 0.0001): by hand, CDF(281.78) = 0.9999.
+        t.SetParametri(20, 10, 1.2, 30)
+        Assert.InRange(t.Frattile(10000), 281.78 * 0.99, 281.78 * 1.01)
         t.SetApprossimazione(0.00000001)
         t.SetParametriGumbel(0.1, 50)
         Assert.Equal(Math.Exp(-1), t.CDFGumbel(50), 10)
@@ -205,9 +208,9 @@ Public Class TcevTests
         t.SetMaxIterazioni(100001)
         Assert.Equal(approx, AppSettingsAccess.AppSettings.approx)
         Assert.Equal(iterations, AppSettingsAccess.AppSettings.nbMaxIter)
-        t.SetApprossimazione(0.000001)
+        t.SetApprossimazione(0.00001)
         t.SetMaxIterazioni(5000)
-        Assert.Equal(0.000001, AppSettingsAccess.AppSettings.approx)
+        Assert.Equal(0.00001, AppSettingsAccess.AppSettings.approx)
         Assert.Equal(5000, AppSettingsAccess.AppSettings.nbMaxIter)
     End Sub
 

@@ -148,7 +148,8 @@ Partial Public Class SerieUser
                 Else
 
                     DataSource(DataSource.IndexOf(DataSource.Current)) = valore
-                    DataSource.ResetItem(DataSource.Position) ' Mono's BindingSource raises no ListChanged when an item is set
+                    DataSource.ResetBindings(False) ' Mono raises no ListChanged when an item is set, and its ListBox rereads items only on a reset
+                    SeriesListBox.SelectedIndex = DataSource.Position ' Mono's reset clears the selection
 
                 End If
 
