@@ -98,9 +98,8 @@ Public Class DownloadProgress
         _userName = String.Empty
         _password = String.Empty
         _host = String.Empty
-        ' The port starts at 80 and the FTP branch uses it unchanged, so FTP callers must set the
-        ' port themselves.
-        _port = 80
+        ' Only the FTP branch uses the port, so it starts at the FTP port.
+        _port = 21
     End Sub
 
 #End Region
@@ -134,12 +133,14 @@ Public Class DownloadProgress
 
     Private Sub DownloadClient_DownloadFileCompleted(ByVal sender As System.Object, ByVal e As System.ComponentModel.AsyncCompletedEventArgs) Handles DownloadClient.DownloadFileCompleted
         ' Comportamento al termine del download
-        If Not e.Cancelled Then
+        If Not e.Cancelled AndAlso e.Error Is Nothing Then
             If _showMessage Then
                 MessageBox.Show("Download completato", "Messaggio", MessageBoxButtons.OK, MessageBoxIcon.Information)
             End If
-            ' The end action is called only when the transfer was not cancelled.
+            ' The end action is called only when the transfer was neither cancelled nor failed.
             EndAction.Invoke(FileDest)
+        ElseIf Not e.Cancelled Then
+            MessageBox.Show(e.Error.Message, "Errore", MessageBoxButtons.OK, MessageBoxIcon.Error)
         Else
             MessageBox.Show("Download interrotto dall'utente", "Messaggio", MessageBoxButtons.OK, MessageBoxIcon.Warning)
             ' A cancelled download deletes the partial file at the destination, so the end action
@@ -216,11 +217,13 @@ Public Class DownloadProgress
 
     Private Sub DownloadClient_UploadFileCompleted(ByVal sender As Object, ByVal e As System.Net.UploadFileCompletedEventArgs) Handles DownloadClient.UploadFileCompleted
         ' Comportamento al termine dell'upload
-        If Not e.Cancelled Then
+        If Not e.Cancelled AndAlso e.Error Is Nothing Then
             If _showMessage Then
                 MessageBox.Show("Download completato", "Messaggio", MessageBoxButtons.OK, MessageBoxIcon.Information)
             End If
             EndAction.Invoke(FileDest)
+        ElseIf Not e.Cancelled Then
+            MessageBox.Show(e.Error.Message, "Errore", MessageBoxButtons.OK, MessageBoxIcon.Error)
         Else
             ' A cancelled upload leaves the local source file in place, unlike a cancelled
             ' download.

@@ -57,6 +57,10 @@ Public Class DownloadProgressTests
         Assert.Equal(data, File.ReadAllBytes(dest))
         Assert.Equal("293.0 KB di 293.0 KB", sizes)
         Assert.Equal({"Download completato"}, WinFormsUi.Answered)
+        ' Nothing listens on the port: the error is shown and the end action is not called.
+        WinFormsUi.Answered.Clear()
+        Assert.Null(Transfer(Sub(d) d.ShowMessage = False, Sub(d) d.Download("http://127.0.0.1:" & HttpServer.FreePort() & "/file.bin", dest)))
+        Assert.Single(WinFormsUi.Answered)
     End Sub
 
     ''' <summary>
@@ -87,6 +91,9 @@ Public Class DownloadProgressTests
             Dim body As String = BitConverter.ToString(server.Received)
             Assert.Contains(BitConverter.ToString(data), body)
         End Using
+        WinFormsUi.Answered.Clear()
+        Assert.Null(Transfer(Sub(d) d.ShowMessage = False, Sub(d) d.Upload(source, "http://127.0.0.1:" & HttpServer.FreePort() & "/upload")))
+        Assert.Single(WinFormsUi.Answered)
     End Sub
 
     <Fact>
