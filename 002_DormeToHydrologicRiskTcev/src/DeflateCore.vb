@@ -160,9 +160,9 @@ Partial Friend NotInheritable Class DeflateCore
             encoder.WriteEndOfStream(False, True)
         End Sub
 
-        Private Sub IDisposable_Dispose() Implements IDisposable.Dispose
-            ' isOpen makes a second Dispose skip Finish, so the final block is never written
-            ' twice.
+        Protected Overrides Sub Dispose(disposing As Boolean)
+            ' Close, Dispose and Using all end here. isOpen makes a second call skip Finish, so
+            ' the final block is never written twice.
             If isOpen Then
                 Finish()
                 pending = Nothing
@@ -173,7 +173,7 @@ Partial Friend NotInheritable Class DeflateCore
                 End If
                 isOpen = False
             End If
-            MyBase.Close()
+            MyBase.Dispose(disposing)
         End Sub
     End Class
 
@@ -624,6 +624,9 @@ Partial Friend NotInheritable Class DeflateCore
                     ' a minimum one longer. If that finds a longer match, this byte becomes a
                     ' literal and the longer match is reused on the next pass.
                     If accept AndAlso i < count - 3 AndAlso current.Length2 < matchSettingsValue.MaxLazy Then
+                        ' The chain counter stands at i. It is moved to i + 1 for this look, so the
+                        ' cursor's distances count from the next position, and then moved back.
+                        hashes.Skip(1)
                         Dim nextCursor As HashChain.ChainCursor = hashes.StartChain(data, start + i + 1)
                         If nextCursor IsNot Nothing Then
                             Dim nextMatch As Match = FindLongestMatch(data, start, count, i + 1, nextCursor, current.Length2 + 1)
@@ -632,6 +635,7 @@ Partial Friend NotInheritable Class DeflateCore
                                 accept = False
                             End If
                         End If
+                        hashes.Skip(-1)
                     End If
                     If accept Then
                         ' Match.Distance holds the candidate position relative to start, so i
@@ -648,6 +652,8 @@ Partial Friend NotInheritable Class DeflateCore
                         i += 1
                     End If
                 Else
+                    ' A deferred match belongs to this position only, never to a later one.
+                    deferred = Nothing
                     tokens.AddLiteral(data(start + i))
                     hashes.Insert(data, start + i)
                     i += 1

@@ -23,6 +23,15 @@
         linePen = New Pen(Color.Black, 1)
     End Sub
 
+    ''' <summary>
+    ''' Releases the shared fonts before a fit pass replaces them.
+    ''' </summary>
+    Private Shared Sub DisposeFonts()
+        For Each oldFont As Font In {numberFont, symbolFont, subscriptFont, subscriptSymbolFont, specialFont, smallSpecialFont}
+            If oldFont IsNot Nothing Then oldFont.Dispose()
+        Next
+    End Sub
+
     Public Shared Sub DrawGumbel(ByVal g As System.Drawing.Graphics, s As System.Drawing.Size, newTcev As Tcev)
         Dim numberHeight, subscriptHeight As Single
         Dim top, bottom As Point
@@ -135,6 +144,7 @@
         Dim posX As Integer
         Do
             posX = 2
+            DisposeFonts()
             numberFont = New Font(FontFamily.GenericSansSerif, fontSize, FontStyle.Regular)
             symbolFont = New Font(FontFamily.GenericSansSerif, fontSize, FontStyle.Italic)
             subscriptFont = New Font(FontFamily.GenericSansSerif, smallFontSize, FontStyle.Regular)
@@ -178,14 +188,14 @@
             ' DrawGumbel, including the negative offsets and the 0.75 and 0.85 factors, has to
             ' be copied here, or the formula overflows or is shrunk more than needed.
             If posX > s.Width Then
-                ' Both sizes shrink by 0.1 per pass with no lower bound. The small size
-                ' reaches zero after about 90 passes, when the main size is about 3. At that
-                ' point the Font constructor throws ArgumentException, so a surface too narrow
-                ' for that size gets an exception instead of a drawing.
+                ' Both sizes shrink by 0.1 per pass. The shrinking stops once the small size
+                ' is down to 1 (the main size is then 4), so a surface too narrow for that gets
+                ' the formula at that size, cut at the edge, and the Font constructor never sees
+                ' a size of zero.
                 fontSize += stepSize
                 smallFontSize += stepSize
             End If
-        Loop While posX > s.Width
+        Loop While posX > s.Width AndAlso smallFontSize > 1
     End Sub
 
     Public Shared Sub DrawCurvaCrescita(ByVal g As System.Drawing.Graphics, s As System.Drawing.Size, newTcev As Tcev)
@@ -286,7 +296,7 @@
 
     ''' <summary>
     ''' Repeats DrawCurvaCrescita's layout without drawing, with the same derived strings. It
-    ''' ends with the same failure once the sizes reach zero.
+    ''' stops shrinking at the same smallest size.
     ''' </summary>
     Private Shared Sub FitCurvaCrescitaFonts(ByVal g As System.Drawing.Graphics, s As System.Drawing.Size, newTcev As Tcev)
         Dim expEtaText, powText, expRatioText As String
@@ -305,6 +315,7 @@
         smallFontSize = 9
         stepSize = -0.1
         Do
+            DisposeFonts()
             numberFont = New Font(FontFamily.GenericSansSerif, fontSize, FontStyle.Regular)
             symbolFont = New Font(FontFamily.GenericSansSerif, fontSize, FontStyle.Italic)
             subscriptFont = New Font(FontFamily.GenericSansSerif, smallFontSize, FontStyle.Regular)
@@ -342,7 +353,7 @@
                 fontSize += stepSize
                 smallFontSize += stepSize
             End If
-        Loop While posX > s.Width
+        Loop While posX > s.Width AndAlso smallFontSize > 1
     End Sub
 
     ''' <summary>
@@ -391,7 +402,7 @@
             g.DrawString(StringTable.rb(59), subscriptFont, textBrush, CInt(posX - labelSize.Width / 2), baseline - labelSize.Height + 3)
             posX += CInt(labelSize.Width / 2)
         Else
-            textSize = g.MeasureString(newTcev.L1.ToString(StringTable.rb(61)), numberFont)
+            textSize = g.MeasureString(StringTable.rb(21) & newTcev.L1.ToString(StringTable.rb(61)), numberFont)
             g.DrawString(StringTable.rb(21) & newTcev.L1.ToString(StringTable.rb(61)), numberFont, textBrush, posX, baseline - textSize.Height)
             posX += CInt(textSize.Width)
         End If
@@ -443,7 +454,7 @@
             g.DrawString(StringTable.rb(68), subscriptFont, textBrush, CInt(posX - labelSize.Width / 2), baseline - labelSize.Height + 3)
             posX += CInt(labelSize.Width / 2)
         Else
-            textSize = g.MeasureString(newTcev.L2.ToString(StringTable.rb(61)), numberFont)
+            textSize = g.MeasureString(StringTable.rb(21) & newTcev.L2.ToString(StringTable.rb(61)), numberFont)
             g.DrawString(StringTable.rb(21) & newTcev.L2.ToString(StringTable.rb(61)), numberFont, textBrush, posX, baseline - textSize.Height)
             posX += CInt(textSize.Width)
         End If
@@ -500,6 +511,7 @@
         Dim posX As Integer
         Do
             posX = 2
+            DisposeFonts()
             numberFont = New Font(FontFamily.GenericSansSerif, fontSize, FontStyle.Regular)
             symbolFont = New Font(FontFamily.GenericSansSerif, fontSize, FontStyle.Italic)
             subscriptFont = New Font(FontFamily.GenericSansSerif, smallFontSize, FontStyle.Regular)
@@ -521,7 +533,7 @@
                 labelSize = g.MeasureString(StringTable.rb(59), subscriptFont)
                 posX += CInt(labelSize.Width / 2)
             Else
-                textSize = g.MeasureString(newTcev.L1.ToString(StringTable.rb(61)), numberFont)
+                textSize = g.MeasureString(StringTable.rb(21) & newTcev.L1.ToString(StringTable.rb(61)), numberFont)
                 posX += CInt(textSize.Width)
             End If
             textSize = g.MeasureString(StringTable.rb(9), symbolFont)
@@ -548,7 +560,7 @@
                 labelSize = g.MeasureString(StringTable.rb(68), subscriptFont)
                 posX += CInt(labelSize.Width / 2)
             Else
-                textSize = g.MeasureString(newTcev.L2.ToString(StringTable.rb(61)), numberFont)
+                textSize = g.MeasureString(StringTable.rb(21) & newTcev.L2.ToString(StringTable.rb(61)), numberFont)
                 posX += CInt(textSize.Width)
             End If
             textSize = g.MeasureString(StringTable.rb(9), symbolFont)
@@ -573,6 +585,6 @@
                 fontSize += stepSize
                 smallFontSize += stepSize
             End If
-        Loop While posX > s.Width
+        Loop While posX > s.Width AndAlso smallFontSize > 1
     End Sub
 End Class

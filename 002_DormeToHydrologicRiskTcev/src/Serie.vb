@@ -194,25 +194,28 @@ Public Class Serie
                 End Try
                 If sr IsNot Nothing Then
                     Dim line As String
-                    Do While sr.EndOfStream = False
-                        ' Bad lines are skipped silently, and the rest of the file is still read.
-                        Try
-                            line = sr.ReadLine()
-                            ' Commas become dots so both decimal separators parse under the
-                            ' invariant culture.
-                            Dim value As Double = Double.Parse(line.Replace(","c, "."c), nfi)
-                            ' A zero is treated like an unreadable line and dropped from the
-                            ' series.
-                            If value = 0 Then
-                                Throw New FormatException()
-                            End If
-                            eDati.Add(value)
-                        Catch ae As ArgumentNullException
-                        Catch fe As FormatException
-                        Catch oe As OverflowException
-                        End Try
-                    Loop
-                    sr.Close()
+                    Try
+                        Do While sr.EndOfStream = False
+                            ' Bad lines are skipped silently, and the rest of the file is still read.
+                            Try
+                                line = sr.ReadLine()
+                                ' Commas become dots so both decimal separators parse under the
+                                ' invariant culture.
+                                Dim value As Double = Double.Parse(line.Replace(","c, "."c), nfi)
+                                ' A zero is treated like an unreadable line and dropped from the
+                                ' series.
+                                If value = 0 Then
+                                    Throw New FormatException()
+                                End If
+                                eDati.Add(value)
+                            Catch ae As ArgumentNullException
+                            Catch fe As FormatException
+                            Catch oe As OverflowException
+                            End Try
+                        Loop
+                    Finally
+                        sr.Close()
+                    End Try
                     StatisticheCampione()
                     RaiseEvent SerieCaricata(Me, EventArgs.Empty)
                 End If
@@ -234,11 +237,14 @@ Public Class Serie
             .AddExtension = True
             If .ShowDialog = System.Windows.Forms.DialogResult.OK Then
                 Dim sw As New StreamWriter(.FileName)
-                For Each value As Double In eDati
-                    ' Writing with the invariant culture lets LeggiTxt read the file back.
-                    sw.WriteLine(value.ToString(nfi))
-                Next
-                sw.Close()
+                Try
+                    For Each value As Double In eDati
+                        ' Writing with the invariant culture lets LeggiTxt read the file back.
+                        sw.WriteLine(value.ToString(nfi))
+                    Next
+                Finally
+                    sw.Close()
+                End Try
                 RaiseEvent SerieSalvata(Me, EventArgs.Empty)
             End If
         End With

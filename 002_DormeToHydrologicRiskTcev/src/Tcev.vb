@@ -696,10 +696,10 @@ Public Class Tcev
     ''' <see cref="StimaFallita">StimaFallita</see>.
     ''' </remarks>
     Public Sub StimaGumbel(ByVal tipo As TipoStima)
-        ' The moments estimate runs synchronously and is not blocked by a busy worker. Any
-        ' other type returns silently, without CalcoloIniziato, while a calculation is
-        ' running.
-        If tipo <> TipoStima.Momenti AndAlso Me.CalcoloInCorso = True Then Exit Sub
+        ' Every type, the synchronous moments estimate included, returns silently, without
+        ' CalcoloIniziato, while a calculation is running, because Reset below would clear the
+        ' fields that the worker writes.
+        If Me.CalcoloInCorso = True Then Exit Sub
         ' CalcoloIniziato is raised before the data check. A missing series is therefore
         ' reported as a started calculation followed by StimaFallita.
         RaiseEvent CalcoloIniziato(Me, EventArgs.Empty)
@@ -802,7 +802,9 @@ Public Class Tcev
     ''' <see cref="StimaFallita">StimaFallita</see>.
     ''' </remarks>
     Public Sub StimaTcevLiv3(ByVal ls As Double, ByVal ts As Double, ByVal l1 As Double, ByVal media As Double)
-        ' Runs synchronously and does not check CalcoloInCorso.
+        ' Runs synchronously. Like the worker estimates, it returns silently while one of them
+        ' is running, because it resets and writes the same fields.
+        If Me.CalcoloInCorso = True Then Exit Sub
         RaiseEvent CalcoloIniziato(Me, EventArgs.Empty)
         If Double.IsNaN(ls) OrElse Double.IsNaN(ts) OrElse Double.IsNaN(l1) OrElse Double.IsNaN(media) Then
             RaiseEvent SoluzioneNumerica(Me, New SoluzioneNumericaEventArgs(TipoFunzione.StimaTcevLiv3, Double.NaN, 0, False, StatoSoluzione.UndefinedParameters, Double.NaN, My.Resources.Resources.String04))

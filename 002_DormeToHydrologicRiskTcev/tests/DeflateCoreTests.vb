@@ -22,7 +22,14 @@ Public Class DeflateCoreTests
         Call New Random(7).NextBytes(random)
         Dim text As Byte() = Encoding.UTF8.GetBytes(String.Concat(Enumerable.Range(1, 4000).Select(Function(i) "riga " & (i Mod 97) & " della serie; ")))
         Dim runs As Byte() = Enumerable.Range(0, 70000).Select(Function(i) CByte(If(i Mod 5000 < 2500, 65, i Mod 7))).ToArray()
-        For Each data As Byte() In {random, text, runs, New Byte() {}, New Byte() {42}}
+        ' A 3-byte match at 33768 whose next position hashes like position 1000, exactly 32768 back.
+        Dim farther As Byte() = New Byte(40000) {}
+        For Each at As Integer In {0, 1000, 33768}
+            Array.Copy(New Byte() {10, 20, 30, 10, 40, 50, 60, 70, 80}, 0, farther, at, 9)
+        Next
+        Array.Copy(New Byte() {5, 20, 30, 7}, 0, farther, 2000, 4)
+        farther(33768) = 5
+        For Each data As Byte() In {random, text, runs, farther, New Byte() {}, New Byte() {42}}
             For Each piece As Integer In {data.Length + 1, 1000}
                 Dim compressed As New MemoryStream()
                 Using deflate As New DeflateCore.DeflateOutputStream(compressed, True)
@@ -35,6 +42,13 @@ Public Class DeflateCoreTests
                 If data Is text Then Assert.True(compressed.Length < data.Length / 4)
             Next
         Next
+        ' Closed without Using: the final block is written and the base stream closed.
+        Dim closed As New MemoryStream()
+        Dim deflateClosed As New DeflateCore.DeflateOutputStream(closed)
+        deflateClosed.Write(text, 0, text.Length)
+        deflateClosed.Close()
+        Assert.False(closed.CanWrite)
+        Assert.Equal(text, Inflate(closed.ToArray()))
     End Sub
 
 End Class

@@ -69,11 +69,11 @@ Public Class ScreenTests
                      Assert.Equal(2, screen.FirstTab.ImageIndex)
                      s.MoveNextButton.PerformClick()
                      Assert.Equal(Shown(10.5, AppSettingsAccess.AppSettings.nbDecDato), s.DecimalsTextBox.Text)
-                     ' Add a value.
+                     ' Add a value equal to the first, so the edit below must change the fourth only.
                      s.AddButton.PerformClick()
-                     s.DecimalsTextBox.Text = "40"
+                     s.DecimalsTextBox.Text = "30"
                      s.CancelButton.PerformClick()
-                     Assert.Equal({30, 10.5, 20, 40}, serie.ArrayDati)
+                     Assert.Equal({30, 10.5, 20, 30}, serie.ArrayDati)
                      Assert.Equal("4", s.NameTextBox.Text)
                      ' Edit the current value, then start an edit and abandon it.
                      s.OkButton.PerformClick()
@@ -114,6 +114,14 @@ Public Class ScreenTests
                      End Using
                      Assert.Equal(0, s.SeriesListBox.Items.Count)
                      Assert.Equal(3, screen.FirstTab.ImageIndex)
+                     ' An empty series: nothing to delete, the value box is empty, and a value confirmed in an edit is added.
+                     Load(screen, {})
+                     s.DeleteButton.PerformClick()
+                     ChooseDecimals(3, s.DecDatoButton)
+                     s.OkButton.PerformClick()
+                     s.DecimalsTextBox.Text = "5"
+                     s.CancelButton.PerformClick()
+                     Assert.Equal({5.0}, serie.ArrayDati)
                  End Sub)
         Assert.Equal({"30", "20", "10.5"}, IO.File.ReadAllLines(exported))
     End Sub
@@ -276,7 +284,7 @@ Public Class ScreenTests
                      Assert.Equal(Shown(t.FrattileGumbel(100), AppSettingsAccess.AppSettings.nbDecX), c.ValueBox.Text)
                      ' Typed keys: a comma becomes the decimal point, which is refused a second time, and letters are refused.
                      Dim keyPress As Reflection.MethodInfo = GetType(Control).GetMethod("OnKeyPress", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
-                     For Each typed In {New KeyValuePair(Of Char, Char)(","c, "."c), New KeyValuePair(Of Char, Char)("a"c, ChrW(0)), New KeyValuePair(Of Char, Char)("7"c, "7"c)}
+                     For Each typed In {New KeyValuePair(Of Char, Char)(","c, "."c), New KeyValuePair(Of Char, Char)("a"c, ChrW(0)), New KeyValuePair(Of Char, Char)("7"c, "7"c), New KeyValuePair(Of Char, Char)(ControlChars.Back, ControlChars.Back)}
                          Dim key As New KeyPressEventArgs(typed.Key)
                          keyPress.Invoke(c.ReturnPeriodBox, {key})
                          Assert.Equal(typed.Value, key.KeyChar)
@@ -317,6 +325,13 @@ Public Class ScreenTests
                      End Using
                      Assert.Equal(9, rows.Count)
                      Assert.Equal({"6", "100", Shown(t.Frattile(100), 4), Shown(k, AppSettingsAccess.AppSettings.nbDecKT)}, rows(5))
+                     ' A surface narrower than the formula at its smallest size still gets a drawing.
+                     Using picture As New Drawing.Bitmap(10, 60), g As Drawing.Graphics = Drawing.Graphics.FromImage(picture)
+                         Formula.DrawTcev(g, picture.Size, t)
+                         Formula.DrawGumbel(g, picture.Size, t)
+                         t.SetParametriCurvaCrescita(0.5, 1, 10)
+                         Formula.DrawCurvaCrescita(g, picture.Size, t)
+                     End Using
                  End Sub)
     End Sub
 
@@ -347,8 +362,9 @@ Public Class ScreenTests
                                                  End Sub)
                          screen.ProgressControl.SettingsButtonControl.PerformClick()
                      End Using
-                     Assert.Equal(0.000001, AppSettingsAccess.AppSettings.approx, 15)
-                     Assert.Equal(10000, AppSettingsAccess.AppSettings.nbMaxIter)
+                     AppSettingsAccess.AppSettings.Reload()
+                     Assert.Equal(0.0000001, AppSettingsAccess.AppSettings.approx, 15)
+                     Assert.Equal(20000, AppSettingsAccess.AppSettings.nbMaxIter)
 
                      Using window As New Form()
                          Dim options As New optSettings()
@@ -363,6 +379,9 @@ Public Class ScreenTests
                          Assert.Equal(0.001, AppSettingsAccess.AppSettings.approx, 15)
                          Assert.Equal(50000, AppSettingsAccess.AppSettings.nbMaxIter)
                          Assert.Equal(50000D, options.IterationsUpDown.Value)
+                         options.IterationsUpDown.Value = 30000
+                         AppSettingsAccess.AppSettings.Reload()
+                         Assert.Equal(30000, AppSettingsAccess.AppSettings.nbMaxIter)
                          options.ResetButton.PerformClick()
                          Assert.Equal(0.000001, AppSettingsAccess.AppSettings.approx, 15)
                      End Using

@@ -133,6 +133,11 @@ Public Class TcevTests
         t.SetMaxIterazioni(100000)
         Dim failed As StimaFallitaEventArgs = Estimate(t, Sub(tc)
                                                               tc.StimaTcevLiv0()
+                                                              ' The synchronous estimates wait too, so the worker's fields stay its own.
+                                                              tc.StimaGumbel(TipoStima.Momenti)
+                                                              tc.StimaTcevLiv3(0.5, 1, 10, 20)
+                                                              Assert.True(Double.IsNaN(tc.Alfa))
+                                                              Assert.True(Double.IsNaN(tc.Eta))
                                                               tc.CancelStimaTcevLiv0()
                                                           End Sub)
         Assert.Equal(StatoSoluzione.Cancelled, failed.Motivo)

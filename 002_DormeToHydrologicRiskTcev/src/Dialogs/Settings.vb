@@ -69,9 +69,13 @@ Partial Public Class Settings
     End Sub
 
     Private Sub Default_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DefaultButton.Click
-        ' The defaults are only shown here. They persist only when OK saves.
-        AppSettingsAccess.AppSettings.Reset()
-        PopulateControls()
+        ' The defaults are only shown here, read from the settings' declared defaults. They
+        ' persist only when OK saves.
+        Dim defaults As Configuration.SettingsPropertyCollection = AppSettingsAccess.AppSettings.Properties
+        Dim approx As Double = Double.Parse(CStr(defaults("approx").DefaultValue), CultureInfo.InvariantCulture)
+        ApproximationTextBox.Text = approx.ToString(nfi)
+        ApproximationTrackBar.Value = -Math.Log10(approx)
+        IterationsUpDown.Value = CInt(defaults("nbMaxIter").DefaultValue)
     End Sub
 End Class
 End Namespace

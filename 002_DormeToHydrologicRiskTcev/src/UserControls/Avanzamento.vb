@@ -112,6 +112,7 @@ End Sub
 Private Sub OpenSettingsButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SettingsButtonControl.Click
     Dim FormSettings As New Dialogs.Settings
     FormSettings.ShowDialog(Me)
+    FormSettings.Dispose()
 End Sub
 
 #End Region

@@ -183,7 +183,7 @@ Public Class Calcoli
     Private Sub TextBox_KeyPress(ByVal sender As Object, _
                         ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles ReturnPeriodBox.KeyPress, ValueBox.KeyPress, GrowthTBox.KeyPress, GrowthKTBox.KeyPress
 
-        Dim nfi As String = "0123456789-."
+        Dim nfi As String = "0123456789-." & ControlChars.Back
 
         ' A typed comma is rewritten as the "." character before the allowed-character check
         ' below.
@@ -247,6 +247,7 @@ Public Class Calcoli
 
         ' Visualizza la casella di dialogo
         dialogo.ShowDialog(Me)
+        dialogo.Dispose()
 
         ' Ricalcola il valore con il nuovo formato
         If sender Is DecimalsTButton AndAlso ValueBox.Text <> "" Then
@@ -332,6 +333,7 @@ Public Class Calcoli
     Private Sub TabellaButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TableButton.Click
         Dim frm As New TabellaRisultati(currentTcev)
         frm.ShowDialog(Me)
+        frm.Dispose()
     End Sub
 End Class
 End Namespace

@@ -133,7 +133,8 @@ Partial Public Class SerieUser
 
                 Dim posizione As Integer
 
-                If _isAdding Then
+                ' With no value in the list there is nothing to edit, so the value is added.
+                If _isAdding OrElse DataSource.Count = 0 Then
 
                     ' Add returns the index of the new item. Moving Position there makes the list
                     ' and text box show the value just added.
@@ -147,7 +148,7 @@ Partial Public Class SerieUser
 
                 Else
 
-                    DataSource(DataSource.IndexOf(DataSource.Current)) = valore
+                    DataSource(DataSource.Position) = valore
                     DataSource.ResetBindings(False) ' Mono raises no ListChanged when an item is set, and its ListBox rereads items only on a reset
                     SeriesListBox.SelectedIndex = DataSource.Position ' Mono's reset clears the selection
 
@@ -232,6 +233,9 @@ Partial Public Class SerieUser
 
     Private Sub ConfirmRemoveCurrent(ByVal e As System.Object, ByVal g As System.EventArgs) Handles DeleteButton.Click
 
+        ' An empty list has no current value to delete.
+        If DataSource.Count = 0 Then Return
+
         ' Button2 makes No the default, so pressing Enter does not delete.
         Dim ris As DialogResult = MessageBox.Show(Constants.MsgVuoiEliminareDato1 & DataSource.Current.ToString & Constants.MsgVuoiEliminareDato2, _
                                                   Constants.MsgInfo, MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2)
@@ -302,7 +306,8 @@ Partial Public Class SerieUser
 
         ElseIf e Is DecDatoButton Then
 
-            dialogo = New Decimali(TipoCifreDecimali.DatoSerie, Double.Parse(DecimalsTextBox.Text, _numberFormat), _numberFormat)
+            ' Val reads an empty value box (no value shown yet, or an abandoned add) as 0.
+            dialogo = New Decimali(TipoCifreDecimali.DatoSerie, Val(DecimalsTextBox.Text), _numberFormat)
 
         End If
 
@@ -316,6 +321,8 @@ Partial Public Class SerieUser
                 ShowStatistics()
 
             End If
+
+            dialogo.Dispose()
 
         End If
 

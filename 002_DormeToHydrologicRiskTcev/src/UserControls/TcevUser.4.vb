@@ -121,7 +121,7 @@ Namespace UserControls
 
         Private Sub ShowEstimateFailed(e As Object, g As StimaFallitaEventArgs) Handles TcevStatistics.StimaFallita
             StatusTimeLabel.Text = g.DescrizioneMotivo
-            If g.Motivo <> StatoSoluzione.Nessuno Then
+            If g.Motivo <> StatoSoluzione.Nessuno AndAlso g.Motivo <> StatoSoluzione.MaxIterReached Then
                 StatusTimeLabel.Image = My.Resources.Bitmap21
             ElseIf g.Motivo = StatoSoluzione.MaxIterReached Then
                 StatusTimeLabel.Image = My.Resources.Bitmap22

@@ -39,6 +39,9 @@ Public Class optSettings
     Private Sub AggiornaTrackBar(ByVal sender As Object, ByVal e As System.EventArgs) Handles IterationsUpDown.ValueChanged
         If IterationsUpDown.Value > IterationsTrackBar.Maximum Then Return ' Mono's TrackBar ignores BeginInit: in InitializeComponent its range is not set yet
         IterationsTrackBar.Value = Convert.ToInt32(IterationsUpDown.Value)
+        ' Setting the slider in code raises no Scroll, so a value from the box is saved here, once
+        ' the control is shown (in InitializeComponent the box only takes its designer value).
+        If IsHandleCreated Then AggiornaSettings(IterationsTrackBar, e)
     End Sub
     Private Sub RicostruisciSettings(ByVal sender As Object, ByVal e As System.EventArgs) Handles ResetButton.Click
         AppSettingsAccess.AppSettings.Reset()
