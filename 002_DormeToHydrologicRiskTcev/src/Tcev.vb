@@ -18,11 +18,10 @@ Public Class Tcev
 
 #Region " Dati "
     ''' <summary>
-    ''' Backing fields. ep backs L1, eq T1, er L2, es T2, et Ls, eu Ts, ev Eta, ew Alfa and ex
-    ''' Epsilon. Double.NaN means "not set". Every Parametri…Stimati check relies on that rule.
-    ''' The background workers write these same fields.
+    ''' Backing fields of the properties with the same names. Double.NaN means "not set". Every
+    ''' Parametri…Stimati check relies on that rule. The background workers write these same fields.
     ''' </summary>
-    Dim ep, eq, er, es, et, eu, ev, ew, ex As Double
+    Dim _l1, _t1, _l2, _t2, _ls, _ts, _eta, _alfa, _epsilon As Double
 #End Region
 
     ''' <summary>
@@ -84,7 +83,7 @@ Public Class Tcev
     ''' <summary>
     ''' Fornisce i parametri della funzione di distribuzione Gumbel stimata.
     ''' </summary>
-    Public Delegate Sub StimaGumbelCompletataEventHandler(ByVal semder As Object, ByVal e As StimaGumbelCompletataEventArgs)
+    Public Delegate Sub StimaGumbelCompletataEventHandler(ByVal sender As Object, ByVal e As StimaGumbelCompletataEventArgs)
 
     Public Event SoluzioneNumerica As SoluzioneNumericaEventHandler
     Public Event Progress As ProgressEventHandler
@@ -104,10 +103,10 @@ Public Class Tcev
 
     Public Property L1() As Double
         Get
-            Return Me.ep
+            Return Me._l1
         End Get
         Set(ByVal value As Double)
-            Me.ep = value
+            Me._l1 = value
             ' Each of the setters L1, Ls and Ts reruns CalcoloEta. Eta therefore always tracks
             ' the last assignment. It stays NaN, with a SoluzioneNumerica event, until all
             ' three values are non-NaN.
@@ -117,45 +116,45 @@ Public Class Tcev
 
     Public ReadOnly Property T1() As Double
         Get
-            Return Me.eq
+            Return Me._t1
         End Get
     End Property
 
     Public ReadOnly Property L2() As Double
         Get
-            Return Me.er
+            Return Me._l2
         End Get
     End Property
 
     Public ReadOnly Property T2() As Double
         Get
-            Return Me.es
+            Return Me._t2
         End Get
     End Property
 
     Public Property Ls() As Double
         Get
-            Return Me.et
+            Return Me._ls
         End Get
         Set(ByVal value As Double)
-            Me.et = value
+            Me._ls = value
             Me.CalcoloEta()
         End Set
     End Property
 
     Public Property Ts() As Double
         Get
-            Return Me.eu
+            Return Me._ts
         End Get
         Set(ByVal value As Double)
-            Me.eu = value
+            Me._ts = value
             Me.CalcoloEta()
         End Set
     End Property
 
     Public ReadOnly Property Eta() As Double
         Get
-            Return Me.ev
+            Return Me._eta
         End Get
     End Property
 
@@ -219,8 +218,8 @@ Public Class Tcev
         Get
             ' Only the four parameters of the full distribution count here. Ls, Ts and Eta are
             ' not checked.
-            If Not Double.IsNaN(Me.ep) AndAlso Not Double.IsNaN(Me.eq) _
-                AndAlso Not Double.IsNaN(Me.er) AndAlso Not Double.IsNaN(Me.es) Then
+            If Not Double.IsNaN(Me._l1) AndAlso Not Double.IsNaN(Me._t1) _
+                AndAlso Not Double.IsNaN(Me._l2) AndAlso Not Double.IsNaN(Me._t2) Then
                 Return True
             End If
             Return False
@@ -233,8 +232,8 @@ Public Class Tcev
     Public ReadOnly Property ParametriCurvaCrescitaStimati() As Boolean
         Get
             ' Eta is not checked. CDF_CurvaCrescita can still return NaN when this is True.
-            If Not Double.IsNaN(Me.et) AndAlso Not Double.IsNaN(Me.eu) _
-                AndAlso Not Double.IsNaN(Me.ep) Then
+            If Not Double.IsNaN(Me._ls) AndAlso Not Double.IsNaN(Me._ts) _
+                AndAlso Not Double.IsNaN(Me._l1) Then
                 Return True
             End If
             Return False
@@ -246,7 +245,7 @@ Public Class Tcev
     ''' </summary>
     Public ReadOnly Property Alfa() As Double
         Get
-            Return Me.ew
+            Return Me._alfa
         End Get
     End Property
 
@@ -255,7 +254,7 @@ Public Class Tcev
     ''' </summary>
     Public ReadOnly Property Epsilon() As Double
         Get
-            Return Me.ex
+            Return Me._epsilon
         End Get
     End Property
 
@@ -265,7 +264,7 @@ Public Class Tcev
     ''' </summary>
     Public ReadOnly Property ParametriStimatiGumbel() As Boolean
         Get
-            If Not Double.IsNaN(Me.ew) AndAlso Not Double.IsNaN(Me.ex) Then Return True
+            If Not Double.IsNaN(Me._alfa) AndAlso Not Double.IsNaN(Me._epsilon) Then Return True
             Return False
         End Get
     End Property
@@ -352,8 +351,8 @@ Public Class Tcev
         ' state untouched, including the TCEV parameters.
         If Double.IsNaN(alfa) = False AndAlso Double.IsNaN(epsilon) = False Then
             Me.Reset()
-            Me.ew = alfa
-            Me.ex = epsilon
+            Me._alfa = alfa
+            Me._epsilon = epsilon
             If Me.ParametriStimatiGumbel = True Then Me._tipo = TipoModello.Gumbel_diretta
         End If
     End Sub
@@ -370,7 +369,7 @@ Public Class Tcev
     Public Function CDF(ByVal x As Double) As Double
         If Me.ParametriStimati = True Then
             ' F(x) = exp(-L1·e^(-x/T1) - L2·e^(-x/T2)). At x = 0 it reduces to exp(-(L1+L2)).
-            Return Math.Exp(-Me.ep * Math.Exp(-x / Me.eq) - Me.er * Math.Exp(-x / Me.es))
+            Return Math.Exp(-Me._l1 * Math.Exp(-x / Me._t1) - Me._l2 * Math.Exp(-x / Me._t2))
         End If
         Return Double.NaN
     End Function
@@ -465,29 +464,29 @@ Public Class Tcev
     ''' <remarks>Una volta eseguito il calcolo l'evento <see cref="Tcev.SoluzioneNumerica">SoluzioneNumerica</see> 
     ''' notifica al client lo stato della soluzione numerica.</remarks>
     Public Sub CalcoloEta()
-        If Not Double.IsNaN(Me.et) AndAlso Not Double.IsNaN(Me.eu) _
-        AndAlso Not Double.IsNaN(Me.ep) Then
+        If Not Double.IsNaN(Me._ls) AndAlso Not Double.IsNaN(Me._ts) _
+        AndAlso Not Double.IsNaN(Me._l1) Then
             Dim c As Double = 0
             Dim i As Integer = 1
             ' Series with 21 terms: c = Σ (-1)^i · Ls^i / i! · Γ(i/Ts), where Γ comes from
             ' exp(Integr). fact(21) is about 5.1e19 and fits in Decimal. Past 27 terms fact
             ' overflows Decimal, because 28! is about 3.0e29.
             While i <= 21
-                c += (-1) ^ i * Me.et ^ i / Me.fact(i) * Math.Exp(Integr(i / eu))
+                c += (-1) ^ i * Me._ls ^ i / Me.fact(i) * Math.Exp(Integr(i / _ts))
                 i += 1
             End While
             ' 0.5772156649015329 is the Euler–Mascheroni constant. Eta = ln(L1) + γ - c.
-            Dim res As Double = Math.Log(Me.ep) + 0.5772156649015329 - c
-            ' NaN and values above etaMax are both rejected. ev is then left NaN, so the
+            Dim res As Double = Math.Log(Me._l1) + 0.5772156649015329 - c
+            ' NaN and values above etaMax are both rejected. _eta is then left NaN, so the
             ' growth-curve functions return NaN.
             If Double.IsNaN(res) OrElse res > AppSettingsAccess.AppSettings.etaMax Then
-                Me.ev = Double.NaN
+                Me._eta = Double.NaN
                 RaiseEvent SoluzioneNumerica(Me, New SoluzioneNumericaEventArgs(TipoFunzione.Eta, Double.NaN, 0, False, StatoSoluzione.Error, Double.NaN, My.Resources.Resources.String01))
             Else
-                Me.ev = res
+                Me._eta = res
             End If
         Else
-            Me.ev = Double.NaN
+            Me._eta = Double.NaN
             RaiseEvent SoluzioneNumerica(Me, New SoluzioneNumericaEventArgs(TipoFunzione.Eta, Double.NaN, 0, False, StatoSoluzione.UndefinedParameters, Double.NaN, My.Resources.Resources.String04))
         End If
     End Sub
@@ -520,12 +519,12 @@ Public Class Tcev
     ''' <param name="x1">Valore medio x(1) associato al valore della funzione CDF della curva di crescita.</param>
     ''' <returns>Restituisce un Double che rappresenta il valore numerico della funzione di distribuzione cumulata TCEV.</returns>
     Public Function CDF_CurvaCrescita(ByVal x1 As Double) As Double
-        If Double.IsNaN(Me.et) = False AndAlso Double.IsNaN(Me.eu) = False AndAlso _
-        Double.IsNaN(Me.ep) = False Then
-            If Not Double.IsNaN(Me.ev) Then
+        If Double.IsNaN(Me._ls) = False AndAlso Double.IsNaN(Me._ts) = False AndAlso _
+        Double.IsNaN(Me._l1) = False Then
+            If Not Double.IsNaN(Me._eta) Then
                 ' The second term uses L2 = Ls·L1^(1/Ts) rebuilt from the growth-curve
-                ' parameters, not er.
-                Return Math.Exp(-Me.ep * Math.Exp(-Me.ev * x1) - Me.Ls * (Me.L1 ^ (1 / Me.Ts)) * Math.Exp(-Me.ev * x1 / Me.Ts))
+                ' parameters, not _l2.
+                Return Math.Exp(-Me._l1 * Math.Exp(-Me._eta * x1) - Me.Ls * (Me.L1 ^ (1 / Me.Ts)) * Math.Exp(-Me._eta * x1 / Me.Ts))
             Else : Return Double.NaN
             End If
         End If
@@ -554,8 +553,8 @@ Public Class Tcev
     ''' <param name="T">Valore del Periodo di ritorno</param>
     ''' <returns>Un Double che rappresenta il Fattore di crescita o un Double.NaN se il calcolo è fallito.</returns>
     Public Function FattoreCrescita(ByVal T As Double) As Double
-        If Not Double.IsNaN(Me.et) AndAlso Not Double.IsNaN(Me.eu) AndAlso _
-           Not Double.IsNaN(Me.ep) Then
+        If Not Double.IsNaN(Me._ls) AndAlso Not Double.IsNaN(Me._ts) AndAlso _
+           Not Double.IsNaN(Me._l1) Then
             Dim i As Integer = 0
             If Me.PeriodoRitornoValido(T) = False Then
                 RaiseEvent SoluzioneNumerica(Me, New SoluzioneNumericaEventArgs(TipoFunzione.FrattileCurvaCrescita, Double.NaN, 0, False, StatoSoluzione.ArgumentOutRange, Double.NaN, My.Resources.Resources.String09))
@@ -623,14 +622,14 @@ Public Class Tcev
             Me.Reset()
             ' The fields are written directly, so the setters do not run. Eta stays NaN until
             ' CalcoloEta is called.
-            Me.et = ls
-            Me.eu = ts
-            Me.ep = l1
-            Me.eq = t1
+            Me._ls = ls
+            Me._ts = ts
+            Me._l1 = l1
+            Me._t1 = t1
             ' T2 = Ts·T1 and L2 = Ls·L1^(1/Ts). Example: Ls = 0.5, Ts = 3, L1 = 8 and T1 = 10
             ' give T2 = 30 and L2 = 0.5·8^(1/3) = 1.
-            Me.es = Me.eu * Me.eq
-            Me.er = Me.et * (Me.ep ^ (1 / Me.eu))
+            Me._t2 = Me._ts * Me._t1
+            Me._l2 = Me._ls * (Me._l1 ^ (1 / Me._ts))
             If Me.ParametriStimati = True Then
                 Me._tipo = TipoModello.TCEV_diretta
             End If
@@ -649,14 +648,14 @@ Public Class Tcev
         If Double.IsNaN(l1) = False AndAlso Double.IsNaN(t1) = False AndAlso Double.IsNaN(l2) = False _
             AndAlso Double.IsNaN(t2) = False Then
             Me.Reset() ''esegue il reset dei risultati
-            Me.ep = l1 ''prima imposta i parametri della distribuzione TCEV2
-            Me.eq = t1
-            Me.er = l2
-            Me.es = t2
+            Me._l1 = l1 ''prima imposta i parametri della distribuzione TCEV2
+            Me._t1 = t1
+            Me._l2 = l2
+            Me._t2 = t2
             ' Inverse of SetParametriStar. T2 = 30 and T1 = 10 give Ts = 3. L2 = 1 and L1 = 8
             ' then give Ls = 1/8^(1/3) = 0.5.
-            Me.eu = Me.es / Me.eq ''poi ricava i parametri della forma ridotta
-            Me.et = Me.er / (Me.ep ^ (1 / Me.eu))
+            Me._ts = Me._t2 / Me._t1 ''poi ricava i parametri della forma ridotta
+            Me._ls = Me._l2 / (Me._l1 ^ (1 / Me._ts))
             If Me.ParametriStimati() = True Then
                 Me._tipo = TipoModello.TCEV_diretta '' Imposta il modello TCEV associato
             End If
@@ -712,11 +711,11 @@ Public Class Tcev
         Me.Reset()
         If tipo = TipoStima.Momenti Then
             ' 1.28255 is π/√6. Example: σ = 10 gives α = 0.128255.
-            Me.ew = 1.28255 / Me.Campione.Sqm
+            Me._alfa = 1.28255 / Me.Campione.Sqm
             ' 0.45 is γ/1.28255, so ε = μ - γ/α. Example: μ = 50 and σ = 10 give ε = 45.5.
-            Me.ex = Me.Campione.Media - 0.45 * Me.Campione.Sqm
+            Me._epsilon = Me.Campione.Media - 0.45 * Me.Campione.Sqm
             Me._tipo = TipoModello.Gumbel_momenti
-            RaiseEvent SoluzioneNumerica(Me, New SoluzioneNumericaEventArgs(TipoFunzione.StimaGumbel, 0.0, 0, True, StatoSoluzione.Success, Me.ew, My.Resources.Resources.String08))
+            RaiseEvent SoluzioneNumerica(Me, New SoluzioneNumericaEventArgs(TipoFunzione.StimaGumbel, 0.0, 0, True, StatoSoluzione.Success, Me._alfa, My.Resources.Resources.String08))
             RaiseEvent StimaGumbelCompletata(Me, New StimaGumbelCompletataEventArgs(Me.Alfa, Me.Epsilon))
         Else
             ' Both flags must be set before the worker runs. Otherwise ReportProgress and
@@ -771,11 +770,11 @@ Public Class Tcev
                 Me.bwStimaGumbel.ReportProgress(scala(Math.Abs(alfaPrec - alfa)), esito)
             End If
         Loop While Not (Math.Abs(alfaPrec - alfa) < AppSettingsAccess.AppSettings.approx) AndAlso it <= AppSettingsAccess.AppSettings.nbMaxIter AndAlso Not Me.bwStimaGumbel.CancellationPending
-        ' ew and ex are written on every exit path. After a cancellation or an exhausted
+        ' _alfa and _epsilon are written on every exit path. After a cancellation or an exhausted
         ' budget, RunWorkerCompleted clears them with ResetGumbel.
-        Me.ew = alfa
+        Me._alfa = alfa
         ' ε = (1/α)·ln(n / Σe^(-αx)). den still holds the sums from the last pass of the loop.
-        Me.ex = 1 / alfa * Math.Log(Me._campione.NumeroDati / den)
+        Me._epsilon = 1 / alfa * Math.Log(Me._campione.NumeroDati / den)
         ' Cancellation is checked after the iteration limit. A run that is both out of
         ' iterations and cancelled reports MaxIterReached.
         If it > AppSettingsAccess.AppSettings.nbMaxIter Then
@@ -811,25 +810,25 @@ Public Class Tcev
             RaiseEvent StimaFallita(Me, New StimaFallitaEventArgs(StatoSoluzione.UndefinedParameters))
         Else
             Me.Reset()
-            Me.et = ls
-            Me.eu = ts
-            Me.ep = l1
-            ' et, eu and ep were written directly, bypassing the setters, so Eta has to be
+            Me._ls = ls
+            Me._ts = ts
+            Me._l1 = l1
+            ' _ls, _ts and _l1 were written directly, bypassing the setters, so Eta has to be
             ' computed explicitly here.
             Me.CalcoloEta()
             If Double.IsNaN(Me.Eta) Then
-                ' CalcoloEta has already raised the SoluzioneNumerica error. et, eu and ep
+                ' CalcoloEta has already raised the SoluzioneNumerica error. _ls, _ts and _l1
                 ' keep the given values.
                 RaiseEvent StimaFallita(Me, New StimaFallitaEventArgs(StatoSoluzione.Error))
             Else
                 ' T1 is chosen so that the given mean equals Eta·T1. Example: media = 20 and
                 ' Eta = 4 give T1 = 5 and T2 = 5·Ts.
-                Me.eq = media / Me.Eta
-                Me.es = Me.eu * Me.eq
-                Me.er = Me.et * (Me.ep ^ (1 / Me.eu))
+                Me._t1 = media / Me.Eta
+                Me._t2 = Me._ts * Me._t1
+                Me._l2 = Me._ls * (Me._l1 ^ (1 / Me._ts))
                 Me._tipo = TipoModello.TCEV_livello_3
-                RaiseEvent SoluzioneNumerica(Me, New SoluzioneNumericaEventArgs(TipoFunzione.StimaTcevLiv3, 0.0, 0, True, StatoSoluzione.Success, Me.eq, My.Resources.Resources.String08))
-                RaiseEvent StimaCompletata(Me, New StimaCompletataEventArgs(TipoFunzione.StimaTcevLiv3, Me.et, Me.eu, Me.ep, Me.eq, Me.er, Me.es))
+                RaiseEvent SoluzioneNumerica(Me, New SoluzioneNumericaEventArgs(TipoFunzione.StimaTcevLiv3, 0.0, 0, True, StatoSoluzione.Success, Me._t1, My.Resources.Resources.String08))
+                RaiseEvent StimaCompletata(Me, New StimaCompletataEventArgs(TipoFunzione.StimaTcevLiv3, Me._ls, Me._ts, Me._l1, Me._t1, Me._l2, Me._t2))
             End If
         End If
     End Sub
@@ -854,9 +853,9 @@ Public Class Tcev
         Else
             If Me.Campione.DatiPresenti Then
                 Me.Reset()
-                Me.et = ls
-                Me.eu = ts
-                Me.ep = l1
+                Me._ls = ls
+                Me._ts = ts
+                Me._l1 = l1
                 Me.bwStimaTcevLiv2.WorkerReportsProgress = True
                 Me.bwStimaTcevLiv2.WorkerSupportsCancellation = True
                 Me.bwStimaTcevLiv2.RunWorkerAsync()
@@ -891,8 +890,8 @@ Public Class Tcev
             it += 1
             ' Ls, Ts and L1 stay fixed throughout. L2 and T2 follow from them and the current
             ' T1.
-            l2 = Me.et * Me.ep ^ (1 / Me.eu)
-            t2 = Me.eu * t1
+            l2 = Me._ls * Me._l1 ^ (1 / Me._ts)
+            t2 = Me._ts * t1
             s1 = 0
             s2 = 0
             s3 = 0
@@ -902,20 +901,20 @@ Public Class Tcev
             For Each xi As Double In Me._campione.Dati
                 e1 = Math.Exp(-xi / t1)
                 e2 = Math.Exp(-xi / t2)
-                den = Me.ep / t1 * e1 + l2 / t2 * e2
+                den = Me._l1 / t1 * e1 + l2 / t2 * e2
                 s1 += xi * e1 / den
-                s2 += l2 / (Me.eu ^ 2 * Me.ep) * (xi * e2 / den)
+                s2 += l2 / (Me._ts ^ 2 * Me._l1) * (xi * e2 / den)
                 s3 += e1 / den
-                s4 += l2 / (Me.eu * Me.ep) * (e2 / den)
+                s4 += l2 / (Me._ts * Me._l1) * (e2 / den)
                 s5 += xi * e1
-                s6 += l2 / (Me.eu * Me.ep) * (xi * e2)
+                s6 += l2 / (Me._ts * Me._l1) * (xi * e2)
             Next
             t1 = (s1 + s2) / (s3 + s4 + s5 + s6)
-            ' eq receives the undamped estimate, and ScartoTcevLiv2 measures the error on that
+            ' _t1 receives the undamped estimate, and ScartoTcevLiv2 measures the error on that
             ' value.
-            Me.eq = t1
-            Me.er = Me.et * Me.ep ^ (1 / Me.eu)
-            Me.es = Me.eu * Me.eq
+            Me._t1 = t1
+            Me._l2 = Me._ls * Me._l1 ^ (1 / Me._ts)
+            Me._t2 = Me._ts * Me._t1
             errore = Me.ScartoTcevLiv2()
             If it = 1 Then
                 scala.Calibrate(errore)
@@ -939,28 +938,28 @@ Public Class Tcev
             esito = New SoluzioneNumericaEventArgs(TipoFunzione.StimaTcevLiv2, errore, it, True, StatoSoluzione.Success, t1, My.Resources.Resources.String08)
             Me._tipo = TipoModello.TCEV_livello_2
         End If
-        ' The t1 reported in esito is the damped value, while eq keeps the undamped estimate.
+        ' The t1 reported in esito is the damped value, while _t1 keeps the undamped estimate.
         e.Result = esito
     End Sub
 
     ''' <summary>
-    ''' Returns |eq - update|, where update is the T1 formula evaluated at the current
+    ''' Returns |_t1 - update|, where update is the T1 formula evaluated at the current
     ''' parameters. It is zero at a fixed point.
     ''' </summary>
     Private Function ScartoTcevLiv2() As Double
         Dim e1, e2, den, n1, n2, d1, d2, d3, d4 As Double
         For Each xi As Double In Me._campione.Dati
-            e1 = Math.Exp(-xi / Me.eq)
-            e2 = Math.Exp(-xi / Me.es)
-            den = Me.ep / Me.eq * e1 + Me.er / Me.es * e2
+            e1 = Math.Exp(-xi / Me._t1)
+            e2 = Math.Exp(-xi / Me._t2)
+            den = Me._l1 / Me._t1 * e1 + Me._l2 / Me._t2 * e2
             n1 += xi * e1 / den
-            n2 += Me.er / (Me.eu ^ 2 * Me.ep) * (xi * e2 / den)
+            n2 += Me._l2 / (Me._ts ^ 2 * Me._l1) * (xi * e2 / den)
             d1 += e1 / den
-            d2 += Me.er / (Me.eu * Me.ep) * (e2 / den)
+            d2 += Me._l2 / (Me._ts * Me._l1) * (e2 / den)
             d3 += xi * e1
-            d4 += Me.er / (Me.eu * Me.ep) * (xi * e2)
+            d4 += Me._l2 / (Me._ts * Me._l1) * (xi * e2)
         Next
-        Dim scarto As Double = Me.eq - (n1 + n2) / (d1 + d2 + d3 + d4)
+        Dim scarto As Double = Me._t1 - (n1 + n2) / (d1 + d2 + d3 + d4)
         Return Math.Abs(scarto)
     End Function
 
@@ -983,8 +982,8 @@ Public Class Tcev
         Else
             If Me.Campione.DatiPresenti Then
                 Me.Reset()
-                Me.et = ls
-                Me.eu = ts
+                Me._ls = ls
+                Me._ts = ts
                 Me.bwStimaTcevLiv1.WorkerReportsProgress = True
                 Me.bwStimaTcevLiv1.WorkerSupportsCancellation = True
                 Me.bwStimaTcevLiv1.RunWorkerAsync()
@@ -1023,9 +1022,9 @@ Public Class Tcev
             it += 1
             ' Ls and Ts are fixed. L2, T2 and c are rebuilt from the current L1 and T1 at the
             ' start of each pass.
-            l2 = Me.et * l1 ^ (1 / Me.eu)
-            t2 = Me.eu * t1
-            c = l2 / (l1 * Me.eu ^ 2)
+            l2 = Me._ls * l1 ^ (1 / Me._ts)
+            t2 = Me._ts * t1
+            c = l2 / (l1 * Me._ts ^ 2)
             b1 = 0
             b2 = 0
             b3 = 0
@@ -1035,9 +1034,9 @@ Public Class Tcev
                 a1 += xi * Math.Exp(-xi / t1) / den
                 a2 += c * (xi * Math.Exp(-xi / t2)) / den
                 a3 += Math.Exp(-xi / t1) / den
-                a4 += c * Me.eu * Math.Exp(-xi / t2) / den
+                a4 += c * Me._ts * Math.Exp(-xi / t2) / den
                 a5 += xi * Math.Exp(-xi / t1)
-                a6 += c * Me.eu * xi * Math.Exp(-xi / t2)
+                a6 += c * Me._ts * xi * Math.Exp(-xi / t2)
             Next
             ' The a sums reach this point from zero. They start at zero on the first pass and
             ' are cleared right after this line for the next one.
@@ -1055,14 +1054,14 @@ Public Class Tcev
                 b1 += Math.Exp(-xi / t1) / den
                 b2 += c * Math.Exp(-xi / t2) / den
                 b3 += Math.Exp(-xi / t1)
-                b4 += c * Me.eu * Math.Exp(-xi / t2)
+                b4 += c * Me._ts * Math.Exp(-xi / t2)
             Next
             ' L1 update, using the T1 from this same pass.
             l1 = l1 / t1 * (b1 + b2) / (b3 + b4)
-            Me.ep = l1
-            Me.eq = t1
-            Me.es = Me.eu * Me.eq
-            Me.er = Me.et * Me.ep ^ (1 / Me.eu)
+            Me._l1 = l1
+            Me._t1 = t1
+            Me._t2 = Me._ts * Me._t1
+            Me._l2 = Me._ls * Me._l1 ^ (1 / Me._ts)
             errore = Me.ScartoTcevLiv1()
             If it = 1 Then
                 scala.Calibrate(errore)
@@ -1085,26 +1084,26 @@ Public Class Tcev
 
     ''' <summary>
     ''' Recomputes both update formulas at the current parameters and returns the larger
-    ''' absolute difference from ep and eq.
+    ''' absolute difference from _l1 and _t1.
     ''' </summary>
     Private Function ScartoTcevLiv1() As Double
-        Dim c As Double = Me.er / (Me.ep * Me.eu ^ 2)
+        Dim c As Double = Me._l2 / (Me._l1 * Me._ts ^ 2)
         Dim den, a1, a2, a3, a4, b1, b2, b3, b4, b5, b6 As Double
         For Each xi As Double In Me._campione.Dati
-            den = Me.ep / Me.eq * Math.Exp(-xi / Me.eq) + Me.er / Me.es * Math.Exp(-xi / Me.es)
-            a1 += Math.Exp(-xi / Me.eq) / den
-            a2 += c * Math.Exp(-xi / Me.es) / den
-            a3 += Math.Exp(-xi / Me.eq)
-            a4 += c * Me.eu * Math.Exp(-xi / Me.es)
-            b1 += xi * Math.Exp(-xi / Me.eq) / den
-            b2 += c * (xi * Math.Exp(-xi / Me.es)) / den
-            b3 += Math.Exp(-xi / Me.eq) / den
-            b4 += c * Me.eu * Math.Exp(-xi / Me.es) / den
-            b5 += xi * Math.Exp(-xi / Me.eq)
-            b6 += c * Me.eu * xi * Math.Exp(-xi / Me.es)
+            den = Me._l1 / Me._t1 * Math.Exp(-xi / Me._t1) + Me._l2 / Me._t2 * Math.Exp(-xi / Me._t2)
+            a1 += Math.Exp(-xi / Me._t1) / den
+            a2 += c * Math.Exp(-xi / Me._t2) / den
+            a3 += Math.Exp(-xi / Me._t1)
+            a4 += c * Me._ts * Math.Exp(-xi / Me._t2)
+            b1 += xi * Math.Exp(-xi / Me._t1) / den
+            b2 += c * (xi * Math.Exp(-xi / Me._t2)) / den
+            b3 += Math.Exp(-xi / Me._t1) / den
+            b4 += c * Me._ts * Math.Exp(-xi / Me._t2) / den
+            b5 += xi * Math.Exp(-xi / Me._t1)
+            b6 += c * Me._ts * xi * Math.Exp(-xi / Me._t2)
         Next
-        Dim scartoL1 As Double = Me.ep - Me.ep / Me.eq * (a1 + a2) / (a3 + a4)
-        Dim scartoT1 As Double = Me.eq - (b1 + b2) / (b3 + b4 + b5 + b6)
+        Dim scartoL1 As Double = Me._l1 - Me._l1 / Me._t1 * (a1 + a2) / (a3 + a4)
+        Dim scartoT1 As Double = Me._t1 - (b1 + b2) / (b3 + b4 + b5 + b6)
         Return Math.Max(Math.Abs(scartoL1), Math.Abs(scartoT1))
     End Function
 
@@ -1195,10 +1194,10 @@ Public Class Tcev
                 s2 += Math.Exp(-xi / t2)
             Next
             l2 = l2 / t2 * s1 / s2
-            Me.eq = t1
-            Me.ep = l1
-            Me.es = t2
-            Me.er = l2
+            Me._t1 = t1
+            Me._l1 = l1
+            Me._t2 = t2
+            Me._l2 = l2
             errore = Me.ScartoTcevLiv0()
             If it = 1 Then
                 scala.Calibrate(errore)
@@ -1215,8 +1214,8 @@ Public Class Tcev
         Else
             ' Ts and Ls are derived only on success. After a failure ResetTcev clears
             ' everything anyway.
-            Me.eu = Me.es / Me.eq
-            Me.et = Me.er / Me.ep ^ (1 / Me.eu)
+            Me._ts = Me._t2 / Me._t1
+            Me._ls = Me._l2 / Me._l1 ^ (1 / Me._ts)
             esito = New SoluzioneNumericaEventArgs(TipoFunzione.StimaTcevLiv0, errore, it, True, StatoSoluzione.Success, t1, My.Resources.Resources.String08)
             Me._tipo = TipoModello.TCEV_livello_0
         End If
@@ -1230,21 +1229,21 @@ Public Class Tcev
     Private Function ScartoTcevLiv0() As Double
         Dim den, a1, a2, b1, b2, c1, c2, d1, d2 As Double
         For Each xi As Double In Me._campione.Dati
-            den = Me.ep / Me.eq * Math.Exp(-xi / Me.eq) + Me.er / Me.es * Math.Exp(-xi / Me.es)
-            a1 += Math.Exp(-xi / Me.eq) / den
-            a2 += Math.Exp(-xi / Me.eq)
-            b1 += Math.Exp(-xi / Me.es) / den
-            b2 += Math.Exp(-xi / Me.es)
-            c1 += xi * Math.Exp(-xi / Me.eq)
-            c2 += (1 - xi / Me.eq) * Math.Exp(-xi / Me.eq) / den
-            d1 += xi * Math.Exp(-xi / Me.es)
-            d2 += (1 - xi / Me.es) * Math.Exp(-xi / Me.es) / den
+            den = Me._l1 / Me._t1 * Math.Exp(-xi / Me._t1) + Me._l2 / Me._t2 * Math.Exp(-xi / Me._t2)
+            a1 += Math.Exp(-xi / Me._t1) / den
+            a2 += Math.Exp(-xi / Me._t1)
+            b1 += Math.Exp(-xi / Me._t2) / den
+            b2 += Math.Exp(-xi / Me._t2)
+            c1 += xi * Math.Exp(-xi / Me._t1)
+            c2 += (1 - xi / Me._t1) * Math.Exp(-xi / Me._t1) / den
+            d1 += xi * Math.Exp(-xi / Me._t2)
+            d2 += (1 - xi / Me._t2) * Math.Exp(-xi / Me._t2) / den
         Next
         ' ∂/∂L1 of Σ ln f is Σ(e1/T1)/den - Σe1, where e1 = e^(-x/T1).
-        Dim dL1 As Double = 1 / Me.eq * a1 - a2
-        Dim dL2 As Double = 1 / Me.es * b1 - b2
-        Dim dT1 As Double = -Me.ep / Me.eq ^ 2 * (c1 + c2)
-        Dim dT2 As Double = -Me.er / Me.es ^ 2 * (d1 + d2)
+        Dim dL1 As Double = 1 / Me._t1 * a1 - a2
+        Dim dL2 As Double = 1 / Me._t2 * b1 - b2
+        Dim dT1 As Double = -Me._l1 / Me._t1 ^ 2 * (c1 + c2)
+        Dim dT2 As Double = -Me._l2 / Me._t2 ^ 2 * (d1 + d2)
         Return Math.Max(Math.Max(Math.Abs(dL1), Math.Abs(dL2)), Math.Max(Math.Abs(dT1), Math.Abs(dT2)))
     End Function
 
@@ -1282,9 +1281,9 @@ Public Class Tcev
         ' Both the status and the flag must confirm success before the completion events fire.
         If esito.StatoRicerca = StatoSoluzione.Success AndAlso esito.SoluzioneRaggiunta Then
             If esito.TipoFunzione = TipoFunzione.StimaGumbel Then
-                RaiseEvent StimaGumbelCompletata(Me, New StimaGumbelCompletataEventArgs(Me.ew, Me.ex))
+                RaiseEvent StimaGumbelCompletata(Me, New StimaGumbelCompletataEventArgs(Me._alfa, Me._epsilon))
             Else
-                RaiseEvent StimaCompletata(Me, New StimaCompletataEventArgs(esito.TipoFunzione, Me.et, Me.eu, Me.ep, Me.eq, Me.er, Me.es))
+                RaiseEvent StimaCompletata(Me, New StimaCompletataEventArgs(esito.TipoFunzione, Me._ls, Me._ts, Me._l1, Me._t1, Me._l2, Me._t2))
             End If
         Else
             ' Only the family of the failed estimate is cleared. Either reset also sets _tipo
@@ -1313,15 +1312,15 @@ Public Class Tcev
 
     Private Sub ResetTcev()
         Me._tipo = TipoModello.Nessuna
-        Me.ep = Double.NaN : Me.eq = Double.NaN : Me.er = Double.NaN
-        Me.es = Double.NaN : Me.eu = Double.NaN : Me.et = Double.NaN
-        Me.ev = Double.NaN
+        Me._l1 = Double.NaN : Me._t1 = Double.NaN : Me._l2 = Double.NaN
+        Me._t2 = Double.NaN : Me._ts = Double.NaN : Me._ls = Double.NaN
+        Me._eta = Double.NaN
         RaiseEvent StimaAzzerata(Me, EventArgs.Empty)
     End Sub
 
     Private Sub ResetGumbel()
         Me._tipo = TipoModello.Nessuna
-        Me.ew = Double.NaN : Me.ex = Double.NaN
+        Me._alfa = Double.NaN : Me._epsilon = Double.NaN
         RaiseEvent StimaAzzerata(Me, EventArgs.Empty)
     End Sub
 
