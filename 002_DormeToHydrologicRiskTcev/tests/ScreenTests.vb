@@ -140,12 +140,12 @@ Public Class ScreenTests
         OnScreen(Sub(screen)
                      Dim t As Tcev = screen.StatTcev
                      Dim progress As Avanzamento = screen.ProgressControl
-                     screen.ThirdOptionRadio.Checked = True
+                     screen.Tcev0RadioButton.Checked = True
                      Run(screen)
                      Assert.Equal(Tcev.StatusDescription(StatoSoluzione.MissingDataSeries), screen.StatusTimeLabel.Text)
                      Load(screen, TcevTests.TcevSample())
 
-                     screen.SecondOptionRadio.Checked = True
+                     screen.GumbelRadioButton.Checked = True
                      screen.ModeRadioTwo.Checked = True
                      Run(screen)
                      Assert.Equal(TipoModello.Gumbel_momenti, t.TipoStimaEseguita)
@@ -153,33 +153,33 @@ Public Class ScreenTests
                      screen.ModeRadioOne.Checked = True
                      Run(screen)
                      Assert.Equal(TipoModello.Gumbel_MV, t.TipoStimaEseguita)
-                     Assert.Equal(Shown(t.Alfa, AppSettingsAccess.AppSettings.nbDecParGumbel), screen.ExtraTextBox.Text)
-                     Assert.Equal(Shown(t.Epsilon, AppSettingsAccess.AppSettings.nbDecParGumbel), screen.NoteTextBox.Text)
+                     Assert.Equal(Shown(t.Alfa, AppSettingsAccess.AppSettings.nbDecParGumbel), screen.AlfaTextBox.Text)
+                     Assert.Equal(Shown(t.Epsilon, AppSettingsAccess.AppSettings.nbDecParGumbel), screen.EpsilonTextBox.Text)
                      Assert.Equal("StimaGumbel", progress.FunctionTypeLabel.Text)
                      Assert.Equal("Vero", progress.SolutionReachedLabel.Text)
                      Assert.Equal(100, progress.ProgressIndicator.Value)
                      ' The decimals of the results.
-                     ChooseDecimals(6, screen.ConfirmButton)
-                     Assert.Equal(Shown(t.Alfa, 6), screen.ExtraTextBox.Text)
+                     ChooseDecimals(6, screen.SetDecButton)
+                     Assert.Equal(Shown(t.Alfa, 6), screen.AlfaTextBox.Text)
 
                      Dim levels As New Dictionary(Of RadioButton, TipoModello) From {
-                         {screen.FifthOptionRadio, TipoModello.TCEV_livello_2},
-                         {screen.FourthOptionRadio, TipoModello.TCEV_livello_1},
-                         {screen.ThirdOptionRadio, TipoModello.TCEV_livello_0},
-                         {screen.FirstOptionRadio, TipoModello.TCEV_livello_3}}
+                         {screen.Tcev2RadioButton, TipoModello.TCEV_livello_2},
+                         {screen.Tcev1RadioButton, TipoModello.TCEV_livello_1},
+                         {screen.Tcev0RadioButton, TipoModello.TCEV_livello_0},
+                         {screen.Tcev3RadioButton, TipoModello.TCEV_livello_3}}
                      For Each level In levels
                          level.Key.Checked = True
                          screen.FirstInputTextBox.Text = "0.1842"
                          screen.SecondInputTextBox.Text = "3"
                          screen.ThirdInputTextBox.Text = "20"
-                         screen.FourthInputTextBox.Text = "10"
+                         screen.MediaTextBox.Text = "10"
                          Run(screen)
                          Assert.Equal(level.Value, t.TipoStimaEseguita)
-                         Assert.Equal(Shown(t.T1, AppSettingsAccess.AppSettings.nbDecParTcev), screen.ValueTextBox.Text)
-                         Assert.Equal(Shown(t.T2, AppSettingsAccess.AppSettings.nbDecParTcev), screen.MaximumTextBox.Text)
+                         Assert.Equal(Shown(t.T1, AppSettingsAccess.AppSettings.nbDecParTcev), screen.T1TextBox.Text)
+                         Assert.Equal(Shown(t.T2, AppSettingsAccess.AppSettings.nbDecParTcev), screen.T2TextBox.Text)
                      Next
 
-                     screen.FifthOptionRadio.Checked = True
+                     screen.Tcev2RadioButton.Checked = True
                      screen.SecondInputTextBox.Text = "3"
                      screen.ThirdInputTextBox.Text = "20"
                      Run(screen)
@@ -187,10 +187,10 @@ Public Class ScreenTests
 
                      t.SetApprossimazione(0.0000000001)
                      t.SetMaxIterazioni(100000)
-                     screen.ThirdOptionRadio.Checked = True
+                     screen.Tcev0RadioButton.Checked = True
                      screen.RunToolButton.PerformClick()
                      Assert.True(t.CalcoloInCorso)
-                     screen.ToolStripActionButton.PerformClick()
+                     screen.StopToolStripButton.PerformClick()
                      WinFormsUi.PumpUntil(Function() screen.RunToolButton.Enabled)
                      Assert.Equal(Tcev.StatusDescription(StatoSoluzione.Cancelled), screen.StatusTimeLabel.Text)
                      Assert.Equal(TipoModello.Nessuna, t.TipoStimaEseguita)
@@ -217,10 +217,10 @@ Public Class ScreenTests
     ''' L1 8, T1 10, L2 1, T2 30 on the direct tab.
     ''' </summary>
     Private Shared Sub SetTcev(ByVal screen As TcevUser)
-        ShowDirectTab(screen, True, screen.ScenarioRadio)
-        screen.HeightTextBox.Text = "8"
-        screen.ThresholdTextBox.Text = "10"
-        screen.DepthTextBox.Text = "1"
+        ShowDirectTab(screen, True, screen.SeriePar2RadioButton)
+        screen.L1DirettaTextBox.Text = "8"
+        screen.T1DirettaTextBox.Text = "10"
+        screen.L2DirettaTextBox.Text = "1"
         screen.T2DirettaTextBox.Text = "30"
         Run(screen)
     End Sub
@@ -235,25 +235,25 @@ Public Class ScreenTests
                      Assert.Equal(0.1, t.Alfa)
                      Assert.Equal(50.0, t.Epsilon)
 
-                     ShowDirectTab(screen, True, screen.ReturnPeriodRadio)
-                     screen.WidthTextBox.Text = "0.5"
+                     ShowDirectTab(screen, True, screen.SeriePar1RadioButton)
+                     screen.LsDirettaTextBox.Text = "0.5"
                      screen.TsDirettaTextBox.Text = "3"
-                     screen.HeightTextBox.Text = "8"
-                     screen.ThresholdTextBox.Text = "10"
+                     screen.L1DirettaTextBox.Text = "8"
+                     screen.T1DirettaTextBox.Text = "10"
                      Run(screen)
                      Assert.Equal(TipoModello.TCEV_diretta, t.TipoStimaEseguita)
-                     Assert.Equal(Shown(1, decimals), screen.DepthTextBox.Text)
+                     Assert.Equal(Shown(1, decimals), screen.L2DirettaTextBox.Text)
                      Assert.Equal(Shown(30, decimals), screen.T2DirettaTextBox.Text)
 
                      SetTcev(screen)
                      Assert.Equal(TipoModello.TCEV_diretta, t.TipoStimaEseguita)
-                     Assert.Equal(Shown(0.5, decimals), screen.WidthTextBox.Text)
+                     Assert.Equal(Shown(0.5, decimals), screen.LsDirettaTextBox.Text)
                      Assert.Equal(Shown(3, decimals), screen.TsDirettaTextBox.Text)
 
-                     ShowDirectTab(screen, True, screen.DurationRadio)
-                     screen.WidthTextBox.Text = "0.5"
+                     ShowDirectTab(screen, True, screen.SeriePar3RadioButton)
+                     screen.LsDirettaTextBox.Text = "0.5"
                      screen.TsDirettaTextBox.Text = "1"
-                     screen.HeightTextBox.Text = "10"
+                     screen.L1DirettaTextBox.Text = "10"
                      Run(screen)
                      Assert.Equal(TipoModello.TCEV_diretta_CurvaCrescita, t.TipoStimaEseguita)
                      Assert.Equal(Math.Log(10) + 0.5772156649 + Math.Log(1.5), t.Eta, 6)
@@ -351,7 +351,7 @@ Public Class ScreenTests
                      Assert.Equal(20000, AppSettingsAccess.AppSettings.nbMaxIter)
                      AddHandler screen.StatTcev.SoluzioneNumerica, Sub(s, e) reached = e.Approssimazione
                      Load(screen, TcevTests.TcevSample())
-                     screen.SecondOptionRadio.Checked = True
+                     screen.GumbelRadioButton.Checked = True
                      screen.ModeRadioOne.Checked = True
                      Run(screen)
                      screen.MainTabs.SelectedTab = screen.SecondTab
@@ -399,13 +399,13 @@ Public Class ScreenTests
         OnScreen(Sub(screen)
                      Dim t As Tcev = screen.StatTcev
                      Load(screen, TcevTests.TcevSample())
-                     screen.SecondOptionRadio.Checked = True
+                     screen.GumbelRadioButton.Checked = True
                      screen.ModeRadioTwo.Checked = True
                      Run(screen)
                      Assert.True(t.ParametriStimatiGumbel)
-                     screen.ExportToolButton.PerformClick()
+                     screen.ResetToolStripButton.PerformClick()
                      Assert.False(t.ParametriStimatiGumbel)
-                     Assert.Equal("", screen.ExtraTextBox.Text)
+                     Assert.Equal("", screen.AlfaTextBox.Text)
                      Assert.Equal("", screen.ProgressControl.FunctionTypeLabel.Text)
                      Assert.Equal(0, screen.ProgressControl.ProgressIndicator.Value)
                      screen.HelpButton.PerformClick()

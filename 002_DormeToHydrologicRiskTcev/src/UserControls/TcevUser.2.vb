@@ -13,26 +13,26 @@ Namespace UserControls
             Me.MainTabControl = New System.Windows.Forms.TabControl()
             Me.InputTabPage = New System.Windows.Forms.TabPage()
             Me.OptionsGroup = New System.Windows.Forms.GroupBox()
-            Me.ThirdOptionRadio = New System.Windows.Forms.RadioButton()
-            Me.FourthOptionRadio = New System.Windows.Forms.RadioButton()
-            Me.FifthOptionRadio = New System.Windows.Forms.RadioButton()
-            Me.FirstOptionRadio = New System.Windows.Forms.RadioButton()
-            Me.SecondOptionRadio = New System.Windows.Forms.RadioButton()
+            Me.Tcev0RadioButton = New System.Windows.Forms.RadioButton()
+            Me.Tcev1RadioButton = New System.Windows.Forms.RadioButton()
+            Me.Tcev2RadioButton = New System.Windows.Forms.RadioButton()
+            Me.Tcev3RadioButton = New System.Windows.Forms.RadioButton()
+            Me.GumbelRadioButton = New System.Windows.Forms.RadioButton()
             Me.ResultGroup = New System.Windows.Forms.GroupBox()
-            Me.ConfirmButton = New System.Windows.Forms.Button()
-            Me.FourthInputTextBox = New System.Windows.Forms.TextBox()
-            Me.HintLabel = New System.Windows.Forms.Label()
+            Me.SetDecButton = New System.Windows.Forms.Button()
+            Me.MediaTextBox = New System.Windows.Forms.TextBox()
+            Me.LabelMedia = New System.Windows.Forms.Label()
             Me.LeftPanel = New System.Windows.Forms.Panel()
             Me.TitleLabel = New System.Windows.Forms.Label()
             Me.MaximumLabel = New System.Windows.Forms.Label()
-            Me.ValueTextBox = New System.Windows.Forms.TextBox()
-            Me.MinimumTextBox = New System.Windows.Forms.TextBox()
+            Me.T1TextBox = New System.Windows.Forms.TextBox()
+            Me.L2TextBox = New System.Windows.Forms.TextBox()
             Me.MinimumLabel = New System.Windows.Forms.Label()
             Me.FirstInputTextBox = New System.Windows.Forms.TextBox()
             Me.ValueLabel = New System.Windows.Forms.Label()
             Me.ThirdInputTextBox = New System.Windows.Forms.TextBox()
             Me.UnitLabel = New System.Windows.Forms.Label()
-            Me.MaximumTextBox = New System.Windows.Forms.TextBox()
+            Me.T2TextBox = New System.Windows.Forms.TextBox()
             Me.StepLabel = New System.Windows.Forms.Label()
             Me.SecondInputTextBox = New System.Windows.Forms.TextBox()
             Me.RightPanel = New System.Windows.Forms.Panel()
@@ -40,29 +40,29 @@ Namespace UserControls
             Me.ModeRadioOne = New System.Windows.Forms.RadioButton()
             Me.ModeRadioTwo = New System.Windows.Forms.RadioButton()
             Me.NoteLabel = New System.Windows.Forms.Label()
-            Me.ExtraTextBox = New System.Windows.Forms.TextBox()
+            Me.AlfaTextBox = New System.Windows.Forms.TextBox()
             Me.DescriptionLabel = New System.Windows.Forms.Label()
-            Me.NoteTextBox = New System.Windows.Forms.TextBox()
+            Me.EpsilonTextBox = New System.Windows.Forms.TextBox()
             Me.OutputTabPage = New System.Windows.Forms.TabPage()
             Me.OptionsGroup2 = New System.Windows.Forms.GroupBox()
-            Me.ChartPanel = New System.Windows.Forms.Panel()
+            Me.TcevDirettaPanel = New System.Windows.Forms.Panel()
             Me.ValuesGroupBox = New System.Windows.Forms.GroupBox()
-            Me.ReturnPeriodRadio = New System.Windows.Forms.RadioButton()
-            Me.ScenarioRadio = New System.Windows.Forms.RadioButton()
-            Me.DurationRadio = New System.Windows.Forms.RadioButton()
+            Me.SeriePar1RadioButton = New System.Windows.Forms.RadioButton()
+            Me.SeriePar2RadioButton = New System.Windows.Forms.RadioButton()
+            Me.SeriePar3RadioButton = New System.Windows.Forms.RadioButton()
             Me.TitleLabel2 = New System.Windows.Forms.Label()
             Me.UnitsLabel = New System.Windows.Forms.Label()
-            Me.ThresholdTextBox = New System.Windows.Forms.TextBox()
-            Me.DepthTextBox = New System.Windows.Forms.TextBox()
+            Me.T1DirettaTextBox = New System.Windows.Forms.TextBox()
+            Me.L2DirettaTextBox = New System.Windows.Forms.TextBox()
             Me.DepthLabel = New System.Windows.Forms.Label()
-            Me.WidthTextBox = New System.Windows.Forms.TextBox()
+            Me.LsDirettaTextBox = New System.Windows.Forms.TextBox()
             Me.WidthLabel = New System.Windows.Forms.Label()
-            Me.HeightTextBox = New System.Windows.Forms.TextBox()
+            Me.L1DirettaTextBox = New System.Windows.Forms.TextBox()
             Me.HeightLabel = New System.Windows.Forms.Label()
             Me.T2DirettaTextBox = New System.Windows.Forms.TextBox()
             Me.T2Label = New System.Windows.Forms.Label()
             Me.TsDirettaTextBox = New System.Windows.Forms.TextBox()
-            Me.SettingsPanel = New System.Windows.Forms.Panel()
+            Me.GumbelDirettaPanel = New System.Windows.Forms.Panel()
             Me.TsLabel = New System.Windows.Forms.Label()
             Me.AlfaDirettaTextBox = New System.Windows.Forms.TextBox()
             Me.AlfaLabel = New System.Windows.Forms.Label()
@@ -85,8 +85,8 @@ Namespace UserControls
             Me.StatusProgressBar = New System.Windows.Forms.ToolStripProgressBar()
             Me.MainToolStrip = New System.Windows.Forms.ToolStrip()
             Me.RunToolButton = New System.Windows.Forms.ToolStripButton()
-            Me.ToolStripActionButton = New System.Windows.Forms.ToolStripButton()
-            Me.ExportToolButton = New System.Windows.Forms.ToolStripButton()
+            Me.StopToolStripButton = New System.Windows.Forms.ToolStripButton()
+            Me.ResetToolStripButton = New System.Windows.Forms.ToolStripButton()
             Me.MenuSeparator = New System.Windows.Forms.ToolStripSeparator()
             Me.HelpButton = New System.Windows.Forms.ToolStripButton()
             Me.ValidationProvider = New System.Windows.Forms.ErrorProvider(Me._components)
@@ -105,9 +105,9 @@ Namespace UserControls
             Me.SettingsGroup.SuspendLayout()
             Me.OutputTabPage.SuspendLayout()
             Me.OptionsGroup2.SuspendLayout()
-            Me.ChartPanel.SuspendLayout()
+            Me.TcevDirettaPanel.SuspendLayout()
             Me.ValuesGroupBox.SuspendLayout()
-            Me.SettingsPanel.SuspendLayout()
+            Me.GumbelDirettaPanel.SuspendLayout()
             Me.ParametersGroup.SuspendLayout()
             Me.MainTabs.SuspendLayout()
             Me.FirstTab.SuspendLayout()
@@ -188,11 +188,11 @@ Namespace UserControls
             '
             Me.OptionsGroup.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
                 Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-            Me.OptionsGroup.Controls.Add(Me.ThirdOptionRadio)
-            Me.OptionsGroup.Controls.Add(Me.FourthOptionRadio)
-            Me.OptionsGroup.Controls.Add(Me.FifthOptionRadio)
-            Me.OptionsGroup.Controls.Add(Me.FirstOptionRadio)
-            Me.OptionsGroup.Controls.Add(Me.SecondOptionRadio)
+            Me.OptionsGroup.Controls.Add(Me.Tcev0RadioButton)
+            Me.OptionsGroup.Controls.Add(Me.Tcev1RadioButton)
+            Me.OptionsGroup.Controls.Add(Me.Tcev2RadioButton)
+            Me.OptionsGroup.Controls.Add(Me.Tcev3RadioButton)
+            Me.OptionsGroup.Controls.Add(Me.GumbelRadioButton)
             Me.OptionsGroup.Location = New System.Drawing.Point(6, 6)
             Me.OptionsGroup.Name = StringTable.GetString(1082)
             Me.OptionsGroup.Size = New System.Drawing.Size(220, 90)
@@ -200,81 +200,81 @@ Namespace UserControls
             Me.OptionsGroup.TabStop = False
             Me.OptionsGroup.Text = StringTable.GetString(5358)
             '
-            'ThirdOptionRadio
+            'Tcev0RadioButton
             '
-            Me.ThirdOptionRadio.AutoSize = True
-            Me.HelpProvider.SetHelpKeyword(Me.ThirdOptionRadio, StringTable.GetString(5369))
-            Me.HelpProvider.SetHelpNavigator(Me.ThirdOptionRadio, System.Windows.Forms.HelpNavigator.Topic)
-            Me.ThirdOptionRadio.Location = New System.Drawing.Point(121, 65)
-            Me.ThirdOptionRadio.Name = StringTable.GetString(5382)
-            Me.HelpProvider.SetShowHelp(Me.ThirdOptionRadio, True)
-            Me.ThirdOptionRadio.Size = New System.Drawing.Size(95, 17)
-            Me.ThirdOptionRadio.TabIndex = 4
-            Me.ThirdOptionRadio.Text = StringTable.GetString(5399)
-            Me.ThirdOptionRadio.UseVisualStyleBackColor = True
+            Me.Tcev0RadioButton.AutoSize = True
+            Me.HelpProvider.SetHelpKeyword(Me.Tcev0RadioButton, StringTable.GetString(5369))
+            Me.HelpProvider.SetHelpNavigator(Me.Tcev0RadioButton, System.Windows.Forms.HelpNavigator.Topic)
+            Me.Tcev0RadioButton.Location = New System.Drawing.Point(121, 65)
+            Me.Tcev0RadioButton.Name = StringTable.GetString(5382)
+            Me.HelpProvider.SetShowHelp(Me.Tcev0RadioButton, True)
+            Me.Tcev0RadioButton.Size = New System.Drawing.Size(95, 17)
+            Me.Tcev0RadioButton.TabIndex = 4
+            Me.Tcev0RadioButton.Text = StringTable.GetString(5399)
+            Me.Tcev0RadioButton.UseVisualStyleBackColor = True
             '
-            'FourthOptionRadio
+            'Tcev1RadioButton
             '
-            Me.FourthOptionRadio.AutoSize = True
-            Me.HelpProvider.SetHelpKeyword(Me.FourthOptionRadio, StringTable.GetString(5414))
-            Me.HelpProvider.SetHelpNavigator(Me.FourthOptionRadio, System.Windows.Forms.HelpNavigator.Topic)
-            Me.FourthOptionRadio.Location = New System.Drawing.Point(121, 42)
-            Me.FourthOptionRadio.Name = StringTable.GetString(5427)
-            Me.HelpProvider.SetShowHelp(Me.FourthOptionRadio, True)
-            Me.FourthOptionRadio.Size = New System.Drawing.Size(95, 17)
-            Me.FourthOptionRadio.TabIndex = 3
-            Me.FourthOptionRadio.Text = StringTable.GetString(5444)
-            Me.FourthOptionRadio.UseVisualStyleBackColor = True
+            Me.Tcev1RadioButton.AutoSize = True
+            Me.HelpProvider.SetHelpKeyword(Me.Tcev1RadioButton, StringTable.GetString(5414))
+            Me.HelpProvider.SetHelpNavigator(Me.Tcev1RadioButton, System.Windows.Forms.HelpNavigator.Topic)
+            Me.Tcev1RadioButton.Location = New System.Drawing.Point(121, 42)
+            Me.Tcev1RadioButton.Name = StringTable.GetString(5427)
+            Me.HelpProvider.SetShowHelp(Me.Tcev1RadioButton, True)
+            Me.Tcev1RadioButton.Size = New System.Drawing.Size(95, 17)
+            Me.Tcev1RadioButton.TabIndex = 3
+            Me.Tcev1RadioButton.Text = StringTable.GetString(5444)
+            Me.Tcev1RadioButton.UseVisualStyleBackColor = True
             '
-            'FifthOptionRadio
+            'Tcev2RadioButton
             '
-            Me.FifthOptionRadio.AutoSize = True
-            Me.HelpProvider.SetHelpKeyword(Me.FifthOptionRadio, StringTable.GetString(5459))
-            Me.HelpProvider.SetHelpNavigator(Me.FifthOptionRadio, System.Windows.Forms.HelpNavigator.Topic)
-            Me.FifthOptionRadio.Location = New System.Drawing.Point(13, 65)
-            Me.FifthOptionRadio.Name = StringTable.GetString(5472)
-            Me.HelpProvider.SetShowHelp(Me.FifthOptionRadio, True)
-            Me.FifthOptionRadio.Size = New System.Drawing.Size(95, 17)
-            Me.FifthOptionRadio.TabIndex = 2
-            Me.FifthOptionRadio.Text = StringTable.GetString(5489)
-            Me.FifthOptionRadio.UseVisualStyleBackColor = True
+            Me.Tcev2RadioButton.AutoSize = True
+            Me.HelpProvider.SetHelpKeyword(Me.Tcev2RadioButton, StringTable.GetString(5459))
+            Me.HelpProvider.SetHelpNavigator(Me.Tcev2RadioButton, System.Windows.Forms.HelpNavigator.Topic)
+            Me.Tcev2RadioButton.Location = New System.Drawing.Point(13, 65)
+            Me.Tcev2RadioButton.Name = StringTable.GetString(5472)
+            Me.HelpProvider.SetShowHelp(Me.Tcev2RadioButton, True)
+            Me.Tcev2RadioButton.Size = New System.Drawing.Size(95, 17)
+            Me.Tcev2RadioButton.TabIndex = 2
+            Me.Tcev2RadioButton.Text = StringTable.GetString(5489)
+            Me.Tcev2RadioButton.UseVisualStyleBackColor = True
             '
-            'FirstOptionRadio
+            'Tcev3RadioButton
             '
-            Me.FirstOptionRadio.AutoSize = True
-            Me.HelpProvider.SetHelpKeyword(Me.FirstOptionRadio, StringTable.GetString(5504))
-            Me.HelpProvider.SetHelpNavigator(Me.FirstOptionRadio, System.Windows.Forms.HelpNavigator.Topic)
-            Me.FirstOptionRadio.Location = New System.Drawing.Point(13, 42)
-            Me.FirstOptionRadio.Name = StringTable.GetString(5517)
-            Me.HelpProvider.SetShowHelp(Me.FirstOptionRadio, True)
-            Me.FirstOptionRadio.Size = New System.Drawing.Size(95, 17)
-            Me.FirstOptionRadio.TabIndex = 1
-            Me.FirstOptionRadio.Text = StringTable.GetString(5534)
-            Me.FirstOptionRadio.UseVisualStyleBackColor = True
+            Me.Tcev3RadioButton.AutoSize = True
+            Me.HelpProvider.SetHelpKeyword(Me.Tcev3RadioButton, StringTable.GetString(5504))
+            Me.HelpProvider.SetHelpNavigator(Me.Tcev3RadioButton, System.Windows.Forms.HelpNavigator.Topic)
+            Me.Tcev3RadioButton.Location = New System.Drawing.Point(13, 42)
+            Me.Tcev3RadioButton.Name = StringTable.GetString(5517)
+            Me.HelpProvider.SetShowHelp(Me.Tcev3RadioButton, True)
+            Me.Tcev3RadioButton.Size = New System.Drawing.Size(95, 17)
+            Me.Tcev3RadioButton.TabIndex = 1
+            Me.Tcev3RadioButton.Text = StringTable.GetString(5534)
+            Me.Tcev3RadioButton.UseVisualStyleBackColor = True
             '
-            'SecondOptionRadio
+            'GumbelRadioButton
             '
-            Me.SecondOptionRadio.AutoSize = True
-            Me.SecondOptionRadio.Checked = True
-            Me.HelpProvider.SetHelpKeyword(Me.SecondOptionRadio, StringTable.GetString(5549))
-            Me.HelpProvider.SetHelpNavigator(Me.SecondOptionRadio, System.Windows.Forms.HelpNavigator.Topic)
-            Me.SecondOptionRadio.Location = New System.Drawing.Point(13, 19)
-            Me.SecondOptionRadio.Name = StringTable.GetString(5565)
-            Me.HelpProvider.SetShowHelp(Me.SecondOptionRadio, True)
-            Me.SecondOptionRadio.Size = New System.Drawing.Size(61, 17)
-            Me.SecondOptionRadio.TabIndex = 0
-            Me.SecondOptionRadio.TabStop = True
-            Me.SecondOptionRadio.Text = StringTable.GetString(5583)
-            Me.SecondOptionRadio.UseVisualStyleBackColor = True
+            Me.GumbelRadioButton.AutoSize = True
+            Me.GumbelRadioButton.Checked = True
+            Me.HelpProvider.SetHelpKeyword(Me.GumbelRadioButton, StringTable.GetString(5549))
+            Me.HelpProvider.SetHelpNavigator(Me.GumbelRadioButton, System.Windows.Forms.HelpNavigator.Topic)
+            Me.GumbelRadioButton.Location = New System.Drawing.Point(13, 19)
+            Me.GumbelRadioButton.Name = StringTable.GetString(5565)
+            Me.HelpProvider.SetShowHelp(Me.GumbelRadioButton, True)
+            Me.GumbelRadioButton.Size = New System.Drawing.Size(61, 17)
+            Me.GumbelRadioButton.TabIndex = 0
+            Me.GumbelRadioButton.TabStop = True
+            Me.GumbelRadioButton.Text = StringTable.GetString(5583)
+            Me.GumbelRadioButton.UseVisualStyleBackColor = True
             '
             'ResultGroup
             '
             Me.ResultGroup.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
                 Or System.Windows.Forms.AnchorStyles.Left) _
                 Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-            Me.ResultGroup.Controls.Add(Me.ConfirmButton)
-            Me.ResultGroup.Controls.Add(Me.FourthInputTextBox)
-            Me.ResultGroup.Controls.Add(Me.HintLabel)
+            Me.ResultGroup.Controls.Add(Me.SetDecButton)
+            Me.ResultGroup.Controls.Add(Me.MediaTextBox)
+            Me.ResultGroup.Controls.Add(Me.LabelMedia)
             Me.ResultGroup.Controls.Add(Me.LeftPanel)
             Me.ResultGroup.Controls.Add(Me.RightPanel)
             Me.ResultGroup.Location = New System.Drawing.Point(6, 103)
@@ -285,40 +285,40 @@ Namespace UserControls
             Me.ResultGroup.TabStop = False
             Me.ResultGroup.Text = StringTable.GetString(5590)
             '
-            'ConfirmButton
+            'SetDecButton
             '
-            Me.ConfirmButton.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-            Me.ConfirmButton.Enabled = False
-            Me.ConfirmButton.Location = New System.Drawing.Point(141, 242)
-            Me.ConfirmButton.Name = StringTable.GetString(5600)
-            Me.HelpProvider.SetShowHelp(Me.ConfirmButton, True)
-            Me.ConfirmButton.Size = New System.Drawing.Size(70, 23)
-            Me.ConfirmButton.TabIndex = 7
-            Me.ConfirmButton.Text = StringTable.GetString(61)
-            Me.HelpToolTip.SetToolTip(Me.ConfirmButton, StringTable.GetString(2660))
-            Me.ConfirmButton.UseVisualStyleBackColor = True
+            Me.SetDecButton.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+            Me.SetDecButton.Enabled = False
+            Me.SetDecButton.Location = New System.Drawing.Point(141, 242)
+            Me.SetDecButton.Name = StringTable.GetString(5600)
+            Me.HelpProvider.SetShowHelp(Me.SetDecButton, True)
+            Me.SetDecButton.Size = New System.Drawing.Size(70, 23)
+            Me.SetDecButton.TabIndex = 7
+            Me.SetDecButton.Text = StringTable.GetString(61)
+            Me.HelpToolTip.SetToolTip(Me.SetDecButton, StringTable.GetString(2660))
+            Me.SetDecButton.UseVisualStyleBackColor = True
             '
-            'FourthInputTextBox
+            'MediaTextBox
             '
-            Me.FourthInputTextBox.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
+            Me.MediaTextBox.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
                 Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-            Me.HelpProvider.SetHelpKeyword(Me.FourthInputTextBox, StringTable.GetString(5504))
-            Me.HelpProvider.SetHelpNavigator(Me.FourthInputTextBox, System.Windows.Forms.HelpNavigator.Topic)
-            Me.FourthInputTextBox.Location = New System.Drawing.Point(105, 216)
-            Me.FourthInputTextBox.Name = StringTable.GetString(4644)
-            Me.HelpProvider.SetShowHelp(Me.FourthInputTextBox, True)
-            Me.FourthInputTextBox.Size = New System.Drawing.Size(106, 20)
-            Me.FourthInputTextBox.TabIndex = 0
-            Me.FourthInputTextBox.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+            Me.HelpProvider.SetHelpKeyword(Me.MediaTextBox, StringTable.GetString(5504))
+            Me.HelpProvider.SetHelpNavigator(Me.MediaTextBox, System.Windows.Forms.HelpNavigator.Topic)
+            Me.MediaTextBox.Location = New System.Drawing.Point(105, 216)
+            Me.MediaTextBox.Name = StringTable.GetString(4644)
+            Me.HelpProvider.SetShowHelp(Me.MediaTextBox, True)
+            Me.MediaTextBox.Size = New System.Drawing.Size(106, 20)
+            Me.MediaTextBox.TabIndex = 0
+            Me.MediaTextBox.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
             '
-            'HintLabel
+            'LabelMedia
             '
-            Me.HintLabel.AutoSize = True
-            Me.HintLabel.Location = New System.Drawing.Point(10, 219)
-            Me.HintLabel.Name = StringTable.GetString(5613)
-            Me.HintLabel.Size = New System.Drawing.Size(71, 13)
-            Me.HintLabel.TabIndex = 1
-            Me.HintLabel.Text = StringTable.GetString(4630)
+            Me.LabelMedia.AutoSize = True
+            Me.LabelMedia.Location = New System.Drawing.Point(10, 219)
+            Me.LabelMedia.Name = StringTable.GetString(5613)
+            Me.LabelMedia.Size = New System.Drawing.Size(71, 13)
+            Me.LabelMedia.TabIndex = 1
+            Me.LabelMedia.Text = StringTable.GetString(4630)
             '
             'LeftPanel
             '
@@ -326,14 +326,14 @@ Namespace UserControls
                 Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
             Me.LeftPanel.Controls.Add(Me.TitleLabel)
             Me.LeftPanel.Controls.Add(Me.MaximumLabel)
-            Me.LeftPanel.Controls.Add(Me.ValueTextBox)
-            Me.LeftPanel.Controls.Add(Me.MinimumTextBox)
+            Me.LeftPanel.Controls.Add(Me.T1TextBox)
+            Me.LeftPanel.Controls.Add(Me.L2TextBox)
             Me.LeftPanel.Controls.Add(Me.MinimumLabel)
             Me.LeftPanel.Controls.Add(Me.FirstInputTextBox)
             Me.LeftPanel.Controls.Add(Me.ValueLabel)
             Me.LeftPanel.Controls.Add(Me.ThirdInputTextBox)
             Me.LeftPanel.Controls.Add(Me.UnitLabel)
-            Me.LeftPanel.Controls.Add(Me.MaximumTextBox)
+            Me.LeftPanel.Controls.Add(Me.T2TextBox)
             Me.LeftPanel.Controls.Add(Me.StepLabel)
             Me.LeftPanel.Controls.Add(Me.SecondInputTextBox)
             Me.HelpProvider.SetHelpKeyword(Me.LeftPanel, StringTable.GetString(5624))
@@ -362,31 +362,31 @@ Namespace UserControls
             Me.MaximumLabel.TabIndex = 2
             Me.MaximumLabel.Text = StringTable.GetString(5658)
             '
-            'ValueTextBox
+            'T1TextBox
             '
-            Me.ValueTextBox.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
+            Me.T1TextBox.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
                 Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-            Me.HelpProvider.SetHelpKeyword(Me.ValueTextBox, StringTable.GetString(5624))
-            Me.HelpProvider.SetHelpNavigator(Me.ValueTextBox, System.Windows.Forms.HelpNavigator.Topic)
-            Me.ValueTextBox.Location = New System.Drawing.Point(102, 102)
-            Me.ValueTextBox.Name = StringTable.GetString(5666)
-            Me.HelpProvider.SetShowHelp(Me.ValueTextBox, True)
-            Me.ValueTextBox.Size = New System.Drawing.Size(106, 20)
-            Me.ValueTextBox.TabIndex = 3
-            Me.ValueTextBox.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+            Me.HelpProvider.SetHelpKeyword(Me.T1TextBox, StringTable.GetString(5624))
+            Me.HelpProvider.SetHelpNavigator(Me.T1TextBox, System.Windows.Forms.HelpNavigator.Topic)
+            Me.T1TextBox.Location = New System.Drawing.Point(102, 102)
+            Me.T1TextBox.Name = StringTable.GetString(5666)
+            Me.HelpProvider.SetShowHelp(Me.T1TextBox, True)
+            Me.T1TextBox.Size = New System.Drawing.Size(106, 20)
+            Me.T1TextBox.TabIndex = 3
+            Me.T1TextBox.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
             '
-            'MinimumTextBox
+            'L2TextBox
             '
-            Me.MinimumTextBox.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
+            Me.L2TextBox.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
                 Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-            Me.HelpProvider.SetHelpKeyword(Me.MinimumTextBox, StringTable.GetString(5624))
-            Me.HelpProvider.SetHelpNavigator(Me.MinimumTextBox, System.Windows.Forms.HelpNavigator.Topic)
-            Me.MinimumTextBox.Location = New System.Drawing.Point(102, 128)
-            Me.MinimumTextBox.Name = StringTable.GetString(5676)
-            Me.HelpProvider.SetShowHelp(Me.MinimumTextBox, True)
-            Me.MinimumTextBox.Size = New System.Drawing.Size(106, 20)
-            Me.MinimumTextBox.TabIndex = 4
-            Me.MinimumTextBox.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+            Me.HelpProvider.SetHelpKeyword(Me.L2TextBox, StringTable.GetString(5624))
+            Me.HelpProvider.SetHelpNavigator(Me.L2TextBox, System.Windows.Forms.HelpNavigator.Topic)
+            Me.L2TextBox.Location = New System.Drawing.Point(102, 128)
+            Me.L2TextBox.Name = StringTable.GetString(5676)
+            Me.HelpProvider.SetShowHelp(Me.L2TextBox, True)
+            Me.L2TextBox.Size = New System.Drawing.Size(106, 20)
+            Me.L2TextBox.TabIndex = 4
+            Me.L2TextBox.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
             '
             'MinimumLabel
             '
@@ -441,18 +441,18 @@ Namespace UserControls
             Me.UnitLabel.TabIndex = 2
             Me.UnitLabel.Text = StringTable.GetString(5720)
             '
-            'MaximumTextBox
+            'T2TextBox
             '
-            Me.MaximumTextBox.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
+            Me.T2TextBox.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
                 Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-            Me.HelpProvider.SetHelpKeyword(Me.MaximumTextBox, StringTable.GetString(5624))
-            Me.HelpProvider.SetHelpNavigator(Me.MaximumTextBox, System.Windows.Forms.HelpNavigator.Topic)
-            Me.MaximumTextBox.Location = New System.Drawing.Point(102, 154)
-            Me.MaximumTextBox.Name = StringTable.GetString(5726)
-            Me.HelpProvider.SetShowHelp(Me.MaximumTextBox, True)
-            Me.MaximumTextBox.Size = New System.Drawing.Size(106, 20)
-            Me.MaximumTextBox.TabIndex = 5
-            Me.MaximumTextBox.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+            Me.HelpProvider.SetHelpKeyword(Me.T2TextBox, StringTable.GetString(5624))
+            Me.HelpProvider.SetHelpNavigator(Me.T2TextBox, System.Windows.Forms.HelpNavigator.Topic)
+            Me.T2TextBox.Location = New System.Drawing.Point(102, 154)
+            Me.T2TextBox.Name = StringTable.GetString(5726)
+            Me.HelpProvider.SetShowHelp(Me.T2TextBox, True)
+            Me.T2TextBox.Size = New System.Drawing.Size(106, 20)
+            Me.T2TextBox.TabIndex = 5
+            Me.T2TextBox.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
             '
             'StepLabel
             '
@@ -482,9 +482,9 @@ Namespace UserControls
                 Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
             Me.RightPanel.Controls.Add(Me.SettingsGroup)
             Me.RightPanel.Controls.Add(Me.NoteLabel)
-            Me.RightPanel.Controls.Add(Me.ExtraTextBox)
+            Me.RightPanel.Controls.Add(Me.AlfaTextBox)
             Me.RightPanel.Controls.Add(Me.DescriptionLabel)
-            Me.RightPanel.Controls.Add(Me.NoteTextBox)
+            Me.RightPanel.Controls.Add(Me.EpsilonTextBox)
             Me.HelpProvider.SetHelpKeyword(Me.RightPanel, StringTable.GetString(5549))
             Me.HelpProvider.SetHelpNavigator(Me.RightPanel, System.Windows.Forms.HelpNavigator.Topic)
             Me.RightPanel.Location = New System.Drawing.Point(3, 19)
@@ -543,19 +543,19 @@ Namespace UserControls
             Me.NoteLabel.TabIndex = 1
             Me.NoteLabel.Text = StringTable.GetString(5872)
             '
-            'ExtraTextBox
+            'AlfaTextBox
             '
-            Me.ExtraTextBox.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
+            Me.AlfaTextBox.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
                 Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-            Me.HelpProvider.SetHelpKeyword(Me.ExtraTextBox, StringTable.GetString(5549))
-            Me.HelpProvider.SetHelpNavigator(Me.ExtraTextBox, System.Windows.Forms.HelpNavigator.Topic)
-            Me.ExtraTextBox.Location = New System.Drawing.Point(102, 103)
-            Me.ExtraTextBox.Name = StringTable.GetString(5877)
-            Me.ExtraTextBox.ReadOnly = True
-            Me.HelpProvider.SetShowHelp(Me.ExtraTextBox, True)
-            Me.ExtraTextBox.Size = New System.Drawing.Size(106, 20)
-            Me.ExtraTextBox.TabIndex = 0
-            Me.ExtraTextBox.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+            Me.HelpProvider.SetHelpKeyword(Me.AlfaTextBox, StringTable.GetString(5549))
+            Me.HelpProvider.SetHelpNavigator(Me.AlfaTextBox, System.Windows.Forms.HelpNavigator.Topic)
+            Me.AlfaTextBox.Location = New System.Drawing.Point(102, 103)
+            Me.AlfaTextBox.Name = StringTable.GetString(5877)
+            Me.AlfaTextBox.ReadOnly = True
+            Me.HelpProvider.SetShowHelp(Me.AlfaTextBox, True)
+            Me.AlfaTextBox.Size = New System.Drawing.Size(106, 20)
+            Me.AlfaTextBox.TabIndex = 0
+            Me.AlfaTextBox.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
             '
             'DescriptionLabel
             '
@@ -566,19 +566,19 @@ Namespace UserControls
             Me.DescriptionLabel.TabIndex = 1
             Me.DescriptionLabel.Text = StringTable.GetString(5889)
             '
-            'NoteTextBox
+            'EpsilonTextBox
             '
-            Me.NoteTextBox.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
+            Me.EpsilonTextBox.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
                 Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-            Me.HelpProvider.SetHelpKeyword(Me.NoteTextBox, StringTable.GetString(5549))
-            Me.HelpProvider.SetHelpNavigator(Me.NoteTextBox, System.Windows.Forms.HelpNavigator.Topic)
-            Me.NoteTextBox.Location = New System.Drawing.Point(102, 129)
-            Me.NoteTextBox.Name = StringTable.GetString(5897)
-            Me.NoteTextBox.ReadOnly = True
-            Me.HelpProvider.SetShowHelp(Me.NoteTextBox, True)
-            Me.NoteTextBox.Size = New System.Drawing.Size(106, 20)
-            Me.NoteTextBox.TabIndex = 0
-            Me.NoteTextBox.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+            Me.HelpProvider.SetHelpKeyword(Me.EpsilonTextBox, StringTable.GetString(5549))
+            Me.HelpProvider.SetHelpNavigator(Me.EpsilonTextBox, System.Windows.Forms.HelpNavigator.Topic)
+            Me.EpsilonTextBox.Location = New System.Drawing.Point(102, 129)
+            Me.EpsilonTextBox.Name = StringTable.GetString(5897)
+            Me.EpsilonTextBox.ReadOnly = True
+            Me.HelpProvider.SetShowHelp(Me.EpsilonTextBox, True)
+            Me.EpsilonTextBox.Size = New System.Drawing.Size(106, 20)
+            Me.EpsilonTextBox.TabIndex = 0
+            Me.EpsilonTextBox.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
             '
             'OutputTabPage
             '
@@ -600,8 +600,8 @@ Namespace UserControls
             Me.OptionsGroup2.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
                 Or System.Windows.Forms.AnchorStyles.Left) _
                 Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-            Me.OptionsGroup2.Controls.Add(Me.ChartPanel)
-            Me.OptionsGroup2.Controls.Add(Me.SettingsPanel)
+            Me.OptionsGroup2.Controls.Add(Me.TcevDirettaPanel)
+            Me.OptionsGroup2.Controls.Add(Me.GumbelDirettaPanel)
             Me.OptionsGroup2.Location = New System.Drawing.Point(7, 62)
             Me.OptionsGroup2.Name = StringTable.GetString(5968)
             Me.OptionsGroup2.Size = New System.Drawing.Size(219, 309)
@@ -609,38 +609,38 @@ Namespace UserControls
             Me.OptionsGroup2.TabStop = False
             Me.OptionsGroup2.Text = StringTable.GetString(5590)
             '
-            'ChartPanel
+            'TcevDirettaPanel
             '
-            Me.ChartPanel.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
+            Me.TcevDirettaPanel.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
                 Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-            Me.ChartPanel.Controls.Add(Me.ValuesGroupBox)
-            Me.ChartPanel.Controls.Add(Me.TitleLabel2)
-            Me.ChartPanel.Controls.Add(Me.UnitsLabel)
-            Me.ChartPanel.Controls.Add(Me.ThresholdTextBox)
-            Me.ChartPanel.Controls.Add(Me.DepthTextBox)
-            Me.ChartPanel.Controls.Add(Me.DepthLabel)
-            Me.ChartPanel.Controls.Add(Me.WidthTextBox)
-            Me.ChartPanel.Controls.Add(Me.WidthLabel)
-            Me.ChartPanel.Controls.Add(Me.HeightTextBox)
-            Me.ChartPanel.Controls.Add(Me.HeightLabel)
-            Me.ChartPanel.Controls.Add(Me.T2DirettaTextBox)
-            Me.ChartPanel.Controls.Add(Me.T2Label)
-            Me.ChartPanel.Controls.Add(Me.TsDirettaTextBox)
-            Me.HelpProvider.SetHelpKeyword(Me.ChartPanel, StringTable.GetString(5978))
-            Me.HelpProvider.SetHelpNavigator(Me.ChartPanel, System.Windows.Forms.HelpNavigator.Topic)
-            Me.ChartPanel.Location = New System.Drawing.Point(7, 14)
-            Me.ChartPanel.Name = StringTable.GetString(6001)
-            Me.HelpProvider.SetShowHelp(Me.ChartPanel, True)
-            Me.ChartPanel.Size = New System.Drawing.Size(206, 283)
-            Me.ChartPanel.TabIndex = 0
+            Me.TcevDirettaPanel.Controls.Add(Me.ValuesGroupBox)
+            Me.TcevDirettaPanel.Controls.Add(Me.TitleLabel2)
+            Me.TcevDirettaPanel.Controls.Add(Me.UnitsLabel)
+            Me.TcevDirettaPanel.Controls.Add(Me.T1DirettaTextBox)
+            Me.TcevDirettaPanel.Controls.Add(Me.L2DirettaTextBox)
+            Me.TcevDirettaPanel.Controls.Add(Me.DepthLabel)
+            Me.TcevDirettaPanel.Controls.Add(Me.LsDirettaTextBox)
+            Me.TcevDirettaPanel.Controls.Add(Me.WidthLabel)
+            Me.TcevDirettaPanel.Controls.Add(Me.L1DirettaTextBox)
+            Me.TcevDirettaPanel.Controls.Add(Me.HeightLabel)
+            Me.TcevDirettaPanel.Controls.Add(Me.T2DirettaTextBox)
+            Me.TcevDirettaPanel.Controls.Add(Me.T2Label)
+            Me.TcevDirettaPanel.Controls.Add(Me.TsDirettaTextBox)
+            Me.HelpProvider.SetHelpKeyword(Me.TcevDirettaPanel, StringTable.GetString(5978))
+            Me.HelpProvider.SetHelpNavigator(Me.TcevDirettaPanel, System.Windows.Forms.HelpNavigator.Topic)
+            Me.TcevDirettaPanel.Location = New System.Drawing.Point(7, 14)
+            Me.TcevDirettaPanel.Name = StringTable.GetString(6001)
+            Me.HelpProvider.SetShowHelp(Me.TcevDirettaPanel, True)
+            Me.TcevDirettaPanel.Size = New System.Drawing.Size(206, 283)
+            Me.TcevDirettaPanel.TabIndex = 0
             '
             'ValuesGroupBox
             '
             Me.ValuesGroupBox.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
                 Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-            Me.ValuesGroupBox.Controls.Add(Me.ReturnPeriodRadio)
-            Me.ValuesGroupBox.Controls.Add(Me.ScenarioRadio)
-            Me.ValuesGroupBox.Controls.Add(Me.DurationRadio)
+            Me.ValuesGroupBox.Controls.Add(Me.SeriePar1RadioButton)
+            Me.ValuesGroupBox.Controls.Add(Me.SeriePar2RadioButton)
+            Me.ValuesGroupBox.Controls.Add(Me.SeriePar3RadioButton)
             Me.ValuesGroupBox.Location = New System.Drawing.Point(6, 3)
             Me.ValuesGroupBox.Name = StringTable.GetString(6018)
             Me.ValuesGroupBox.Size = New System.Drawing.Size(197, 92)
@@ -648,46 +648,46 @@ Namespace UserControls
             Me.ValuesGroupBox.TabStop = False
             Me.ValuesGroupBox.Text = StringTable.GetString(6028)
             '
-            'ReturnPeriodRadio
+            'SeriePar1RadioButton
             '
-            Me.ReturnPeriodRadio.AutoSize = True
-            Me.ReturnPeriodRadio.Checked = True
-            Me.HelpProvider.SetHelpKeyword(Me.ReturnPeriodRadio, StringTable.GetString(5978))
-            Me.HelpProvider.SetHelpNavigator(Me.ReturnPeriodRadio, System.Windows.Forms.HelpNavigator.Topic)
-            Me.ReturnPeriodRadio.Location = New System.Drawing.Point(11, 19)
-            Me.ReturnPeriodRadio.Name = StringTable.GetString(6043)
-            Me.HelpProvider.SetShowHelp(Me.ReturnPeriodRadio, True)
-            Me.ReturnPeriodRadio.Size = New System.Drawing.Size(89, 17)
-            Me.ReturnPeriodRadio.TabIndex = 0
-            Me.ReturnPeriodRadio.TabStop = True
-            Me.ReturnPeriodRadio.Text = StringTable.GetString(6064)
-            Me.ReturnPeriodRadio.UseVisualStyleBackColor = True
+            Me.SeriePar1RadioButton.AutoSize = True
+            Me.SeriePar1RadioButton.Checked = True
+            Me.HelpProvider.SetHelpKeyword(Me.SeriePar1RadioButton, StringTable.GetString(5978))
+            Me.HelpProvider.SetHelpNavigator(Me.SeriePar1RadioButton, System.Windows.Forms.HelpNavigator.Topic)
+            Me.SeriePar1RadioButton.Location = New System.Drawing.Point(11, 19)
+            Me.SeriePar1RadioButton.Name = StringTable.GetString(6043)
+            Me.HelpProvider.SetShowHelp(Me.SeriePar1RadioButton, True)
+            Me.SeriePar1RadioButton.Size = New System.Drawing.Size(89, 17)
+            Me.SeriePar1RadioButton.TabIndex = 0
+            Me.SeriePar1RadioButton.TabStop = True
+            Me.SeriePar1RadioButton.Text = StringTable.GetString(6064)
+            Me.SeriePar1RadioButton.UseVisualStyleBackColor = True
             '
-            'ScenarioRadio
+            'SeriePar2RadioButton
             '
-            Me.ScenarioRadio.AutoSize = True
-            Me.HelpProvider.SetHelpKeyword(Me.ScenarioRadio, StringTable.GetString(5978))
-            Me.HelpProvider.SetHelpNavigator(Me.ScenarioRadio, System.Windows.Forms.HelpNavigator.Topic)
-            Me.ScenarioRadio.Location = New System.Drawing.Point(11, 42)
-            Me.ScenarioRadio.Name = StringTable.GetString(6079)
-            Me.HelpProvider.SetShowHelp(Me.ScenarioRadio, True)
-            Me.ScenarioRadio.Size = New System.Drawing.Size(93, 17)
-            Me.ScenarioRadio.TabIndex = 0
-            Me.ScenarioRadio.Text = StringTable.GetString(6100)
-            Me.ScenarioRadio.UseVisualStyleBackColor = True
+            Me.SeriePar2RadioButton.AutoSize = True
+            Me.HelpProvider.SetHelpKeyword(Me.SeriePar2RadioButton, StringTable.GetString(5978))
+            Me.HelpProvider.SetHelpNavigator(Me.SeriePar2RadioButton, System.Windows.Forms.HelpNavigator.Topic)
+            Me.SeriePar2RadioButton.Location = New System.Drawing.Point(11, 42)
+            Me.SeriePar2RadioButton.Name = StringTable.GetString(6079)
+            Me.HelpProvider.SetShowHelp(Me.SeriePar2RadioButton, True)
+            Me.SeriePar2RadioButton.Size = New System.Drawing.Size(93, 17)
+            Me.SeriePar2RadioButton.TabIndex = 0
+            Me.SeriePar2RadioButton.Text = StringTable.GetString(6100)
+            Me.SeriePar2RadioButton.UseVisualStyleBackColor = True
             '
-            'DurationRadio
+            'SeriePar3RadioButton
             '
-            Me.DurationRadio.AutoSize = True
-            Me.HelpProvider.SetHelpKeyword(Me.DurationRadio, StringTable.GetString(5978))
-            Me.HelpProvider.SetHelpNavigator(Me.DurationRadio, System.Windows.Forms.HelpNavigator.Topic)
-            Me.DurationRadio.Location = New System.Drawing.Point(11, 65)
-            Me.DurationRadio.Name = StringTable.GetString(6115)
-            Me.HelpProvider.SetShowHelp(Me.DurationRadio, True)
-            Me.DurationRadio.Size = New System.Drawing.Size(158, 17)
-            Me.DurationRadio.TabIndex = 0
-            Me.DurationRadio.Text = StringTable.GetString(6136)
-            Me.DurationRadio.UseVisualStyleBackColor = True
+            Me.SeriePar3RadioButton.AutoSize = True
+            Me.HelpProvider.SetHelpKeyword(Me.SeriePar3RadioButton, StringTable.GetString(5978))
+            Me.HelpProvider.SetHelpNavigator(Me.SeriePar3RadioButton, System.Windows.Forms.HelpNavigator.Topic)
+            Me.SeriePar3RadioButton.Location = New System.Drawing.Point(11, 65)
+            Me.SeriePar3RadioButton.Name = StringTable.GetString(6115)
+            Me.HelpProvider.SetShowHelp(Me.SeriePar3RadioButton, True)
+            Me.SeriePar3RadioButton.Size = New System.Drawing.Size(158, 17)
+            Me.SeriePar3RadioButton.TabIndex = 0
+            Me.SeriePar3RadioButton.Text = StringTable.GetString(6136)
+            Me.SeriePar3RadioButton.UseVisualStyleBackColor = True
             '
             'TitleLabel2
             '
@@ -707,31 +707,31 @@ Namespace UserControls
             Me.UnitsLabel.TabIndex = 14
             Me.UnitsLabel.Text = StringTable.GetString(5658)
             '
-            'ThresholdTextBox
+            'T1DirettaTextBox
             '
-            Me.ThresholdTextBox.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
+            Me.T1DirettaTextBox.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
                 Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-            Me.HelpProvider.SetHelpKeyword(Me.ThresholdTextBox, StringTable.GetString(5978))
-            Me.HelpProvider.SetHelpNavigator(Me.ThresholdTextBox, System.Windows.Forms.HelpNavigator.Topic)
-            Me.ThresholdTextBox.Location = New System.Drawing.Point(108, 189)
-            Me.ThresholdTextBox.Name = StringTable.GetString(6175)
-            Me.HelpProvider.SetShowHelp(Me.ThresholdTextBox, True)
-            Me.ThresholdTextBox.Size = New System.Drawing.Size(95, 20)
-            Me.ThresholdTextBox.TabIndex = 3
-            Me.ThresholdTextBox.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+            Me.HelpProvider.SetHelpKeyword(Me.T1DirettaTextBox, StringTable.GetString(5978))
+            Me.HelpProvider.SetHelpNavigator(Me.T1DirettaTextBox, System.Windows.Forms.HelpNavigator.Topic)
+            Me.T1DirettaTextBox.Location = New System.Drawing.Point(108, 189)
+            Me.T1DirettaTextBox.Name = StringTable.GetString(6175)
+            Me.HelpProvider.SetShowHelp(Me.T1DirettaTextBox, True)
+            Me.T1DirettaTextBox.Size = New System.Drawing.Size(95, 20)
+            Me.T1DirettaTextBox.TabIndex = 3
+            Me.T1DirettaTextBox.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
             '
-            'DepthTextBox
+            'L2DirettaTextBox
             '
-            Me.DepthTextBox.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
+            Me.L2DirettaTextBox.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
                 Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-            Me.HelpProvider.SetHelpKeyword(Me.DepthTextBox, StringTable.GetString(5978))
-            Me.HelpProvider.SetHelpNavigator(Me.DepthTextBox, System.Windows.Forms.HelpNavigator.Topic)
-            Me.DepthTextBox.Location = New System.Drawing.Point(108, 215)
-            Me.DepthTextBox.Name = StringTable.GetString(6192)
-            Me.HelpProvider.SetShowHelp(Me.DepthTextBox, True)
-            Me.DepthTextBox.Size = New System.Drawing.Size(95, 20)
-            Me.DepthTextBox.TabIndex = 4
-            Me.DepthTextBox.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+            Me.HelpProvider.SetHelpKeyword(Me.L2DirettaTextBox, StringTable.GetString(5978))
+            Me.HelpProvider.SetHelpNavigator(Me.L2DirettaTextBox, System.Windows.Forms.HelpNavigator.Topic)
+            Me.L2DirettaTextBox.Location = New System.Drawing.Point(108, 215)
+            Me.L2DirettaTextBox.Name = StringTable.GetString(6192)
+            Me.HelpProvider.SetShowHelp(Me.L2DirettaTextBox, True)
+            Me.L2DirettaTextBox.Size = New System.Drawing.Size(95, 20)
+            Me.L2DirettaTextBox.TabIndex = 4
+            Me.L2DirettaTextBox.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
             '
             'DepthLabel
             '
@@ -742,18 +742,18 @@ Namespace UserControls
             Me.DepthLabel.TabIndex = 12
             Me.DepthLabel.Text = StringTable.GetString(5686)
             '
-            'WidthTextBox
+            'LsDirettaTextBox
             '
-            Me.WidthTextBox.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
+            Me.LsDirettaTextBox.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
                 Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-            Me.HelpProvider.SetHelpKeyword(Me.WidthTextBox, StringTable.GetString(5978))
-            Me.HelpProvider.SetHelpNavigator(Me.WidthTextBox, System.Windows.Forms.HelpNavigator.Topic)
-            Me.WidthTextBox.Location = New System.Drawing.Point(108, 101)
-            Me.WidthTextBox.Name = StringTable.GetString(6217)
-            Me.HelpProvider.SetShowHelp(Me.WidthTextBox, True)
-            Me.WidthTextBox.Size = New System.Drawing.Size(95, 20)
-            Me.WidthTextBox.TabIndex = 0
-            Me.WidthTextBox.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+            Me.HelpProvider.SetHelpKeyword(Me.LsDirettaTextBox, StringTable.GetString(5978))
+            Me.HelpProvider.SetHelpNavigator(Me.LsDirettaTextBox, System.Windows.Forms.HelpNavigator.Topic)
+            Me.LsDirettaTextBox.Location = New System.Drawing.Point(108, 101)
+            Me.LsDirettaTextBox.Name = StringTable.GetString(6217)
+            Me.HelpProvider.SetShowHelp(Me.LsDirettaTextBox, True)
+            Me.LsDirettaTextBox.Size = New System.Drawing.Size(95, 20)
+            Me.LsDirettaTextBox.TabIndex = 0
+            Me.LsDirettaTextBox.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
             '
             'WidthLabel
             '
@@ -764,18 +764,18 @@ Namespace UserControls
             Me.WidthLabel.TabIndex = 13
             Me.WidthLabel.Text = StringTable.GetString(5702)
             '
-            'HeightTextBox
+            'L1DirettaTextBox
             '
-            Me.HeightTextBox.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
+            Me.L1DirettaTextBox.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
                 Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-            Me.HelpProvider.SetHelpKeyword(Me.HeightTextBox, StringTable.GetString(5978))
-            Me.HelpProvider.SetHelpNavigator(Me.HeightTextBox, System.Windows.Forms.HelpNavigator.Topic)
-            Me.HeightTextBox.Location = New System.Drawing.Point(108, 163)
-            Me.HeightTextBox.Name = StringTable.GetString(6242)
-            Me.HelpProvider.SetShowHelp(Me.HeightTextBox, True)
-            Me.HeightTextBox.Size = New System.Drawing.Size(95, 20)
-            Me.HeightTextBox.TabIndex = 2
-            Me.HeightTextBox.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+            Me.HelpProvider.SetHelpKeyword(Me.L1DirettaTextBox, StringTable.GetString(5978))
+            Me.HelpProvider.SetHelpNavigator(Me.L1DirettaTextBox, System.Windows.Forms.HelpNavigator.Topic)
+            Me.L1DirettaTextBox.Location = New System.Drawing.Point(108, 163)
+            Me.L1DirettaTextBox.Name = StringTable.GetString(6242)
+            Me.HelpProvider.SetShowHelp(Me.L1DirettaTextBox, True)
+            Me.L1DirettaTextBox.Size = New System.Drawing.Size(95, 20)
+            Me.L1DirettaTextBox.TabIndex = 2
+            Me.L1DirettaTextBox.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
             '
             'HeightLabel
             '
@@ -821,21 +821,21 @@ Namespace UserControls
             Me.TsDirettaTextBox.TabIndex = 1
             Me.TsDirettaTextBox.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
             '
-            'SettingsPanel
+            'GumbelDirettaPanel
             '
-            Me.SettingsPanel.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
+            Me.GumbelDirettaPanel.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
                 Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-            Me.SettingsPanel.Controls.Add(Me.TsLabel)
-            Me.SettingsPanel.Controls.Add(Me.AlfaDirettaTextBox)
-            Me.SettingsPanel.Controls.Add(Me.AlfaLabel)
-            Me.SettingsPanel.Controls.Add(Me.EpsilonDirettaTextBox)
-            Me.HelpProvider.SetHelpKeyword(Me.SettingsPanel, StringTable.GetString(6309))
-            Me.HelpProvider.SetHelpNavigator(Me.SettingsPanel, System.Windows.Forms.HelpNavigator.Topic)
-            Me.SettingsPanel.Location = New System.Drawing.Point(8, 15)
-            Me.SettingsPanel.Name = StringTable.GetString(6329)
-            Me.HelpProvider.SetShowHelp(Me.SettingsPanel, True)
-            Me.SettingsPanel.Size = New System.Drawing.Size(206, 283)
-            Me.SettingsPanel.TabIndex = 1
+            Me.GumbelDirettaPanel.Controls.Add(Me.TsLabel)
+            Me.GumbelDirettaPanel.Controls.Add(Me.AlfaDirettaTextBox)
+            Me.GumbelDirettaPanel.Controls.Add(Me.AlfaLabel)
+            Me.GumbelDirettaPanel.Controls.Add(Me.EpsilonDirettaTextBox)
+            Me.HelpProvider.SetHelpKeyword(Me.GumbelDirettaPanel, StringTable.GetString(6309))
+            Me.HelpProvider.SetHelpNavigator(Me.GumbelDirettaPanel, System.Windows.Forms.HelpNavigator.Topic)
+            Me.GumbelDirettaPanel.Location = New System.Drawing.Point(8, 15)
+            Me.GumbelDirettaPanel.Name = StringTable.GetString(6329)
+            Me.HelpProvider.SetShowHelp(Me.GumbelDirettaPanel, True)
+            Me.GumbelDirettaPanel.Size = New System.Drawing.Size(206, 283)
+            Me.GumbelDirettaPanel.TabIndex = 1
             '
             'TsLabel
             '
@@ -1040,7 +1040,7 @@ Namespace UserControls
             'MainToolStrip
             '
             Me.MainToolStrip.ImageScalingSize = New System.Drawing.Size(32, 32)
-            Me.MainToolStrip.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.RunToolButton, Me.ToolStripActionButton, Me.ExportToolButton, Me.MenuSeparator, Me.HelpButton})
+            Me.MainToolStrip.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.RunToolButton, Me.StopToolStripButton, Me.ResetToolStripButton, Me.MenuSeparator, Me.HelpButton})
             Me.MainToolStrip.Location = New System.Drawing.Point(0, 0)
             Me.MainToolStrip.Name = StringTable.GetString(6693)
             Me.MainToolStrip.Size = New System.Drawing.Size(750, 39)
@@ -1057,25 +1057,25 @@ Namespace UserControls
             Me.RunToolButton.Text = StringTable.GetString(5342)
             Me.RunToolButton.ToolTipText = StringTable.GetString(6725)
             '
-            'ToolStripActionButton
+            'StopToolStripButton
             '
-            Me.ToolStripActionButton.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
-            Me.ToolStripActionButton.Image = Global.DormeTo.HydrologicRisk.Tcev.My.Resources.Resources.Bitmap17
-            Me.ToolStripActionButton.ImageTransparentColor = System.Drawing.Color.Magenta
-            Me.ToolStripActionButton.Name = StringTable.GetString(6747)
-            Me.ToolStripActionButton.Size = New System.Drawing.Size(36, 36)
-            Me.ToolStripActionButton.Text = StringTable.GetString(6767)
-            Me.ToolStripActionButton.ToolTipText = StringTable.GetString(6784)
+            Me.StopToolStripButton.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+            Me.StopToolStripButton.Image = Global.DormeTo.HydrologicRisk.Tcev.My.Resources.Resources.Bitmap17
+            Me.StopToolStripButton.ImageTransparentColor = System.Drawing.Color.Magenta
+            Me.StopToolStripButton.Name = StringTable.GetString(6747)
+            Me.StopToolStripButton.Size = New System.Drawing.Size(36, 36)
+            Me.StopToolStripButton.Text = StringTable.GetString(6767)
+            Me.StopToolStripButton.ToolTipText = StringTable.GetString(6784)
             '
-            'ExportToolButton
+            'ResetToolStripButton
             '
-            Me.ExportToolButton.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
-            Me.ExportToolButton.Image = Global.DormeTo.HydrologicRisk.Tcev.My.Resources.Resources.Bitmap13
-            Me.ExportToolButton.ImageTransparentColor = System.Drawing.Color.Magenta
-            Me.ExportToolButton.Name = StringTable.GetString(6808)
-            Me.ExportToolButton.Size = New System.Drawing.Size(36, 36)
-            Me.ExportToolButton.Text = StringTable.GetString(4337)
-            Me.ExportToolButton.ToolTipText = StringTable.GetString(6829)
+            Me.ResetToolStripButton.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+            Me.ResetToolStripButton.Image = Global.DormeTo.HydrologicRisk.Tcev.My.Resources.Resources.Bitmap13
+            Me.ResetToolStripButton.ImageTransparentColor = System.Drawing.Color.Magenta
+            Me.ResetToolStripButton.Name = StringTable.GetString(6808)
+            Me.ResetToolStripButton.Size = New System.Drawing.Size(36, 36)
+            Me.ResetToolStripButton.Text = StringTable.GetString(4337)
+            Me.ResetToolStripButton.ToolTipText = StringTable.GetString(6829)
             '
             'MenuSeparator
             '
@@ -1126,12 +1126,12 @@ Namespace UserControls
             Me.SettingsGroup.PerformLayout()
             Me.OutputTabPage.ResumeLayout(False)
             Me.OptionsGroup2.ResumeLayout(False)
-            Me.ChartPanel.ResumeLayout(False)
-            Me.ChartPanel.PerformLayout()
+            Me.TcevDirettaPanel.ResumeLayout(False)
+            Me.TcevDirettaPanel.PerformLayout()
             Me.ValuesGroupBox.ResumeLayout(False)
             Me.ValuesGroupBox.PerformLayout()
-            Me.SettingsPanel.ResumeLayout(False)
-            Me.SettingsPanel.PerformLayout()
+            Me.GumbelDirettaPanel.ResumeLayout(False)
+            Me.GumbelDirettaPanel.PerformLayout()
             Me.ParametersGroup.ResumeLayout(False)
             Me.ParametersGroup.PerformLayout()
             Me.MainTabs.ResumeLayout(False)

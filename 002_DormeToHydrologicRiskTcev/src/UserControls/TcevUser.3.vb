@@ -4,9 +4,6 @@ Namespace UserControls
 Partial Public Class TcevUser
     Inherits System.Windows.Forms.UserControl
 
-    Friend WithEvents T2Label As System.Windows.Forms.Label
-    Friend WithEvents TsLabel As System.Windows.Forms.Label
-    Friend WithEvents ValuesGroupBox As System.Windows.Forms.GroupBox
 
     Public ReadOnly Property StatTcev() As Tcev
         Get
@@ -21,13 +18,13 @@ Partial Public Class TcevUser
         Application.EnableVisualStyles()
         RefreshStimaStatus()
         ' The action button stays off until a run is started.
-        ToolStripActionButton.Enabled = False
+        StopToolStripButton.Enabled = False
         RunToolButton.Enabled = True
         Calculations.UpdateInfo(TipoDistribuzione.TCEV)
 
     End Sub
 
-    Private Sub OnGumbelRadioChecked(sender As Object, e As EventArgs) Handles SecondOptionRadio.CheckedChanged
+    Private Sub OnGumbelRadioChecked(sender As Object, e As EventArgs) Handles GumbelRadioButton.CheckedChanged
 
         Dim check = DirectCast(sender, RadioButton).Checked
 
@@ -37,8 +34,8 @@ Partial Public Class TcevUser
 
             RightPanel.Visible = True
             LeftPanel.Visible = False
-            FourthInputTextBox.Visible = False
-            HintLabel.Visible = False
+            MediaTextBox.Visible = False
+            LabelMedia.Visible = False
             ' Results from the previous distribution would not match the new inputs.
             ClearResultFields()
             Calculations.UpdateInfo(TipoDistribuzione.Gumbel)
@@ -50,7 +47,7 @@ Partial Public Class TcevUser
     ''' <summary>
     ''' Shared by two radios; sender tells them apart below.
     ''' </summary>
-    Private Sub OnTcevRadioChecked(sender As Object, e As EventArgs) Handles FirstOptionRadio.CheckedChanged, FifthOptionRadio.CheckedChanged
+    Private Sub OnTcevRadioChecked(sender As Object, e As EventArgs) Handles Tcev3RadioButton.CheckedChanged, Tcev2RadioButton.CheckedChanged
 
         Dim check = DirectCast(sender, RadioButton).Checked
 
@@ -62,13 +59,13 @@ Partial Public Class TcevUser
             SecondInputTextBox.ReadOnly = False
             ThirdInputTextBox.ReadOnly = False
             ' Value, minimum and maximum are results, so the user cannot type into them.
-            ValueTextBox.ReadOnly = True
-            MinimumTextBox.ReadOnly = True
-            MaximumTextBox.ReadOnly = True
-            ' Only FirstOptionRadio uses the fourth input and its hint; FifthOptionRadio hides
+            T1TextBox.ReadOnly = True
+            L2TextBox.ReadOnly = True
+            T2TextBox.ReadOnly = True
+            ' Only Tcev3RadioButton uses the fourth input and its hint; Tcev2RadioButton hides
             ' both.
-            FourthInputTextBox.Visible = sender Is FirstOptionRadio
-            HintLabel.Visible = sender Is FirstOptionRadio
+            MediaTextBox.Visible = sender Is Tcev3RadioButton
+            LabelMedia.Visible = sender Is Tcev3RadioButton
             ClearResultFields()
             Calculations.UpdateInfo(TipoDistribuzione.TCEV)
 
@@ -76,7 +73,7 @@ Partial Public Class TcevUser
 
     End Sub
 
-    Private Sub OnTcevAltRadioChecked(sender As Object, e As EventArgs) Handles FourthOptionRadio.CheckedChanged
+    Private Sub OnTcevAltRadioChecked(sender As Object, e As EventArgs) Handles Tcev1RadioButton.CheckedChanged
 
         Dim check = DirectCast(sender, RadioButton).Checked
 
@@ -88,11 +85,11 @@ Partial Public Class TcevUser
             SecondInputTextBox.ReadOnly = False
             ' This variant takes only the first two inputs; the third stays read-only.
             ThirdInputTextBox.ReadOnly = True
-            ValueTextBox.ReadOnly = True
-            MinimumTextBox.ReadOnly = True
-            MaximumTextBox.ReadOnly = True
-            FourthInputTextBox.Visible = False
-            HintLabel.Visible = False
+            T1TextBox.ReadOnly = True
+            L2TextBox.ReadOnly = True
+            T2TextBox.ReadOnly = True
+            MediaTextBox.Visible = False
+            LabelMedia.Visible = False
             ClearResultFields()
             ' Same help info as the other TCEV modes; only the editable inputs differ.
             Calculations.UpdateInfo(TipoDistribuzione.TCEV)

@@ -7,7 +7,7 @@ Namespace UserControls
     Partial Public Class TcevUser
         Inherits UserControl
 
-        Private Sub ApplyTcevMode(e As Object, g As EventArgs) Handles ThirdOptionRadio.CheckedChanged
+        Private Sub ApplyTcevMode(e As Object, g As EventArgs) Handles Tcev0RadioButton.CheckedChanged
             ' CheckedChanged also fires when this radio is cleared, so the layout changes only
             ' when it becomes selected.
             If CType(e, RadioButton).Checked Then
@@ -18,11 +18,11 @@ Namespace UserControls
                 FirstInputTextBox.ReadOnly = True
                 SecondInputTextBox.ReadOnly = True
                 ThirdInputTextBox.ReadOnly = True
-                ValueTextBox.ReadOnly = True
-                MinimumTextBox.ReadOnly = True
-                MaximumTextBox.ReadOnly = True
-                FourthInputTextBox.Visible = False
-                HintLabel.Visible = False
+                T1TextBox.ReadOnly = True
+                L2TextBox.ReadOnly = True
+                T2TextBox.ReadOnly = True
+                MediaTextBox.Visible = False
+                LabelMedia.Visible = False
                 ClearResultFields()
                 Calculations.UpdateInfo(TipoDistribuzione.TCEV)
             End If
@@ -31,8 +31,8 @@ Namespace UserControls
         Private Sub DistributionChanged(e As Object, g As EventArgs) Handles MethodTwoRadio.CheckedChanged
             ' This runs on both check and uncheck, so one handler covers switching to and from the
             ' Gumbel layout.
-            ChartPanel.Visible = Not MethodTwoRadio.Checked
-            SettingsPanel.Visible = MethodTwoRadio.Checked
+            TcevDirettaPanel.Visible = Not MethodTwoRadio.Checked
+            GumbelDirettaPanel.Visible = MethodTwoRadio.Checked
             Calculations.UpdateInfo(CType(IIf(MethodTwoRadio.Checked, TipoDistribuzione.Gumbel, TipoDistribuzione.TCEV), TipoDistribuzione))
             ClearParameterFields()
         End Sub
@@ -42,28 +42,28 @@ Namespace UserControls
         ''' being set; the fields are cleared each time and the final state follows whichever radio
         ''' is checked.
         ''' </summary>
-        Private Sub RefreshInputStates(e As Object, g As EventArgs) Handles ScenarioRadio.CheckedChanged, ReturnPeriodRadio.CheckedChanged, DurationRadio.CheckedChanged
+        Private Sub RefreshInputStates(e As Object, g As EventArgs) Handles SeriePar2RadioButton.CheckedChanged, SeriePar1RadioButton.CheckedChanged, SeriePar3RadioButton.CheckedChanged
             Me.ClearParameterFields()
-            If ReturnPeriodRadio.Checked Then
-                WidthTextBox.ReadOnly = False
+            If SeriePar1RadioButton.Checked Then
+                LsDirettaTextBox.ReadOnly = False
                 TsDirettaTextBox.ReadOnly = False
-                HeightTextBox.ReadOnly = False
-                ThresholdTextBox.ReadOnly = False
-                DepthTextBox.ReadOnly = True
+                L1DirettaTextBox.ReadOnly = False
+                T1DirettaTextBox.ReadOnly = False
+                L2DirettaTextBox.ReadOnly = True
                 T2DirettaTextBox.ReadOnly = True
-            ElseIf ScenarioRadio.Checked Then
-                WidthTextBox.ReadOnly = True
+            ElseIf SeriePar2RadioButton.Checked Then
+                LsDirettaTextBox.ReadOnly = True
                 TsDirettaTextBox.ReadOnly = True
-                HeightTextBox.ReadOnly = False
-                ThresholdTextBox.ReadOnly = False
-                DepthTextBox.ReadOnly = False
+                L1DirettaTextBox.ReadOnly = False
+                T1DirettaTextBox.ReadOnly = False
+                L2DirettaTextBox.ReadOnly = False
                 T2DirettaTextBox.ReadOnly = False
             Else
-                WidthTextBox.ReadOnly = False
+                LsDirettaTextBox.ReadOnly = False
                 TsDirettaTextBox.ReadOnly = False
-                HeightTextBox.ReadOnly = False
-                ThresholdTextBox.ReadOnly = True
-                DepthTextBox.ReadOnly = True
+                L1DirettaTextBox.ReadOnly = False
+                T1DirettaTextBox.ReadOnly = True
+                L2DirettaTextBox.ReadOnly = True
                 T2DirettaTextBox.ReadOnly = True
             End If
         End Sub
@@ -92,7 +92,7 @@ Namespace UserControls
             StatusMessageLabel.Text = TcevStatistics.DescrizioneStimaEseguita
             Dim tipo As TipoDistribuzione
             ' The reported distribution follows the option on whichever tab is currently selected.
-            If (MainTabControl.SelectedTab Is InputTabPage AndAlso SecondOptionRadio.Checked) OrElse (MainTabControl.SelectedTab Is OutputTabPage AndAlso MethodTwoRadio.Checked) Then
+            If (MainTabControl.SelectedTab Is InputTabPage AndAlso GumbelRadioButton.Checked) OrElse (MainTabControl.SelectedTab Is OutputTabPage AndAlso MethodTwoRadio.Checked) Then
                 tipo = TipoDistribuzione.Gumbel
             Else
                 tipo = TipoDistribuzione.TCEV
@@ -104,17 +104,17 @@ Namespace UserControls
             ' Each value uses the same digit count and _numberFormat, so ParseInput reads it back
             ' with the same separator.
             ThirdInputTextBox.Text = g.L1.ToString(Tcev.FormatZeroPadding(AppSettingsAccess.AppSettings.nbDecParTcev), _numberFormat)
-            ValueTextBox.Text = g.T1.ToString(Tcev.FormatZeroPadding(AppSettingsAccess.AppSettings.nbDecParTcev), _numberFormat)
-            MinimumTextBox.Text = g.L2.ToString(Tcev.FormatZeroPadding(AppSettingsAccess.AppSettings.nbDecParTcev), _numberFormat)
-            MaximumTextBox.Text = g.T2.ToString(Tcev.FormatZeroPadding(AppSettingsAccess.AppSettings.nbDecParTcev), _numberFormat)
+            T1TextBox.Text = g.T1.ToString(Tcev.FormatZeroPadding(AppSettingsAccess.AppSettings.nbDecParTcev), _numberFormat)
+            L2TextBox.Text = g.L2.ToString(Tcev.FormatZeroPadding(AppSettingsAccess.AppSettings.nbDecParTcev), _numberFormat)
+            T2TextBox.Text = g.T2.ToString(Tcev.FormatZeroPadding(AppSettingsAccess.AppSettings.nbDecParTcev), _numberFormat)
             ' Ls and Ts are read from TcevStatistics, not from the event arguments.
             FirstInputTextBox.Text = TcevStatistics.Ls.ToString(Tcev.FormatZeroPadding(AppSettingsAccess.AppSettings.nbDecParTcev), _numberFormat)
             SecondInputTextBox.Text = TcevStatistics.Ts.ToString(Tcev.FormatZeroPadding(AppSettingsAccess.AppSettings.nbDecParTcev), _numberFormat)
             RefreshStimaStatus()
             ' The confirm button is enabled only here and in the Gumbel handler, and disabled
             ' after a failed estimate.
-            ConfirmButton.Enabled = True
-            ToolStripActionButton.Enabled = False
+            SetDecButton.Enabled = True
+            StopToolStripButton.Enabled = False
             RunToolButton.Enabled = True
             Calculations.UpdateInfo(TipoDistribuzione.TCEV)
         End Sub
@@ -129,18 +129,18 @@ Namespace UserControls
                 StatusTimeLabel.Image = My.Resources.Bitmap20
             End If
             StatusProgressBar.Visible = False
-            ConfirmButton.Enabled = False
-            ToolStripActionButton.Enabled = False
+            SetDecButton.Enabled = False
+            StopToolStripButton.Enabled = False
             RunToolButton.Enabled = True
-            Calculations.UpdateInfo(CType(IIf(SecondOptionRadio.Checked, TipoDistribuzione.Gumbel, TipoDistribuzione.TCEV), TipoDistribuzione))
+            Calculations.UpdateInfo(CType(IIf(GumbelRadioButton.Checked, TipoDistribuzione.Gumbel, TipoDistribuzione.TCEV), TipoDistribuzione))
         End Sub
 
         Private Sub ShowGumbelEstimateCompleted(e As Object, g As StimaGumbelCompletataEventArgs) Handles TcevStatistics.StimaGumbelCompletata
-            ExtraTextBox.Text = g.Alfa.ToString(Tcev.FormatZeroPadding(AppSettingsAccess.AppSettings.nbDecParGumbel), _numberFormat)
-            NoteTextBox.Text = g.Epsilon.ToString(Tcev.FormatZeroPadding(AppSettingsAccess.AppSettings.nbDecParGumbel), _numberFormat)
+            AlfaTextBox.Text = g.Alfa.ToString(Tcev.FormatZeroPadding(AppSettingsAccess.AppSettings.nbDecParGumbel), _numberFormat)
+            EpsilonTextBox.Text = g.Epsilon.ToString(Tcev.FormatZeroPadding(AppSettingsAccess.AppSettings.nbDecParGumbel), _numberFormat)
             RefreshStimaStatus()
-            ConfirmButton.Enabled = True
-            ToolStripActionButton.Enabled = False
+            SetDecButton.Enabled = True
+            StopToolStripButton.Enabled = False
             RunToolButton.Enabled = True
             Calculations.UpdateInfo(TipoDistribuzione.Gumbel)
         End Sub
@@ -174,7 +174,7 @@ Namespace UserControls
         End Function
 
         Private Sub ResetSampleStatus()
-            If Not FirstOptionRadio.Checked Then
+            If Not Tcev3RadioButton.Checked Then
                 ' The tab icon is reset only when the sample is empty and the first option is not
                 ' selected.
                 If TcevStatistics.Campione.NumeroDati = 0 Then

@@ -17,17 +17,17 @@ Partial Public Class TcevUser
         StatusProgressBar.Visible = False
     End Sub
 
-    Private Sub OnStimaClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RunToolButton.Click, ToolStripActionButton.Click
-        If sender Is ToolStripActionButton Then
-            ToolStripActionButton.Enabled = False
+    Private Sub OnStimaClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RunToolButton.Click, StopToolStripButton.Click
+        If sender Is StopToolStripButton Then
+            StopToolStripButton.Enabled = False
             RunToolButton.Enabled = True
-            If ThirdOptionRadio.Checked Then
+            If Tcev0RadioButton.Checked Then
                 TcevStatistics.CancelStimaTcevLiv0()
-            ElseIf FourthOptionRadio.Checked Then
+            ElseIf Tcev1RadioButton.Checked Then
                 TcevStatistics.CancelStimaTcevLiv1()
-            ElseIf FifthOptionRadio.Checked Then
+            ElseIf Tcev2RadioButton.Checked Then
                 TcevStatistics.CancelStimaTcevLiv2()
-            ElseIf SecondOptionRadio.Checked Then
+            ElseIf GumbelRadioButton.Checked Then
                 TcevStatistics.CancelStimaGumbel()
             End If
         Else
@@ -36,40 +36,40 @@ Partial Public Class TcevUser
                 If MethodTwoRadio.Checked Then
                     TcevStatistics.SetParametriGumbel(ParseInput(AlfaDirettaTextBox), ParseInput(EpsilonDirettaTextBox))
                 Else
-                    If ReturnPeriodRadio.Checked Then
-                        TcevStatistics.SetParametriStar(ParseInput(WidthTextBox), ParseInput(TsDirettaTextBox), ParseInput(HeightTextBox), ParseInput(ThresholdTextBox))
+                    If SeriePar1RadioButton.Checked Then
+                        TcevStatistics.SetParametriStar(ParseInput(LsDirettaTextBox), ParseInput(TsDirettaTextBox), ParseInput(L1DirettaTextBox), ParseInput(T1DirettaTextBox))
 
-                        DepthTextBox.Text = TcevStatistics.L2.ToString(Tcev.FormatZeroPadding(AppSettingsAccess.AppSettings.nbDecParTcev), _numberFormat)
+                        L2DirettaTextBox.Text = TcevStatistics.L2.ToString(Tcev.FormatZeroPadding(AppSettingsAccess.AppSettings.nbDecParTcev), _numberFormat)
                         T2DirettaTextBox.Text = TcevStatistics.T2.ToString(Tcev.FormatZeroPadding(AppSettingsAccess.AppSettings.nbDecParTcev), _numberFormat)
 
-                    ElseIf ScenarioRadio.Checked Then
-                        TcevStatistics.SetParametri(ParseInput(HeightTextBox), ParseInput(ThresholdTextBox), ParseInput(DepthTextBox), ParseInput(T2DirettaTextBox))
+                    ElseIf SeriePar2RadioButton.Checked Then
+                        TcevStatistics.SetParametri(ParseInput(L1DirettaTextBox), ParseInput(T1DirettaTextBox), ParseInput(L2DirettaTextBox), ParseInput(T2DirettaTextBox))
 
-                        WidthTextBox.Text = TcevStatistics.Ls.ToString(Tcev.FormatZeroPadding(AppSettingsAccess.AppSettings.nbDecParTcev), _numberFormat)
+                        LsDirettaTextBox.Text = TcevStatistics.Ls.ToString(Tcev.FormatZeroPadding(AppSettingsAccess.AppSettings.nbDecParTcev), _numberFormat)
                         TsDirettaTextBox.Text = TcevStatistics.Ts.ToString(Tcev.FormatZeroPadding(AppSettingsAccess.AppSettings.nbDecParTcev), _numberFormat)
 
-                    ElseIf DurationRadio.Checked Then
-                        TcevStatistics.SetParametriCurvaCrescita(ParseInput(WidthTextBox), ParseInput(TsDirettaTextBox), ParseInput(HeightTextBox))
-                        ThresholdTextBox.Text = ""
-                        DepthTextBox.Text = ""
+                    ElseIf SeriePar3RadioButton.Checked Then
+                        TcevStatistics.SetParametriCurvaCrescita(ParseInput(LsDirettaTextBox), ParseInput(TsDirettaTextBox), ParseInput(L1DirettaTextBox))
+                        T1DirettaTextBox.Text = ""
+                        L2DirettaTextBox.Text = ""
                         T2DirettaTextBox.Text = ""
                     End If
                 End If
                 Calculations.UpdateInfo(IIf(MethodTwoRadio.Checked, Enums.TipoDistribuzione.Gumbel, Enums.TipoDistribuzione.TCEV))
                 RefreshStimaStatus()
             Else
-                ToolStripActionButton.Enabled = True
+                StopToolStripButton.Enabled = True
                 RunToolButton.Enabled = False
                 ResetSampleStatus()
-                If ThirdOptionRadio.Checked Then
+                If Tcev0RadioButton.Checked Then
                     TcevStatistics.StimaTcevLiv0()
-                ElseIf FourthOptionRadio.Checked Then
+                ElseIf Tcev1RadioButton.Checked Then
                     TcevStatistics.StimaTcevLiv1(ParseInput(FirstInputTextBox), ParseInput(SecondInputTextBox))
-                ElseIf FifthOptionRadio.Checked Then
+                ElseIf Tcev2RadioButton.Checked Then
                     TcevStatistics.StimaTcevLiv2(ParseInput(FirstInputTextBox), ParseInput(SecondInputTextBox), ParseInput(ThirdInputTextBox))
-                ElseIf FirstOptionRadio.Checked Then
-                    TcevStatistics.StimaTcevLiv3(ParseInput(FirstInputTextBox), ParseInput(SecondInputTextBox), ParseInput(ThirdInputTextBox), ParseInput(FourthInputTextBox))
-                ElseIf SecondOptionRadio.Checked Then
+                ElseIf Tcev3RadioButton.Checked Then
+                    TcevStatistics.StimaTcevLiv3(ParseInput(FirstInputTextBox), ParseInput(SecondInputTextBox), ParseInput(ThirdInputTextBox), ParseInput(MediaTextBox))
+                ElseIf GumbelRadioButton.Checked Then
                     TcevStatistics.StimaGumbel(IIf(ModeRadioTwo.Checked, Enums.TipoStima.Momenti, Enums.TipoStima.MassimaVerosimiglianza))
                 End If
             End If
@@ -80,29 +80,29 @@ Partial Public Class TcevUser
         FirstInputTextBox.Text = ""
         SecondInputTextBox.Text = ""
         ThirdInputTextBox.Text = ""
-        ValueTextBox.Text = ""
-        MinimumTextBox.Text = ""
-        MaximumTextBox.Text = ""
-        FourthInputTextBox.Text = ""
-        ExtraTextBox.Text = ""
-        NoteTextBox.Text = ""
-        ConfirmButton.Enabled = False
+        T1TextBox.Text = ""
+        L2TextBox.Text = ""
+        T2TextBox.Text = ""
+        MediaTextBox.Text = ""
+        AlfaTextBox.Text = ""
+        EpsilonTextBox.Text = ""
+        SetDecButton.Enabled = False
         ValidationProvider.Clear()
     End Sub
 
     Private Sub ClearParameterFields()
-        WidthTextBox.Text = ""
+        LsDirettaTextBox.Text = ""
         TsDirettaTextBox.Text = ""
-        HeightTextBox.Text = ""
-        ThresholdTextBox.Text = ""
-        DepthTextBox.Text = ""
+        L1DirettaTextBox.Text = ""
+        T1DirettaTextBox.Text = ""
+        L2DirettaTextBox.Text = ""
         T2DirettaTextBox.Text = ""
         AlfaDirettaTextBox.Text = ""
         EpsilonDirettaTextBox.Text = ""
         ValidationProvider.Clear()
     End Sub
 
-    Private Sub HandleCopyPasteKeys(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles FirstInputTextBox.KeyDown, SecondInputTextBox.KeyDown, ThirdInputTextBox.KeyDown, FourthInputTextBox.KeyDown, ThresholdTextBox.KeyDown, DepthTextBox.KeyDown, WidthTextBox.KeyDown, HeightTextBox.KeyDown, T2DirettaTextBox.KeyDown, TsDirettaTextBox.KeyDown, AlfaDirettaTextBox.KeyDown, EpsilonDirettaTextBox.KeyDown
+    Private Sub HandleCopyPasteKeys(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles FirstInputTextBox.KeyDown, SecondInputTextBox.KeyDown, ThirdInputTextBox.KeyDown, MediaTextBox.KeyDown, T1DirettaTextBox.KeyDown, L2DirettaTextBox.KeyDown, LsDirettaTextBox.KeyDown, L1DirettaTextBox.KeyDown, T2DirettaTextBox.KeyDown, TsDirettaTextBox.KeyDown, AlfaDirettaTextBox.KeyDown, EpsilonDirettaTextBox.KeyDown
 
         Select Case True
             Case e.Control
@@ -122,7 +122,7 @@ Partial Public Class TcevUser
     End Sub
 
 
-    Private Sub FilterNumericKeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles FirstInputTextBox.KeyPress, SecondInputTextBox.KeyPress, ThirdInputTextBox.KeyPress, FourthInputTextBox.KeyPress, ThresholdTextBox.KeyPress, DepthTextBox.KeyPress, WidthTextBox.KeyPress, HeightTextBox.KeyPress, T2DirettaTextBox.KeyPress, TsDirettaTextBox.KeyPress, AlfaDirettaTextBox.KeyPress, EpsilonDirettaTextBox.KeyPress
+    Private Sub FilterNumericKeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles FirstInputTextBox.KeyPress, SecondInputTextBox.KeyPress, ThirdInputTextBox.KeyPress, MediaTextBox.KeyPress, T1DirettaTextBox.KeyPress, L2DirettaTextBox.KeyPress, LsDirettaTextBox.KeyPress, L1DirettaTextBox.KeyPress, T2DirettaTextBox.KeyPress, TsDirettaTextBox.KeyPress, AlfaDirettaTextBox.KeyPress, EpsilonDirettaTextBox.KeyPress
         Dim valid As String = StringTable.GetString(3362)
         If e.KeyChar = StringTable.GetString(3376) Then
             e.KeyChar = "."c
@@ -143,10 +143,10 @@ Partial Public Class TcevUser
     End Sub
 
 
-    Private Sub EditDecimals(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ConfirmButton.Click
+    Private Sub EditDecimals(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SetDecButton.Click
         Dim dialog As Dialogs.Decimali = Nothing
-        If SecondOptionRadio.Checked Then
-            dialog = New Dialogs.Decimali(Enums.TipoCifreDecimali.ParametriGumbel, Double.Parse(NoteTextBox.Text, _numberFormat), _numberFormat)
+        If GumbelRadioButton.Checked Then
+            dialog = New Dialogs.Decimali(Enums.TipoCifreDecimali.ParametriGumbel, Double.Parse(EpsilonTextBox.Text, _numberFormat), _numberFormat)
         Else
             dialog = New Dialogs.Decimali(Enums.TipoCifreDecimali.ParametriTcev, Double.Parse(FirstInputTextBox.Text, _numberFormat), _numberFormat)
         End If
@@ -155,17 +155,17 @@ Partial Public Class TcevUser
 
             dialog.ShowDialog(Me)
             If dialog.DialogResult = Windows.Forms.DialogResult.OK Then
-                If SecondOptionRadio.Checked Then
-                    ExtraTextBox.Text = TcevStatistics.Alfa.ToString(Tcev.FormatZeroPadding(AppSettingsAccess.AppSettings.nbDecParGumbel), _numberFormat)
-                    NoteTextBox.Text = TcevStatistics.Epsilon.ToString(Tcev.FormatZeroPadding(AppSettingsAccess.AppSettings.nbDecParGumbel), _numberFormat)
+                If GumbelRadioButton.Checked Then
+                    AlfaTextBox.Text = TcevStatistics.Alfa.ToString(Tcev.FormatZeroPadding(AppSettingsAccess.AppSettings.nbDecParGumbel), _numberFormat)
+                    EpsilonTextBox.Text = TcevStatistics.Epsilon.ToString(Tcev.FormatZeroPadding(AppSettingsAccess.AppSettings.nbDecParGumbel), _numberFormat)
                 Else
 
                     FirstInputTextBox.Text = TcevStatistics.Ls.ToString(Tcev.FormatZeroPadding(AppSettingsAccess.AppSettings.nbDecParTcev), _numberFormat)
                     SecondInputTextBox.Text = TcevStatistics.Ts.ToString(Tcev.FormatZeroPadding(AppSettingsAccess.AppSettings.nbDecParTcev), _numberFormat)
                     ThirdInputTextBox.Text = TcevStatistics.L1.ToString(Tcev.FormatZeroPadding(AppSettingsAccess.AppSettings.nbDecParTcev), _numberFormat)
-                    ValueTextBox.Text = TcevStatistics.T1.ToString(Tcev.FormatZeroPadding(AppSettingsAccess.AppSettings.nbDecParTcev), _numberFormat)
-                    MinimumTextBox.Text = TcevStatistics.L2.ToString(Tcev.FormatZeroPadding(AppSettingsAccess.AppSettings.nbDecParTcev), _numberFormat)
-                    MaximumTextBox.Text = TcevStatistics.T2.ToString(Tcev.FormatZeroPadding(AppSettingsAccess.AppSettings.nbDecParTcev), _numberFormat)
+                    T1TextBox.Text = TcevStatistics.T1.ToString(Tcev.FormatZeroPadding(AppSettingsAccess.AppSettings.nbDecParTcev), _numberFormat)
+                    L2TextBox.Text = TcevStatistics.L2.ToString(Tcev.FormatZeroPadding(AppSettingsAccess.AppSettings.nbDecParTcev), _numberFormat)
+                    T2TextBox.Text = TcevStatistics.T2.ToString(Tcev.FormatZeroPadding(AppSettingsAccess.AppSettings.nbDecParTcev), _numberFormat)
                 End If
             End If
         End If
@@ -173,7 +173,7 @@ Partial Public Class TcevUser
 
     End Sub
 
-    Private Sub ResetForm(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExportToolButton.Click
+    Private Sub ResetForm(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ResetToolStripButton.Click
         TcevStatistics.Reset()
         ClearResultFields()
         ClearParameterFields()
@@ -183,7 +183,7 @@ Partial Public Class TcevUser
     Private Sub OnTabSelectedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MainTabControl.SelectedIndexChanged
         If Not (Me.MainTabControl.SelectedTab Is Me.OutputTabPage) Then
             Me.RunToolButton.ToolTipText = StringTable.GetString(6725)
-            Calculations.UpdateInfo(IIf(SecondOptionRadio.Checked, Enums.TipoDistribuzione.Gumbel, Enums.TipoDistribuzione.TCEV))
+            Calculations.UpdateInfo(IIf(GumbelRadioButton.Checked, Enums.TipoDistribuzione.Gumbel, Enums.TipoDistribuzione.TCEV))
         Else
             Me.RunToolButton.ToolTipText = StringTable.GetString(7004)
             MainTabs.SelectedTab = ResultsTabPage
