@@ -64,29 +64,29 @@ Public Class ScreenTests
                          s.ImportButton.PerformClick()
                      End Using
                      Assert.Equal(3, s.SeriesListBox.Items.Count)
-                     Assert.Equal("3", s.NameTextBox.Text)
+                     Assert.Equal("3", s.DimTextBox.Text)
                      Assert.Equal("3", s.ToolStripStatusLabel1.Text)
                      Assert.Equal(2, screen.FirstTab.ImageIndex)
                      s.MoveNextButton.PerformClick()
-                     Assert.Equal(Shown(10.5, AppSettingsAccess.AppSettings.nbDecDato), s.DecimalsTextBox.Text)
+                     Assert.Equal(Shown(10.5, AppSettingsAccess.AppSettings.nbDecDato), s.CurrTextBox.Text)
                      ' Add a value equal to the first, so the edit below must change the fourth only.
                      s.AddButton.PerformClick()
-                     s.DecimalsTextBox.Text = "30"
-                     s.CancelButton.PerformClick()
+                     s.CurrTextBox.Text = "30"
+                     s.ConfirmButton.PerformClick()
                      Assert.Equal({30, 10.5, 20, 30}, serie.ArrayDati)
-                     Assert.Equal("4", s.NameTextBox.Text)
+                     Assert.Equal("4", s.DimTextBox.Text)
                      ' Edit the current value, then start an edit and abandon it.
-                     s.OkButton.PerformClick()
-                     s.DecimalsTextBox.Text = "50"
-                     s.CancelButton.PerformClick()
+                     s.EditButton.PerformClick()
+                     s.CurrTextBox.Text = "50"
+                     s.ConfirmButton.PerformClick()
                      Assert.Equal({30, 10.5, 20, 50}, serie.ArrayDati)
                      Assert.Equal(27.625, serie.Media, 10)
                      Assert.Equal(3, s.DataSource.Position)
                      Assert.Equal(3, s.SeriesListBox.SelectedIndex)
                      Assert.Equal(Shown(50, AppSettingsAccess.AppSettings.nbDecDato), s.SeriesListBox.GetItemText(s.SeriesListBox.Items(3)))
-                     s.OkButton.PerformClick()
-                     s.DecimalsTextBox.Text = "60"
-                     s.HelpButton.PerformClick()
+                     s.EditButton.PerformClick()
+                     s.CurrTextBox.Text = "60"
+                     s.CancelButton.PerformClick()
                      Assert.Equal({30, 10.5, 20, 50}, serie.ArrayDati)
                      ' Delete the current value after the question.
                      Using WinFormsUi.AnswerMessageBoxes(Function(text) DialogResult.Yes)
@@ -98,9 +98,9 @@ Public Class ScreenTests
                      s.SortDescButton.PerformClick()
                      Assert.Equal({30, 20, 10.5}, serie.ArrayDati)
                      ' The decimals of the minimum.
-                     ChooseDecimals(5, s.ApplyButton)
+                     ChooseDecimals(5, s.DecMinButton)
                      Assert.Equal(5, AppSettingsAccess.AppSettings.nbDecMin)
-                     Assert.Equal(Shown(10.5, 5), s.ValueTextBox.Text)
+                     Assert.Equal(Shown(10.5, 5), s.MinTextBox.Text)
                      WinFormsUi.Answered.Clear()
                      Using saving As Windows.Forms.Timer = WinFormsUi.AnswerFileDialog(exported)
                          Using WinFormsUi.AnswerMessageBoxes(Function(text) DialogResult.OK)
@@ -118,9 +118,9 @@ Public Class ScreenTests
                      Load(screen, {})
                      s.DeleteButton.PerformClick()
                      ChooseDecimals(3, s.DecDatoButton)
-                     s.OkButton.PerformClick()
-                     s.DecimalsTextBox.Text = "5"
-                     s.CancelButton.PerformClick()
+                     s.EditButton.PerformClick()
+                     s.CurrTextBox.Text = "5"
+                     s.ConfirmButton.PerformClick()
                      Assert.Equal({5.0}, serie.ArrayDati)
                  End Sub)
         Assert.Equal({"30", "20", "10.5"}, IO.File.ReadAllLines(exported))

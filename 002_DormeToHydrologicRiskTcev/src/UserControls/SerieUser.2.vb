@@ -3,6 +3,10 @@ Namespace UserControls
 Partial Public Class SerieUser
     Inherits System.Windows.Forms.UserControl
 
+    ''' <summary>
+    ''' Declared WithEvents so that Handles clauses on this field follow whichever Serie is assigned
+    ''' to it. Replacing the field unhooks the old series and hooks the new one.
+    ''' </summary>
     Private WithEvents SerieData As Serie
 
     Public Sub SetSerie(ByVal s As Serie)
@@ -10,8 +14,8 @@ Partial Public Class SerieUser
         SetButtonsEnabled(False)
         ' SetButtonsEnabled does not cover Cancel and Help, so they are disabled here. A new
         ' series starts with every command off.
+        Me.ConfirmButton.Enabled = False
         Me.CancelButton.Enabled = False
-        Me.HelpButton.Enabled = False
     End Sub
     Private Sub HandleSplitResize(sender As Object, e As EventArgs) Handles SplitContainer1.Resize
         Main.SetHelpNamespace(HelpProvider1)
@@ -28,7 +32,7 @@ Partial Public Class SerieUser
         Me.RefreshButton.Enabled = b
         Me.CloseButton.Enabled = b
         Me.DecDatoButton.Enabled = b
-        Me.ApplyButton.Enabled = b
+        Me.DecMinButton.Enabled = b
         Me.DecMaxButton.Enabled = b
         Me.DecMediaButton.Enabled = b
         Me.DecDevStdButton.Enabled = b
@@ -36,24 +40,24 @@ Partial Public Class SerieUser
         Me.DecAsimmetriaButton.Enabled = b
         Me.SortAscButton.Enabled = b
         Me.SortDescButton.Enabled = b
-        Me.OkButton.Enabled = b
+        Me.EditButton.Enabled = b
     End Sub
     ''' <summary>
-    ''' Editing turns on only the decimals box, Cancel and Help. Navigation, list, sort, decimal and
-    ''' OK controls take the opposite state. Add, Delete, Export, Refresh and Close are left as they
+    ''' Editing turns on only the current-value box, Confirm and Cancel. Navigation, list, sort, decimal
+    ''' and Edit controls take the opposite state. Add, Delete, Export, Refresh and Close are left as they
     ''' are.
     ''' </summary>
     Private Sub SetEditMode(ByVal b As Boolean)
-        Me.DecimalsTextBox.ReadOnly = Not b
-        Me.OkButton.Enabled = Not b
+        Me.CurrTextBox.ReadOnly = Not b
+        Me.EditButton.Enabled = Not b
+        Me.ConfirmButton.Enabled = b
         Me.CancelButton.Enabled = b
-        Me.HelpButton.Enabled = b
         Me.DataNavigator.Enabled = Not b
         Me.SeriesListBox.Enabled = Not b
         Me.SortAscButton.Enabled = Not b
         Me.SortDescButton.Enabled = Not b
         Me.DecDatoButton.Enabled = Not b
-        Me.ApplyButton.Enabled = Not b
+        Me.DecMinButton.Enabled = Not b
         Me.DecMaxButton.Enabled = Not b
         Me.DecMediaButton.Enabled = Not b
         Me.DecDevStdButton.Enabled = Not b

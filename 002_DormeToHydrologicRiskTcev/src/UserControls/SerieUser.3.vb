@@ -28,8 +28,8 @@ Partial Public Class SerieUser
         UpdateStatusLabel()
 
         ' With no series bound there is no value to commit or abandon.
+        ConfirmButton.Enabled = False
         CancelButton.Enabled = False
-        HelpButton.Enabled = False
 
         ShowStatistics()
 
@@ -63,16 +63,16 @@ Partial Public Class SerieUser
 
     Private Sub ShowStatistics()
 
-        NameTextBox.Text = SerieData.NumeroDati.ToString()
+        DimTextBox.Text = SerieData.NumeroDati.ToString()
 
         ' Each statistic uses its own decimal setting and _numberFormat. EditDecimals parses these
         ' texts back with the same format.
-        ValueTextBox.Text = SerieData.Min.ToString(Tcev.FormatZeroPadding(AppSettingsAccess.AppSettings.nbDecMin), _numberFormat)
-        StepTextBox.Text = SerieData.Max.ToString(Tcev.FormatZeroPadding(AppSettingsAccess.AppSettings.nbDecMax), _numberFormat)
-        EndTextBox.Text = SerieData.Media.ToString(Tcev.FormatZeroPadding(AppSettingsAccess.AppSettings.nbDecMedia), _numberFormat)
-        CountTextBox.Text = SerieData.Sqm.ToString(Tcev.FormatZeroPadding(AppSettingsAccess.AppSettings.nbDecDevStd), _numberFormat)
-        MinTextBox.Text = SerieData.CoeffVariazione.ToString(Tcev.FormatZeroPadding(AppSettingsAccess.AppSettings.nbDecCoeffVariazione), _numberFormat)
-        MaxTextBox.Text = SerieData.CoeffAsimmetria.ToString(Tcev.FormatZeroPadding(AppSettingsAccess.AppSettings.nbDecAsimmetria), _numberFormat)
+        MinTextBox.Text = SerieData.Min.ToString(Tcev.FormatZeroPadding(AppSettingsAccess.AppSettings.nbDecMin), _numberFormat)
+        MaxTextBox.Text = SerieData.Max.ToString(Tcev.FormatZeroPadding(AppSettingsAccess.AppSettings.nbDecMax), _numberFormat)
+        MediaTextBox.Text = SerieData.Media.ToString(Tcev.FormatZeroPadding(AppSettingsAccess.AppSettings.nbDecMedia), _numberFormat)
+        SqmTextBox.Text = SerieData.Sqm.ToString(Tcev.FormatZeroPadding(AppSettingsAccess.AppSettings.nbDecDevStd), _numberFormat)
+        CoeffVarTextBox.Text = SerieData.CoeffVariazione.ToString(Tcev.FormatZeroPadding(AppSettingsAccess.AppSettings.nbDecCoeffVariazione), _numberFormat)
+        AsimmetriaTextBox.Text = SerieData.CoeffAsimmetria.ToString(Tcev.FormatZeroPadding(AppSettingsAccess.AppSettings.nbDecAsimmetria), _numberFormat)
 
         SeriesListBox.FormatString = Tcev.FormatZeroPadding(AppSettingsAccess.AppSettings.nbDecDato)
 
@@ -93,7 +93,7 @@ Partial Public Class SerieUser
 
             valore = Double.Parse(DataSource.Current.ToString)
 
-            DecimalsTextBox.Text = valore.ToString(Tcev.FormatZeroPadding(AppSettingsAccess.AppSettings.nbDecDato), _numberFormat)
+            CurrTextBox.Text = valore.ToString(Tcev.FormatZeroPadding(AppSettingsAccess.AppSettings.nbDecDato), _numberFormat)
 
         End If
 
@@ -114,22 +114,22 @@ Partial Public Class SerieUser
     End Sub
 
     ''' <summary>
-    ''' The three buttons share one handler. OkButton starts editing the current value, CancelButton
-    ''' commits the typed value, and HelpButton abandons the edit.
+    ''' The three buttons share one handler. EditButton starts editing the current value, ConfirmButton
+    ''' commits the typed value, and CancelButton abandons the edit.
     ''' </summary>
-    Private Sub OnSaveClick(ByVal e As System.Object, ByVal g As System.EventArgs) Handles OkButton.Click, CancelButton.Click, HelpButton.Click
+    Private Sub OnSaveClick(ByVal e As System.Object, ByVal g As System.EventArgs) Handles EditButton.Click, ConfirmButton.Click, CancelButton.Click
 
-        If e Is Me.OkButton Then
+        If e Is Me.EditButton Then
 
             SetEditMode(True)
 
-            DecimalsTextBox.Focus()
+            CurrTextBox.Focus()
 
-        ElseIf e Is Me.CancelButton Then
+        ElseIf e Is Me.ConfirmButton Then
 
             Try
 
-                Dim valore As Double = Double.Parse(DecimalsTextBox.Text, _numberFormat)
+                Dim valore As Double = Double.Parse(CurrTextBox.Text, _numberFormat)
 
                 Dim posizione As Integer
 
@@ -164,7 +164,7 @@ Partial Public Class SerieUser
 
             End Try
 
-        ElseIf e Is Me.HelpButton Then
+        ElseIf e Is Me.CancelButton Then
 
             SetEditMode(False)
 
@@ -188,9 +188,9 @@ Partial Public Class SerieUser
 
         SeriesListBox.SelectedItem = Nothing
 
-        DecimalsTextBox.Text = ""
+        CurrTextBox.Text = ""
 
-        DecimalsTextBox.Focus()
+        CurrTextBox.Focus()
 
         SetEditMode(True)
 
@@ -212,7 +212,7 @@ Partial Public Class SerieUser
 
                     Call SerieData.ResetDati()
 
-                    DecimalsTextBox.Text = ""
+                    CurrTextBox.Text = ""
 
                 Else
 
@@ -257,7 +257,7 @@ Partial Public Class SerieUser
 
     End Sub
 
-    Private Sub OnDecimalKeyPress(ByVal e As System.Object, ByVal g As System.Windows.Forms.KeyPressEventArgs) Handles DecimalsTextBox.KeyPress
+    Private Sub OnDecimalKeyPress(ByVal e As System.Object, ByVal g As System.Windows.Forms.KeyPressEventArgs) Handles CurrTextBox.KeyPress
 
         Dim caratteri As String = StringTable.rb(3362)
 
@@ -275,39 +275,39 @@ Partial Public Class SerieUser
 
     End Sub
 
-    Private Sub EditDecimals(ByVal e As System.Object, ByVal g As System.EventArgs) Handles ApplyButton.Click, DecMaxButton.Click, DecMediaButton.Click, _
+    Private Sub EditDecimals(ByVal e As System.Object, ByVal g As System.EventArgs) Handles DecMinButton.Click, DecMaxButton.Click, DecMediaButton.Click, _
           DecDevStdButton.Click, DecCoeffVarButton.Click, DecAsimmetriaButton.Click, DecDatoButton.Click
 
         Dim dialogo As Decimali = Nothing
 
-        If e Is ApplyButton Then
+        If e Is DecMinButton Then
 
-            dialogo = New Decimali(TipoCifreDecimali.Minimo, Double.Parse(ValueTextBox.Text, _numberFormat), _numberFormat)
+            dialogo = New Decimali(TipoCifreDecimali.Minimo, Double.Parse(MinTextBox.Text, _numberFormat), _numberFormat)
 
         ElseIf e Is DecMaxButton Then
 
-            dialogo = New Decimali(TipoCifreDecimali.Massimo, Double.Parse(StepTextBox.Text, _numberFormat), _numberFormat)
+            dialogo = New Decimali(TipoCifreDecimali.Massimo, Double.Parse(MaxTextBox.Text, _numberFormat), _numberFormat)
 
         ElseIf e Is DecMediaButton Then
 
-            dialogo = New Decimali(TipoCifreDecimali.Media, Double.Parse(EndTextBox.Text, _numberFormat), _numberFormat)
+            dialogo = New Decimali(TipoCifreDecimali.Media, Double.Parse(MediaTextBox.Text, _numberFormat), _numberFormat)
 
         ElseIf e Is DecDevStdButton Then
 
-            dialogo = New Decimali(TipoCifreDecimali.DevStd, Double.Parse(CountTextBox.Text, _numberFormat), _numberFormat)
+            dialogo = New Decimali(TipoCifreDecimali.DevStd, Double.Parse(SqmTextBox.Text, _numberFormat), _numberFormat)
 
         ElseIf e Is DecCoeffVarButton Then
 
-            dialogo = New Decimali(TipoCifreDecimali.CoeffVariazione, Double.Parse(MinTextBox.Text, _numberFormat), _numberFormat)
+            dialogo = New Decimali(TipoCifreDecimali.CoeffVariazione, Double.Parse(CoeffVarTextBox.Text, _numberFormat), _numberFormat)
 
         ElseIf e Is DecAsimmetriaButton Then
 
-            dialogo = New Decimali(TipoCifreDecimali.Asimmetria, Double.Parse(MaxTextBox.Text, _numberFormat), _numberFormat)
+            dialogo = New Decimali(TipoCifreDecimali.Asimmetria, Double.Parse(AsimmetriaTextBox.Text, _numberFormat), _numberFormat)
 
         ElseIf e Is DecDatoButton Then
 
             ' Val reads an empty value box (no value shown yet, or an abandoned add) as 0.
-            dialogo = New Decimali(TipoCifreDecimali.DatoSerie, Val(DecimalsTextBox.Text), _numberFormat)
+            dialogo = New Decimali(TipoCifreDecimali.DatoSerie, Val(CurrTextBox.Text), _numberFormat)
 
         End If
 

@@ -35,26 +35,26 @@ Partial Public Class SerieUser
         Me.ChartLayout = New System.Windows.Forms.TableLayoutPanel
         Me.TitleLabel = New System.Windows.Forms.Label
         Me.NameLabel = New System.Windows.Forms.Label
-        Me.NameTextBox = New System.Windows.Forms.TextBox
+        Me.DimTextBox = New System.Windows.Forms.TextBox
         Me.UnitLabel = New System.Windows.Forms.Label
-        Me.ValueTextBox = New System.Windows.Forms.TextBox
-        Me.StepTextBox = New System.Windows.Forms.TextBox
-        Me.StartLabel = New System.Windows.Forms.Label
-        Me.EndLabel = New System.Windows.Forms.Label
-        Me.EndTextBox = New System.Windows.Forms.TextBox
-        Me.CountLabel = New System.Windows.Forms.Label
-        Me.CountTextBox = New System.Windows.Forms.TextBox
-        Me.MinLabel = New System.Windows.Forms.Label
-        Me.MaxLabel = New System.Windows.Forms.Label
         Me.MinTextBox = New System.Windows.Forms.TextBox
         Me.MaxTextBox = New System.Windows.Forms.TextBox
+        Me.StartLabel = New System.Windows.Forms.Label
+        Me.EndLabel = New System.Windows.Forms.Label
+        Me.MediaTextBox = New System.Windows.Forms.TextBox
+        Me.CountLabel = New System.Windows.Forms.Label
+        Me.SqmTextBox = New System.Windows.Forms.TextBox
+        Me.MinLabel = New System.Windows.Forms.Label
+        Me.MaxLabel = New System.Windows.Forms.Label
+        Me.CoeffVarTextBox = New System.Windows.Forms.TextBox
+        Me.AsimmetriaTextBox = New System.Windows.Forms.TextBox
         Me.DescriptionLabel = New System.Windows.Forms.Label
         Me.ButtonLayout = New System.Windows.Forms.TableLayoutPanel
-        Me.OkButton = New System.Windows.Forms.Button
+        Me.EditButton = New System.Windows.Forms.Button
+        Me.ConfirmButton = New System.Windows.Forms.Button
+        Me.CurrTextBox = New System.Windows.Forms.TextBox
         Me.CancelButton = New System.Windows.Forms.Button
-        Me.DecimalsTextBox = New System.Windows.Forms.TextBox
-        Me.HelpButton = New System.Windows.Forms.Button
-        Me.ApplyButton = New System.Windows.Forms.Button
+        Me.DecMinButton = New System.Windows.Forms.Button
         Me.DecMaxButton = New System.Windows.Forms.Button
         Me.DecMediaButton = New System.Windows.Forms.Button
         Me.DecDevStdButton = New System.Windows.Forms.Button
@@ -337,22 +337,22 @@ Partial Public Class SerieUser
         Me.ChartLayout.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Absolute, 30.0!))
         Me.ChartLayout.Controls.Add(Me.TitleLabel, 0, 0)
         Me.ChartLayout.Controls.Add(Me.NameLabel, 0, 4)
-        Me.ChartLayout.Controls.Add(Me.NameTextBox, 1, 4)
+        Me.ChartLayout.Controls.Add(Me.DimTextBox, 1, 4)
         Me.ChartLayout.Controls.Add(Me.UnitLabel, 0, 5)
-        Me.ChartLayout.Controls.Add(Me.ValueTextBox, 1, 5)
-        Me.ChartLayout.Controls.Add(Me.StepTextBox, 1, 6)
+        Me.ChartLayout.Controls.Add(Me.MinTextBox, 1, 5)
+        Me.ChartLayout.Controls.Add(Me.MaxTextBox, 1, 6)
         Me.ChartLayout.Controls.Add(Me.StartLabel, 0, 6)
         Me.ChartLayout.Controls.Add(Me.EndLabel, 0, 7)
-        Me.ChartLayout.Controls.Add(Me.EndTextBox, 1, 7)
+        Me.ChartLayout.Controls.Add(Me.MediaTextBox, 1, 7)
         Me.ChartLayout.Controls.Add(Me.CountLabel, 0, 8)
-        Me.ChartLayout.Controls.Add(Me.CountTextBox, 1, 8)
+        Me.ChartLayout.Controls.Add(Me.SqmTextBox, 1, 8)
         Me.ChartLayout.Controls.Add(Me.MinLabel, 0, 9)
         Me.ChartLayout.Controls.Add(Me.MaxLabel, 0, 10)
-        Me.ChartLayout.Controls.Add(Me.MinTextBox, 1, 9)
-        Me.ChartLayout.Controls.Add(Me.MaxTextBox, 1, 10)
+        Me.ChartLayout.Controls.Add(Me.CoeffVarTextBox, 1, 9)
+        Me.ChartLayout.Controls.Add(Me.AsimmetriaTextBox, 1, 10)
         Me.ChartLayout.Controls.Add(Me.DescriptionLabel, 0, 2)
         Me.ChartLayout.Controls.Add(Me.ButtonLayout, 1, 2)
-        Me.ChartLayout.Controls.Add(Me.ApplyButton, 2, 5)
+        Me.ChartLayout.Controls.Add(Me.DecMinButton, 2, 5)
         Me.ChartLayout.Controls.Add(Me.DecMaxButton, 2, 6)
         Me.ChartLayout.Controls.Add(Me.DecMediaButton, 2, 7)
         Me.ChartLayout.Controls.Add(Me.DecDevStdButton, 2, 8)
@@ -402,15 +402,15 @@ Partial Public Class SerieUser
         Me.NameLabel.TabIndex = 1
         Me.NameLabel.Text = "Non rappresen"
         '
-        'NameTextBox
+        'DimTextBox
         '
-        Me.NameTextBox.Anchor = System.Windows.Forms.AnchorStyles.Right
-        Me.NameTextBox.Location = New System.Drawing.Point(199, 73)
-        Me.NameTextBox.Name = "NameTextBox"
-        Me.NameTextBox.ReadOnly = True
-        Me.NameTextBox.Size = New System.Drawing.Size(87, 20)
-        Me.NameTextBox.TabIndex = 2
-        Me.NameTextBox.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.DimTextBox.Anchor = System.Windows.Forms.AnchorStyles.Right
+        Me.DimTextBox.Location = New System.Drawing.Point(199, 73)
+        Me.DimTextBox.Name = "DimTextBox"
+        Me.DimTextBox.ReadOnly = True
+        Me.DimTextBox.Size = New System.Drawing.Size(87, 20)
+        Me.DimTextBox.TabIndex = 2
+        Me.DimTextBox.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         '
         'UnitLabel
         '
@@ -422,25 +422,25 @@ Partial Public Class SerieUser
         Me.UnitLabel.TabIndex = 1
         Me.UnitLabel.Text = "Parametro scala"
         '
-        'ValueTextBox
+        'MinTextBox
         '
-        Me.ValueTextBox.Anchor = System.Windows.Forms.AnchorStyles.Right
-        Me.ValueTextBox.Location = New System.Drawing.Point(199, 98)
-        Me.ValueTextBox.Name = "ValueTextBox"
-        Me.ValueTextBox.ReadOnly = True
-        Me.ValueTextBox.Size = New System.Drawing.Size(87, 20)
-        Me.ValueTextBox.TabIndex = 2
-        Me.ValueTextBox.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.MinTextBox.Anchor = System.Windows.Forms.AnchorStyles.Right
+        Me.MinTextBox.Location = New System.Drawing.Point(199, 98)
+        Me.MinTextBox.Name = "MinTextBox"
+        Me.MinTextBox.ReadOnly = True
+        Me.MinTextBox.Size = New System.Drawing.Size(87, 20)
+        Me.MinTextBox.TabIndex = 2
+        Me.MinTextBox.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         '
-        'StepTextBox
+        'MaxTextBox
         '
-        Me.StepTextBox.Anchor = System.Windows.Forms.AnchorStyles.Right
-        Me.StepTextBox.Location = New System.Drawing.Point(199, 123)
-        Me.StepTextBox.Name = "StepTextBox"
-        Me.StepTextBox.ReadOnly = True
-        Me.StepTextBox.Size = New System.Drawing.Size(87, 20)
-        Me.StepTextBox.TabIndex = 2
-        Me.StepTextBox.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.MaxTextBox.Anchor = System.Windows.Forms.AnchorStyles.Right
+        Me.MaxTextBox.Location = New System.Drawing.Point(199, 123)
+        Me.MaxTextBox.Name = "MaxTextBox"
+        Me.MaxTextBox.ReadOnly = True
+        Me.MaxTextBox.Size = New System.Drawing.Size(87, 20)
+        Me.MaxTextBox.TabIndex = 2
+        Me.MaxTextBox.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         '
         'StartLabel
         '
@@ -462,15 +462,15 @@ Partial Public Class SerieUser
         Me.EndLabel.TabIndex = 1
         Me.EndLabel.Text = "Coeff asimm"
         '
-        'EndTextBox
+        'MediaTextBox
         '
-        Me.EndTextBox.Anchor = System.Windows.Forms.AnchorStyles.Right
-        Me.EndTextBox.Location = New System.Drawing.Point(199, 148)
-        Me.EndTextBox.Name = "EndTextBox"
-        Me.EndTextBox.ReadOnly = True
-        Me.EndTextBox.Size = New System.Drawing.Size(87, 20)
-        Me.EndTextBox.TabIndex = 2
-        Me.EndTextBox.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.MediaTextBox.Anchor = System.Windows.Forms.AnchorStyles.Right
+        Me.MediaTextBox.Location = New System.Drawing.Point(199, 148)
+        Me.MediaTextBox.Name = "MediaTextBox"
+        Me.MediaTextBox.ReadOnly = True
+        Me.MediaTextBox.Size = New System.Drawing.Size(87, 20)
+        Me.MediaTextBox.TabIndex = 2
+        Me.MediaTextBox.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         '
         'CountLabel
         '
@@ -482,15 +482,15 @@ Partial Public Class SerieUser
         Me.CountLabel.TabIndex = 1
         Me.CountLabel.Text = "Media Annua"
         '
-        'CountTextBox
+        'SqmTextBox
         '
-        Me.CountTextBox.Anchor = System.Windows.Forms.AnchorStyles.Right
-        Me.CountTextBox.Location = New System.Drawing.Point(199, 173)
-        Me.CountTextBox.Name = "CountTextBox"
-        Me.CountTextBox.ReadOnly = True
-        Me.CountTextBox.Size = New System.Drawing.Size(87, 20)
-        Me.CountTextBox.TabIndex = 2
-        Me.CountTextBox.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.SqmTextBox.Anchor = System.Windows.Forms.AnchorStyles.Right
+        Me.SqmTextBox.Location = New System.Drawing.Point(199, 173)
+        Me.SqmTextBox.Name = "SqmTextBox"
+        Me.SqmTextBox.ReadOnly = True
+        Me.SqmTextBox.Size = New System.Drawing.Size(87, 20)
+        Me.SqmTextBox.TabIndex = 2
+        Me.SqmTextBox.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         '
         'MinLabel
         '
@@ -512,25 +512,25 @@ Partial Public Class SerieUser
         Me.MaxLabel.TabIndex = 1
         Me.MaxLabel.Text = StringTable.rb(4702)
         '
-        'MinTextBox
+        'CoeffVarTextBox
         '
-        Me.MinTextBox.Anchor = System.Windows.Forms.AnchorStyles.Right
-        Me.MinTextBox.Location = New System.Drawing.Point(199, 198)
-        Me.MinTextBox.Name = "MinTextBox"
-        Me.MinTextBox.ReadOnly = True
-        Me.MinTextBox.Size = New System.Drawing.Size(87, 20)
-        Me.MinTextBox.TabIndex = 2
-        Me.MinTextBox.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.CoeffVarTextBox.Anchor = System.Windows.Forms.AnchorStyles.Right
+        Me.CoeffVarTextBox.Location = New System.Drawing.Point(199, 198)
+        Me.CoeffVarTextBox.Name = "CoeffVarTextBox"
+        Me.CoeffVarTextBox.ReadOnly = True
+        Me.CoeffVarTextBox.Size = New System.Drawing.Size(87, 20)
+        Me.CoeffVarTextBox.TabIndex = 2
+        Me.CoeffVarTextBox.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         '
-        'MaxTextBox
+        'AsimmetriaTextBox
         '
-        Me.MaxTextBox.Anchor = System.Windows.Forms.AnchorStyles.Right
-        Me.MaxTextBox.Location = New System.Drawing.Point(199, 223)
-        Me.MaxTextBox.Name = "MaxTextBox"
-        Me.MaxTextBox.ReadOnly = True
-        Me.MaxTextBox.Size = New System.Drawing.Size(87, 20)
-        Me.MaxTextBox.TabIndex = 2
-        Me.MaxTextBox.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.AsimmetriaTextBox.Anchor = System.Windows.Forms.AnchorStyles.Right
+        Me.AsimmetriaTextBox.Location = New System.Drawing.Point(199, 223)
+        Me.AsimmetriaTextBox.Name = "AsimmetriaTextBox"
+        Me.AsimmetriaTextBox.ReadOnly = True
+        Me.AsimmetriaTextBox.Size = New System.Drawing.Size(87, 20)
+        Me.AsimmetriaTextBox.TabIndex = 2
+        Me.AsimmetriaTextBox.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         '
         'DescriptionLabel
         '
@@ -549,10 +549,10 @@ Partial Public Class SerieUser
         Me.ButtonLayout.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle)
         Me.ButtonLayout.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle)
         Me.ButtonLayout.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Percent, 100.0!))
-        Me.ButtonLayout.Controls.Add(Me.OkButton, 0, 0)
-        Me.ButtonLayout.Controls.Add(Me.CancelButton, 1, 0)
-        Me.ButtonLayout.Controls.Add(Me.DecimalsTextBox, 3, 0)
-        Me.ButtonLayout.Controls.Add(Me.HelpButton, 2, 0)
+        Me.ButtonLayout.Controls.Add(Me.EditButton, 0, 0)
+        Me.ButtonLayout.Controls.Add(Me.ConfirmButton, 1, 0)
+        Me.ButtonLayout.Controls.Add(Me.CurrTextBox, 3, 0)
+        Me.ButtonLayout.Controls.Add(Me.CancelButton, 2, 0)
         Me.ButtonLayout.Dock = System.Windows.Forms.DockStyle.Fill
         Me.ButtonLayout.Location = New System.Drawing.Point(102, 35)
         Me.ButtonLayout.Margin = New System.Windows.Forms.Padding(0, 0, 1, 0)
@@ -562,64 +562,64 @@ Partial Public Class SerieUser
         Me.ButtonLayout.Size = New System.Drawing.Size(186, 30)
         Me.ButtonLayout.TabIndex = 6
         '
-        'OkButton
+        'EditButton
         '
-        Me.OkButton.Anchor = CType((System.Windows.Forms.AnchorStyles.Left Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.OkButton.Image = My.Resources.Resources.Bitmap07
-        Me.OkButton.Location = New System.Drawing.Point(1, 2)
-        Me.OkButton.Margin = New System.Windows.Forms.Padding(1)
-        Me.OkButton.Name = "OkButton"
-        Me.OkButton.Size = New System.Drawing.Size(26, 26)
-        Me.OkButton.TabIndex = 4
-        Me.HelpToolTip.SetToolTip(Me.OkButton, StringTable.rb(4810))
-        Me.OkButton.UseVisualStyleBackColor = True
+        Me.EditButton.Anchor = CType((System.Windows.Forms.AnchorStyles.Left Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.EditButton.Image = My.Resources.Resources.Bitmap07
+        Me.EditButton.Location = New System.Drawing.Point(1, 2)
+        Me.EditButton.Margin = New System.Windows.Forms.Padding(1)
+        Me.EditButton.Name = "EditButton"
+        Me.EditButton.Size = New System.Drawing.Size(26, 26)
+        Me.EditButton.TabIndex = 4
+        Me.HelpToolTip.SetToolTip(Me.EditButton, StringTable.rb(4810))
+        Me.EditButton.UseVisualStyleBackColor = True
+        '
+        'ConfirmButton
+        '
+        Me.ConfirmButton.Anchor = System.Windows.Forms.AnchorStyles.Left
+        Me.ConfirmButton.Image = My.Resources.Resources.Bitmap03
+        Me.ConfirmButton.Location = New System.Drawing.Point(29, 2)
+        Me.ConfirmButton.Margin = New System.Windows.Forms.Padding(1)
+        Me.ConfirmButton.Name = "ConfirmButton"
+        Me.ConfirmButton.Size = New System.Drawing.Size(26, 26)
+        Me.ConfirmButton.TabIndex = 5
+        Me.HelpToolTip.SetToolTip(Me.ConfirmButton, "Click this button to update the chart")
+        Me.ConfirmButton.UseVisualStyleBackColor = True
+        '
+        'CurrTextBox
+        '
+        Me.CurrTextBox.Anchor = System.Windows.Forms.AnchorStyles.Right
+        Me.CurrTextBox.Location = New System.Drawing.Point(97, 5)
+        Me.CurrTextBox.Name = "CurrTextBox"
+        Me.CurrTextBox.ReadOnly = True
+        Me.CurrTextBox.Size = New System.Drawing.Size(86, 20)
+        Me.CurrTextBox.TabIndex = 3
+        Me.CurrTextBox.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         '
         'CancelButton
         '
         Me.CancelButton.Anchor = System.Windows.Forms.AnchorStyles.Left
-        Me.CancelButton.Image = My.Resources.Resources.Bitmap03
-        Me.CancelButton.Location = New System.Drawing.Point(29, 2)
+        Me.CancelButton.Image = My.Resources.Resources.Bitmap05
+        Me.CancelButton.Location = New System.Drawing.Point(57, 2)
         Me.CancelButton.Margin = New System.Windows.Forms.Padding(1)
         Me.CancelButton.Name = "CancelButton"
         Me.CancelButton.Size = New System.Drawing.Size(26, 26)
         Me.CancelButton.TabIndex = 5
-        Me.HelpToolTip.SetToolTip(Me.CancelButton, "Click this button to update the chart")
+        Me.HelpToolTip.SetToolTip(Me.CancelButton, "Click this button to analyze data")
         Me.CancelButton.UseVisualStyleBackColor = True
         '
-        'DecimalsTextBox
+        'DecMinButton
         '
-        Me.DecimalsTextBox.Anchor = System.Windows.Forms.AnchorStyles.Right
-        Me.DecimalsTextBox.Location = New System.Drawing.Point(97, 5)
-        Me.DecimalsTextBox.Name = "DecimalsTextBox"
-        Me.DecimalsTextBox.ReadOnly = True
-        Me.DecimalsTextBox.Size = New System.Drawing.Size(86, 20)
-        Me.DecimalsTextBox.TabIndex = 3
-        Me.DecimalsTextBox.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
-        '
-        'HelpButton
-        '
-        Me.HelpButton.Anchor = System.Windows.Forms.AnchorStyles.Left
-        Me.HelpButton.Image = My.Resources.Resources.Bitmap05
-        Me.HelpButton.Location = New System.Drawing.Point(57, 2)
-        Me.HelpButton.Margin = New System.Windows.Forms.Padding(1)
-        Me.HelpButton.Name = "HelpButton"
-        Me.HelpButton.Size = New System.Drawing.Size(26, 26)
-        Me.HelpButton.TabIndex = 5
-        Me.HelpToolTip.SetToolTip(Me.HelpButton, "Click this button to analyze data")
-        Me.HelpButton.UseVisualStyleBackColor = True
-        '
-        'ApplyButton
-        '
-        Me.ApplyButton.Anchor = CType((System.Windows.Forms.AnchorStyles.Left Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.ApplyButton.Font = New System.Drawing.Font("Microsoft Sans Serif", 6.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.ApplyButton.Location = New System.Drawing.Point(290, 98)
-        Me.ApplyButton.Margin = New System.Windows.Forms.Padding(1)
-        Me.ApplyButton.Name = "ApplyButton"
-        Me.ApplyButton.Size = New System.Drawing.Size(28, 19)
-        Me.ApplyButton.TabIndex = 7
-        Me.ApplyButton.Text = "..."
-        Me.HelpToolTip.SetToolTip(Me.ApplyButton, "Click This button to add a value")
-        Me.ApplyButton.UseVisualStyleBackColor = True
+        Me.DecMinButton.Anchor = CType((System.Windows.Forms.AnchorStyles.Left Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.DecMinButton.Font = New System.Drawing.Font("Microsoft Sans Serif", 6.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.DecMinButton.Location = New System.Drawing.Point(290, 98)
+        Me.DecMinButton.Margin = New System.Windows.Forms.Padding(1)
+        Me.DecMinButton.Name = "DecMinButton"
+        Me.DecMinButton.Size = New System.Drawing.Size(28, 19)
+        Me.DecMinButton.TabIndex = 7
+        Me.DecMinButton.Text = "..."
+        Me.HelpToolTip.SetToolTip(Me.DecMinButton, "Click This button to add a value")
+        Me.DecMinButton.UseVisualStyleBackColor = True
         '
         'DecMaxButton
         '
@@ -765,32 +765,32 @@ Partial Public Class SerieUser
     Friend WithEvents ChartLayout As System.Windows.Forms.TableLayoutPanel
     Friend WithEvents TitleLabel As System.Windows.Forms.Label
     Friend WithEvents NameLabel As System.Windows.Forms.Label
-    Friend WithEvents NameTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents DimTextBox As System.Windows.Forms.TextBox
     Friend WithEvents UnitLabel As System.Windows.Forms.Label
-    Friend WithEvents ValueTextBox As System.Windows.Forms.TextBox
-    Friend WithEvents StepTextBox As System.Windows.Forms.TextBox
-    Friend WithEvents StartLabel As System.Windows.Forms.Label
-    Friend WithEvents EndLabel As System.Windows.Forms.Label
-    Friend WithEvents EndTextBox As System.Windows.Forms.TextBox
-    Friend WithEvents CountLabel As System.Windows.Forms.Label
-    Friend WithEvents CountTextBox As System.Windows.Forms.TextBox
-    Friend WithEvents MinLabel As System.Windows.Forms.Label
-    Friend WithEvents MaxLabel As System.Windows.Forms.Label
     Friend WithEvents MinTextBox As System.Windows.Forms.TextBox
     Friend WithEvents MaxTextBox As System.Windows.Forms.TextBox
-    Friend WithEvents DecimalsTextBox As System.Windows.Forms.TextBox
-    Friend WithEvents OkButton As System.Windows.Forms.Button
+    Friend WithEvents StartLabel As System.Windows.Forms.Label
+    Friend WithEvents EndLabel As System.Windows.Forms.Label
+    Friend WithEvents MediaTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents CountLabel As System.Windows.Forms.Label
+    Friend WithEvents SqmTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents MinLabel As System.Windows.Forms.Label
+    Friend WithEvents MaxLabel As System.Windows.Forms.Label
+    Friend WithEvents CoeffVarTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents AsimmetriaTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents CurrTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents EditButton As System.Windows.Forms.Button
     Friend WithEvents DescriptionLabel As System.Windows.Forms.Label
-    Friend WithEvents CancelButton As System.Windows.Forms.Button
+    Friend WithEvents ConfirmButton As System.Windows.Forms.Button
     Friend WithEvents FourthSeparator As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents ImportButton As System.Windows.Forms.ToolStripButton
     Friend WithEvents ExportButton As System.Windows.Forms.ToolStripButton
     Friend WithEvents RefreshButton As System.Windows.Forms.ToolStripButton
     Friend WithEvents ButtonLayout As System.Windows.Forms.TableLayoutPanel
-    Friend WithEvents HelpButton As System.Windows.Forms.Button
+    Friend WithEvents CancelButton As System.Windows.Forms.Button
     Friend WithEvents HelpToolTip As System.Windows.Forms.ToolTip
     Friend WithEvents CloseButton As System.Windows.Forms.ToolStripButton
-    Friend WithEvents ApplyButton As System.Windows.Forms.Button
+    Friend WithEvents DecMinButton As System.Windows.Forms.Button
     Friend WithEvents DecMaxButton As System.Windows.Forms.Button
     Friend WithEvents DecMediaButton As System.Windows.Forms.Button
     Friend WithEvents DecDevStdButton As System.Windows.Forms.Button

@@ -4,54 +4,6 @@ Namespace UserControls
 Partial Public Class SerieUser
     Inherits System.Windows.Forms.UserControl
 
-    'Required by the Windows Form Designer
-
-    Friend WithEvents TableLayoutPanel1 As System.Windows.Forms.TableLayoutPanel
-    Friend WithEvents BindingSourceDati As System.Windows.Forms.BindingSource
-    Friend WithEvents BindingNavigator1 As System.Windows.Forms.BindingNavigator
-    Friend WithEvents BindingNavigatorAddNewItem As System.Windows.Forms.ToolStripButton
-    Friend WithEvents BindingNavigatorCountItem As System.Windows.Forms.ToolStripLabel
-    Friend WithEvents BindingNavigatorDeleteItem As System.Windows.Forms.ToolStripButton
-    Friend WithEvents BindingNavigatorMoveFirstItem As System.Windows.Forms.ToolStripButton
-    Friend WithEvents BindingNavigatorMovePreviousItem As System.Windows.Forms.ToolStripButton
-    Friend WithEvents BindingNavigatorSeparator As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents BindingNavigatorPositionItem As System.Windows.Forms.ToolStripTextBox
-    Friend WithEvents BindingNavigatorSeparator1 As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents BindingNavigatorMoveNextItem As System.Windows.Forms.ToolStripButton
-    Friend WithEvents BindingNavigatorMoveLastItem As System.Windows.Forms.ToolStripButton
-    Friend WithEvents BindingNavigatorSeparator2 As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents TableLayoutPanel2 As System.Windows.Forms.TableLayoutPanel
-    Friend WithEvents Label1 As System.Windows.Forms.Label
-    Friend WithEvents Label2 As System.Windows.Forms.Label
-    Friend WithEvents DimTextBox As System.Windows.Forms.TextBox
-    Friend WithEvents Label3 As System.Windows.Forms.Label
-    Friend WithEvents Label4 As System.Windows.Forms.Label
-    Friend WithEvents Label5 As System.Windows.Forms.Label
-    Friend WithEvents MediaTextBox As System.Windows.Forms.TextBox
-    Friend WithEvents Label6 As System.Windows.Forms.Label
-    Friend WithEvents SqmTextBox As System.Windows.Forms.TextBox
-    Friend WithEvents Label7 As System.Windows.Forms.Label
-    Friend WithEvents Label8 As System.Windows.Forms.Label
-    Friend WithEvents CoeffVarTextBox As System.Windows.Forms.TextBox
-    Friend WithEvents AsimmetriaTextBox As System.Windows.Forms.TextBox
-    Friend WithEvents CurrTextBox As System.Windows.Forms.TextBox
-    Friend WithEvents EditButton As System.Windows.Forms.Button
-    Friend WithEvents Label9 As System.Windows.Forms.Label
-    Friend WithEvents ConfirmButton As System.Windows.Forms.Button
-    Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents ApriToolStripButton As System.Windows.Forms.ToolStripButton
-    Friend WithEvents SalvaToolStripButton As System.Windows.Forms.ToolStripButton
-    Friend WithEvents StampaToolStripButton As System.Windows.Forms.ToolStripButton
-    Friend WithEvents TableLayoutPanel3 As System.Windows.Forms.TableLayoutPanel
-    Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
-    Friend WithEvents ChiudiToolStripButton As System.Windows.Forms.ToolStripButton
-    Friend WithEvents DecMinButton As System.Windows.Forms.Button
-
-    ''' <summary>
-    ''' Declared WithEvents so that Handles clauses on this field follow whichever Serie is assigned
-    ''' to it. Replacing the field unhooks the old series and hooks the new one.
-    ''' </summary>
-    Private WithEvents _serieDati As Serie
     ''' <summary>
     ''' Shared with the list box so that values display the same way whatever the current culture
     ''' is.
