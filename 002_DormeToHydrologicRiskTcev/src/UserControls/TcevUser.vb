@@ -1,5 +1,3 @@
-Imports DormeTo.HydrologicRisk.Tcev.math
-
 Namespace UserControls
 Partial Public Class TcevUser
     Private WithEvents TcevStatistics As Tcev
