@@ -114,9 +114,9 @@ Partial Friend NotInheritable Class DeflateCore
                 Dim done As Integer = 0
                 ' Strictly greater, so a last chunk of exactly 32768 goes through the call after
                 ' the loop. That chunk is never empty because count is at least 8192.
-                Do While count - done > 32768
-                    encoder.WriteBlock(buffer, offset + done, 32768, False)
-                    done += 32768
+                Do While count - done > DeflateEncoder.WindowSize
+                    encoder.WriteBlock(buffer, offset + done, DeflateEncoder.WindowSize, False)
+                    done += DeflateEncoder.WindowSize
                 Loop
                 encoder.WriteBlock(buffer, offset + done, count - done, False)
                 Return
