@@ -24,6 +24,10 @@ Friend Module WinFormsUi
         If uiThread Is Nothing Then
             uiThread = New Thread(Sub()
                                       Thread.CurrentThread.CurrentCulture = CultureInfo.InvariantCulture
+                                      ' libgdiplus opens and closes a display just before Windows Forms opens its own; Xvfb
+                                      ' now and then drops a connection accepted in the same poll as a close, so they are spaced.
+                                      Call New Drawing.Bitmap(1, 1).Dispose()
+                                      Thread.Sleep(200)
                                       SynchronizationContext.SetSynchronizationContext(New WindowsFormsSynchronizationContext())
                                       For Each work As Action In pending.GetConsumingEnumerable()
                                           work()
